@@ -34,7 +34,7 @@ Partial Public Class FRMKALI2
 
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST2.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -47,7 +47,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST3.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -62,7 +62,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST4.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -77,7 +77,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST5.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -92,7 +92,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST6.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -107,7 +107,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST7.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -122,7 +122,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST8.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -137,7 +137,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST9.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -152,7 +152,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST10.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -167,7 +167,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST11.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -181,7 +181,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST12.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -196,7 +196,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST13.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -211,7 +211,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST14.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -226,7 +226,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST15.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -241,7 +241,7 @@ Partial Public Class FRMKALI2
         End If
 
         If ks <> sk Then
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(51) & vbCrLf & MDIRAMS.Bez.Item(52), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(51) & vbCrLf & MDIRAMS.Bez(52), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST16.BackColor = Color.LightPink
             Exit Sub
         Else
@@ -254,7 +254,7 @@ Partial Public Class FRMKALI2
         ' with the same number, not the K box.
         If Val(K1.Text) > 255 Then
             ST1.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(53) & vbCrLf & MDIRAMS.Bez.Item(54), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(53) & vbCrLf & MDIRAMS.Bez(54), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
             ST1.BackColor = Color.White
@@ -263,7 +263,7 @@ Partial Public Class FRMKALI2
         If Val(K2.Text) > 255 Then
 
             ST2.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(53) & vbCrLf & MDIRAMS.Bez.Item(54), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(53) & vbCrLf & MDIRAMS.Bez(54), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
             ST2.BackColor = Color.White
@@ -272,7 +272,7 @@ Partial Public Class FRMKALI2
 
         If Val(K3.Text) > 255 Then
             ST3.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(53) & vbCrLf & MDIRAMS.Bez.Item(54), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(53) & vbCrLf & MDIRAMS.Bez(54), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
             ST3.BackColor = Color.White
@@ -280,7 +280,7 @@ Partial Public Class FRMKALI2
 
         If Val(K4.Text) > 255 Then
             ST4.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(53) & vbCrLf & MDIRAMS.Bez.Item(54), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(53) & vbCrLf & MDIRAMS.Bez(54), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
             ST4.BackColor = Color.White
@@ -288,7 +288,7 @@ Partial Public Class FRMKALI2
 
         If Val(K5.Text) > 255 Then
             ST5.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(53) & vbCrLf & MDIRAMS.Bez.Item(54), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(53) & vbCrLf & MDIRAMS.Bez(54), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
             ST5.BackColor = Color.White
@@ -297,7 +297,7 @@ Partial Public Class FRMKALI2
 
         If Val(K6.Text) > 255 Then
             ST6.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez.Item(50) & vbCrLf & MDIRAMS.Bez.Item(53) & vbCrLf & MDIRAMS.Bez.Item(54), MDIRAMS.Bez.Item(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(50) & vbCrLf & MDIRAMS.Bez(53) & vbCrLf & MDIRAMS.Bez(54), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
             ST6.BackColor = Color.White
@@ -307,9 +307,9 @@ Partial Public Class FRMKALI2
         ' Reaching this point means every pair matched sk, so ks holds the curve direction: Bez 19
         ' for rising, Bez 20 for falling.
         If ks Then
-            TXTkurve.Text = (MDIRAMS.Bez.Item(19))
+            TXTkurve.Text = (MDIRAMS.Bez(19))
         Else
-            TXTkurve.Text = (MDIRAMS.Bez.Item(20))
+            TXTkurve.Text = (MDIRAMS.Bez(20))
         End If
 
         ' Substring(3, 2) needs TXTprozessor to hold at least five characters, otherwise it
@@ -361,7 +361,7 @@ Partial Public Class FRMKALI2
         If RBnachja.Checked Then
             Pfestwert.Visible = True
         End If
-        LBLfestwert.Text = MDIRAMS.Bez.Item(200)
+        LBLfestwert.Text = MDIRAMS.Bez(200)
         TXTfestwert.Visible = True
         CBuebernahmeparameter.Visible = False
     End Sub
@@ -370,7 +370,7 @@ Partial Public Class FRMKALI2
 
         Pfestwert.Visible = True
 
-        LBLfestwert.Text = MDIRAMS.Bez.Item(37)
+        LBLfestwert.Text = MDIRAMS.Bez(37)
         TXTfestwert.Visible = False
         CBuebernahmeparameter.Visible = True
 
@@ -447,12 +447,12 @@ Partial Public Class FRMKALI2
         ' and the text is kept.
         If TXTAnfang.Text > "" Or TXTAnfang.Text > Nothing Then
             If Not IsNumeric(TXTAnfang.Text) Then
-                MessageBox.Show(MDIRAMS.Bez.Item(21), MDIRAMS.Bez.Item(134), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(MDIRAMS.Bez(21), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         End If
         If TXTAnfang.Text.Length > 4 Then
-            MessageBox.Show(MDIRAMS.Bez.Item(47), MDIRAMS.Bez.Item(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
         If TXTAnfang.Text > "" Then
             LBLende.Visible = True
@@ -470,7 +470,7 @@ Partial Public Class FRMKALI2
         ' More than ten characters only triggers a warning. The text is still copied to
         ' RAMSBASIC.Einheit2 and FRMKALIkor2.
         If TXTunit.Text.Length > 10 Then
-            MessageBox.Show(MDIRAMS.Bez.Item(48), MDIRAMS.Bez.Item(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(MDIRAMS.Bez(48), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
         ' The parameter choice is shown only once a unit has been entered.
         If TXTunit.Text > "" Then

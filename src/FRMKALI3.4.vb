@@ -13,37 +13,37 @@ Partial Public Class FRMKALI3
         Dim i As Integer
         ' Val returns Double. Assigning it to a Byte rounds halves to even and throws
         ' OverflowException outside 0 to 255.
-        Bytes(4) = Val(FRMKALI3.K1.Text)
-        Bytes(5) = Val(FRMKALI3.K2.Text)
-        Bytes(6) = Val(FRMKALI3.K3.Text)
-        Bytes(7) = Val(FRMKALI3.K4.Text)
-        Bytes(8) = Val(FRMKALI3.K5.Text)
-        Bytes(9) = Val(FRMKALI3.K6.Text)
-        Bytes(10) = Val(FRMKALI3.K7.Text)
-        Bytes(11) = Val(FRMKALI3.K8.Text)
-        Bytes(12) = Val(FRMKALI3.K9.Text)
-        Bytes(13) = Val(FRMKALI3.K10.Text)
-        Bytes(14) = Val(FRMKALI3.K11.Text)
-        Bytes(15) = Val(FRMKALI3.K12.Text)
-        Bytes(16) = Val(FRMKALI3.K13.Text)
-        Bytes(17) = Val(FRMKALI3.K14.Text)
-        Bytes(18) = Val(FRMKALI3.K15.Text)
-        Bytes(19) = Val(FRMKALI3.K16.Text)
+        Bytes(4) = Val(Me.K1.Text)
+        Bytes(5) = Val(Me.K2.Text)
+        Bytes(6) = Val(Me.K3.Text)
+        Bytes(7) = Val(Me.K4.Text)
+        Bytes(8) = Val(Me.K5.Text)
+        Bytes(9) = Val(Me.K6.Text)
+        Bytes(10) = Val(Me.K7.Text)
+        Bytes(11) = Val(Me.K8.Text)
+        Bytes(12) = Val(Me.K9.Text)
+        Bytes(13) = Val(Me.K10.Text)
+        Bytes(14) = Val(Me.K11.Text)
+        Bytes(15) = Val(Me.K12.Text)
+        Bytes(16) = Val(Me.K13.Text)
+        Bytes(17) = Val(Me.K14.Text)
+        Bytes(18) = Val(Me.K15.Text)
+        Bytes(19) = Val(Me.K16.Text)
         Bytes(0) = Asc("s")
         Bytes(1) = 51  'Asc("3")  hex 33
         ' Datensatznummer
-        If FRMKALI3.TXTkurve.Text = MDIRAMS.Bez(19) Then
+        If Me.TXTkurve.Text = MDIRAMS.Bez(19) Then
             Bytes(2) = 96 ' DEZ 64 HEX 40   bei Kurvenupdate hex 60 = dez 96
         Else
             Bytes(2) = 64 ' HEX = 40 dez 
         End If
 
-        If FRMKALI3.RBnachja.Checked = True Then Bytes(2) = Bytes(2) + 16
+        If Me.RBnachja.Checked = True Then Bytes(2) = Bytes(2) + 16
 
         ' Indices 0 to 11 add the index itself, and 12 and 13 add 13 and 14, so offset 12 never
         ' occurs. With no selection (-1) no case matches and Bytes(2) keeps its base. Example:
         ' base 64, rule on (+16), index 12 gives 93.
-        Select Case FRMKALI3.CBparameter.SelectedIndex
+        Select Case Me.CBparameter.SelectedIndex
             Case 0
                 Bytes(2) = Bytes(2) + 0
             Case 1
@@ -76,7 +76,7 @@ Partial Public Class FRMKALI3
         ' This is saved before the buffer is reused, because the second frame overwrites Bytes(2).
         Bytekali3 = Bytes(2)
         ' 2.Datenbyte K0
-        Bytes(3) = Val(FRMKALI3.ST0.Text) / 8
+        Bytes(3) = Val(Me.ST0.Text) / 8
 
 
         ' Prüfsumme berechnen
@@ -92,17 +92,17 @@ Partial Public Class FRMKALI3
 
         ' Only with a rule enabled are Byte15 to Byte20 built. The write button is hidden here and
         ' shown again by the rule inputs.
-        If FRMKALI3.RBnachja.Checked = True Then
+        If Me.RBnachja.Checked = True Then
             CBschreiben.Visible = False
 
 
-            If FRMKALI3.RBgk.Checked Then
+            If Me.RBgk.Checked Then
                 ' The high part of Byte15 selects the rule type: 16 for a threshold rule here, 32
                 ' for linearisation below.
                 Byte15 = 16
                 ' This mapping is shifted by one, unlike CBparameter: indices 0 to 10 add 1 to 11,
                 ' and 11 to 13 add 13 to 15. For example index 11 gives 16 + 13 = 29.
-                Select Case FRMKALI3.CBvonparameter.SelectedIndex
+                Select Case Me.CBvonparameter.SelectedIndex
                     Case 0
                         Byte15 = Byte15 + 1
                     Case 1
@@ -137,7 +137,7 @@ Partial Public Class FRMKALI3
                 ' becomes 2, and 20 gives 2.5 and also becomes 2. Convert.ToByte throws
                 ' OverflowException when the rounded result is outside 0 to 255, so limits from
                 ' 2044 upward fail.
-                b = Math.Round(Val(FRMKALI3.TXTgrenzwert.Text) / 8, 0)
+                b = Math.Round(Val(Me.TXTgrenzwert.Text) / 8, 0)
                 Byte16 = Convert.ToByte(b)
                 ' A falling-below rule carries its action in Byte17 and Byte18, an exceeding rule
                 ' in Byte19 and Byte20. In both, 32 means a fixed value (value / 8 follows) and 16
@@ -145,12 +145,12 @@ Partial Public Class FRMKALI3
                 If RBunterschreiten.Checked = True Then
                     If RBFestwert.Checked = True Then
                         Byte17 = 32
-                        Byte18 = Math.Round(Val(FRMKALI3.TXTfestwert.Text) / 8, 0)
+                        Byte18 = Math.Round(Val(Me.TXTfestwert.Text) / 8, 0)
                         Byte19 = 0
                         Byte20 = 0
                     Else
                         Byte17 = 16
-                        Select Case FRMKALI3.CBuebernahmeparameter.SelectedIndex
+                        Select Case Me.CBuebernahmeparameter.SelectedIndex
                             ' In this list indices 11 and 12 add 14 and 15. The same list on the
                             ' exceeding side, below, adds 13 and 14.
                             Case 0
@@ -187,10 +187,10 @@ Partial Public Class FRMKALI3
                 Else
                     If RBFestwert.Checked = True Then
                         Byte19 = 32
-                        Byte20 = Math.Round(Val(FRMKALI3.TXTfestwert.Text) / 8, 0)
+                        Byte20 = Math.Round(Val(Me.TXTfestwert.Text) / 8, 0)
                     Else
                         Byte19 = 16
-                        Select Case FRMKALI3.CBuebernahmeparameter.SelectedIndex
+                        Select Case Me.CBuebernahmeparameter.SelectedIndex
                             Case 0
                                 Byte19 = Byte19 + 1
                             Case 1
@@ -230,7 +230,7 @@ Partial Public Class FRMKALI3
                 End If
             Else
                 Byte15 = 32
-                Select Case FRMKALI3.CBlinpara.SelectedIndex
+                Select Case Me.CBlinpara.SelectedIndex
                     Case 0
                         Byte15 = Byte15 + 1
                     Case 1
@@ -261,26 +261,26 @@ Partial Public Class FRMKALI3
                 ' The text is divided by 8 before Val sees it, so VB first converts the string to
                 ' Double. Empty or non-numeric text throws InvalidCastException here. Int
                 ' truncates, so 20 gives 2.5 and becomes 2, where the limit above rounds instead.
-                Byte16 = Int(Val(FRMKALI3.TXTminus.Text / 8))
-                If FRMKALI3.RBsub.Checked = True Then Byte17 = 32 Else Byte17 = 16
+                Byte16 = Int(Val(Me.TXTminus.Text / 8))
+                If Me.RBsub.Checked = True Then Byte17 = 32 Else Byte17 = 16
                 ' The integer part of the factor shares this byte with the add/sub flag. It stays
                 ' in the low four bits only while it is under 16, for example add with 2.5 gives
                 ' 16 + 2 = 18.
-                Byte17 = Byte17 + Int(Val(FRMKALI3.TXTfaktor.Text))
+                Byte17 = Byte17 + Int(Val(Me.TXTfaktor.Text))
                 ' Val reads only "." as a decimal point, so "2,5" would read as 2 and lose the
                 ' fraction. Every comma is replaced on the first hit and written back to the box
                 ' before the fraction is taken.
-                For i = 0 To FRMKALI3.TXTfaktor.Text.Length - 1
-                    If FRMKALI3.TXTfaktor.Text.Substring(i, 1) = "," Then
-                        Dim sb As New System.Text.StringBuilder(FRMKALI3.TXTfaktor.Text)
+                For i = 0 To Me.TXTfaktor.Text.Length - 1
+                    If Me.TXTfaktor.Text.Substring(i, 1) = "," Then
+                        Dim sb As New System.Text.StringBuilder(Me.TXTfaktor.Text)
                         sb.Replace(",", ".")
-                        FRMKALI3.TXTfaktor.Text = sb.ToString()
+                        Me.TXTfaktor.Text = sb.ToString()
                     End If
                 Next
                 ' The fraction is counted in steps of about 1/256. A factor of 2.5 gives 0.5 /
                 ' 0.0039063, which rounds to 128. Fractions from about 0.999 upward round to 256,
                 ' which does not fit in a Byte.
-                Byte18 = Math.Round((Val(FRMKALI3.TXTfaktor.Text) - Int(Val(FRMKALI3.TXTfaktor.Text))) / 0.0039063, 0)
+                Byte18 = Math.Round((Val(Me.TXTfaktor.Text) - Int(Val(Me.TXTfaktor.Text))) / 0.0039063, 0)
             End If
         Else
             ' With no rule, the second frame is still sent, with bytes 14 to 19 all zero.
@@ -331,8 +331,8 @@ Partial Public Class FRMKALI3
     ''' is shown.
     ''' </summary>
     Private Sub RBnachja_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBnachja.CheckedChanged
-        If FRMKALI3.RBnachja.Checked = True Then FRMKALI3.Pwie.Visible = True
-        If FRMKALI3.Pbei.Visible = True Then
+        If Me.RBnachja.Checked = True Then Me.Pwie.Visible = True
+        If Me.Pbei.Visible = True Then
             CBschreiben.Visible = True
         Else
             CBschreiben.Visible = False
@@ -342,25 +342,25 @@ Partial Public Class FRMKALI3
         Puebernahme.Visible = True
     End Sub
     Private Sub RBFestwert_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBFestwert.CheckedChanged
-        If FRMKALI3.RBnachja.Checked = True Then FRMKALI3.Pfestwert.Visible = True
+        If Me.RBnachja.Checked = True Then Me.Pfestwert.Visible = True
         LBLfestwert.Text = MDIRAMS.Bez(200)
-        FRMKALI3.TXTfestwert.Visible = True
-        FRMKALI3.CBuebernahmeparameter.Visible = False
+        Me.TXTfestwert.Visible = True
+        Me.CBuebernahmeparameter.Visible = False
     End Sub
 
     Private Sub TXTfestwert_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTfestwert.TextChanged
-        FRMKALI3.Pbei.Visible = True
+        Me.Pbei.Visible = True
     End Sub
 
     Private Sub RBparameter_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBparameter.CheckedChanged
-        FRMKALI3.Pfestwert.Visible = True
+        Me.Pfestwert.Visible = True
         LBLfestwert.Text = MDIRAMS.Bez(37)
-        FRMKALI3.TXTfestwert.Visible = False
-        FRMKALI3.CBuebernahmeparameter.Visible = True
+        Me.TXTfestwert.Visible = False
+        Me.CBuebernahmeparameter.Visible = True
     End Sub
 
     Private Sub CBuebernahmeparameter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBuebernahmeparameter.SelectedIndexChanged
-        FRMKALI3.Pbei.Visible = True
+        Me.Pbei.Visible = True
     End Sub
 
     ''' <summary>
@@ -368,46 +368,46 @@ Partial Public Class FRMKALI3
     ''' this event, but the If skips it.
     ''' </summary>
     Private Sub RBnachnein_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBnachnein.CheckedChanged
-        If FRMKALI3.RBnachnein.Checked = True Then
-            FRMKALI3.TXTgrenzwert.Text = vbNullString
-            FRMKALI3.CBvonparameter.Text = vbNullString
-            FRMKALI3.RBFestwert.Checked = False
-            FRMKALI3.RBparameter.Checked = False
-            FRMKALI3.CBuebernahmeparameter.Text = vbNullString
-            FRMKALI3.TXTfestwert.Text = vbNullString
-            FRMKALI3.RBueberschreiten.Checked = False
-            FRMKALI3.RBunterschreiten.Checked = False
-            FRMKALI3.Pgrenzwert.Visible = False
-            FRMKALI3.Puebernahme.Visible = False
-            FRMKALI3.Pfestwert.Visible = False
-            FRMKALI3.Pbei.Visible = False
+        If Me.RBnachnein.Checked = True Then
+            Me.TXTgrenzwert.Text = vbNullString
+            Me.CBvonparameter.Text = vbNullString
+            Me.RBFestwert.Checked = False
+            Me.RBparameter.Checked = False
+            Me.CBuebernahmeparameter.Text = vbNullString
+            Me.TXTfestwert.Text = vbNullString
+            Me.RBueberschreiten.Checked = False
+            Me.RBunterschreiten.Checked = False
+            Me.Pgrenzwert.Visible = False
+            Me.Puebernahme.Visible = False
+            Me.Pfestwert.Visible = False
+            Me.Pbei.Visible = False
             CBschreiben.Visible = True
 
-            FRMKALI3.RBadd.Checked = False
-            FRMKALI3.RBsub.Checked = False
-            FRMKALI3.TXTminus.Text = vbNullString
-            FRMKALI3.TXTfaktor.Text = vbNullString
-            FRMKALI3.CBlinpara.Text = vbNullString
-            FRMKALI3.Plinpara.Visible = False
-            FRMKALI3.Paddsub.Visible = False
-            FRMKALI3.Psub.Visible = False
-            FRMKALI3.Pfaktor.Visible = False
-            FRMKALI3.RBgk.Checked = False
-            FRMKALI3.RBlin.Checked = False
-            FRMKALI3.Pwie.Visible = False
+            Me.RBadd.Checked = False
+            Me.RBsub.Checked = False
+            Me.TXTminus.Text = vbNullString
+            Me.TXTfaktor.Text = vbNullString
+            Me.CBlinpara.Text = vbNullString
+            Me.Plinpara.Visible = False
+            Me.Paddsub.Visible = False
+            Me.Psub.Visible = False
+            Me.Pfaktor.Visible = False
+            Me.RBgk.Checked = False
+            Me.RBlin.Checked = False
+            Me.Pwie.Visible = False
 
             CBschreiben.Visible = True
         End If
     End Sub
 
     Private Sub RBueberschreiten_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBueberschreiten.CheckedChanged
-        If FRMKALI3.RBueberschreiten.Checked = True Then
+        If Me.RBueberschreiten.Checked = True Then
             CBschreiben.Visible = True
         End If
     End Sub
 
     Private Sub RBunterschreiten_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBunterschreiten.CheckedChanged
-        If FRMKALI3.RBunterschreiten.Checked = True Then
+        If Me.RBunterschreiten.Checked = True Then
             CBschreiben.Visible = True
         End If
     End Sub
@@ -415,83 +415,83 @@ Partial Public Class FRMKALI3
     Private Sub TXTAnfang_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTAnfang.TextChanged
         ' Both comparisons are true for any non-empty text, so an empty box skips the numeric
         ' check.
-        If FRMKALI3.TXTAnfang.Text > "" Or FRMKALI3.TXTAnfang.Text > vbNullString Then
-            If Not IsNumeric(FRMKALI3.TXTAnfang.Text) Then
+        If Me.TXTAnfang.Text > "" Or Me.TXTAnfang.Text > vbNullString Then
+            If Not IsNumeric(Me.TXTAnfang.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(21), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             End If
         End If
         ' Too long an entry only warns. The text is kept and still mirrored below.
-        If FRMKALI3.TXTAnfang.Text.Length > 4 Then
+        If Me.TXTAnfang.Text.Length > 4 Then
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
         ' The end field appears only once a start is entered, which walks the user through start,
         ' end, unit, parameter in that order.
-        If FRMKALI3.TXTAnfang.Text > "" Then
-            FRMKALI3.LBLende.Visible = True
-            FRMKALI3.TXTEnde.Visible = True
+        If Me.TXTAnfang.Text > "" Then
+            Me.LBLende.Visible = True
+            Me.TXTEnde.Visible = True
         Else
-            FRMKALI3.LBLende.Visible = False
-            FRMKALI3.TXTEnde.Visible = False
+            Me.LBLende.Visible = False
+            Me.TXTEnde.Visible = False
         End If
         ' The range start is mirrored to RAMSBASIC and FRMKALIkor3 on every keystroke.
-        RAMSBASIC.MBA3.Text = FRMKALI3.TXTAnfang.Text
-        FRMKALIkor3.TXTAnfang.Text = FRMKALI3.TXTAnfang.Text
+        RAMSBASIC.MBA3.Text = Me.TXTAnfang.Text
+        FRMKALIkor3.TXTAnfang.Text = Me.TXTAnfang.Text
     End Sub
 
 
     Private Sub TXTunit_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTunit.TextChanged
-        If FRMKALI3.TXTunit.Text.Length > 10 Then MessageBox.Show(MDIRAMS.Bez(48), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        If FRMKALI3.TXTunit.Text > "" Then
-            FRMKALI3.LBLparameter.Visible = True
-            FRMKALI3.CBparameter.Visible = True
+        If Me.TXTunit.Text.Length > 10 Then MessageBox.Show(MDIRAMS.Bez(48), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        If Me.TXTunit.Text > "" Then
+            Me.LBLparameter.Visible = True
+            Me.CBparameter.Visible = True
         Else
-            FRMKALI3.LBLparameter.Visible = False
-            FRMKALI3.CBparameter.Visible = False
+            Me.LBLparameter.Visible = False
+            Me.CBparameter.Visible = False
         End If
-        RAMSBASIC.Einheit3.Text = FRMKALI3.TXTunit.Text
-        FRMKALIkor3.TXTunit.Text = FRMKALI3.TXTunit.Text
+        RAMSBASIC.Einheit3.Text = Me.TXTunit.Text
+        FRMKALIkor3.TXTunit.Text = Me.TXTunit.Text
     End Sub
 
 
     Private Sub TXTEnde_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTEnde.TextChanged
-        If FRMKALI3.TXTEnde.Text > "" Or FRMKALI3.TXTEnde.Text > vbNullString Then
-            If Not IsNumeric(FRMKALI3.TXTEnde.Text) Then
+        If Me.TXTEnde.Text > "" Or Me.TXTEnde.Text > vbNullString Then
+            If Not IsNumeric(Me.TXTEnde.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
-        If FRMKALI3.TXTEnde.Text.Length > 4 Then
+        If Me.TXTEnde.Text.Length > 4 Then
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
-        If FRMKALI3.TXTEnde.Text > "" Then
-            FRMKALI3.LBLunit.Visible = True
-            FRMKALI3.TXTunit.Visible = True
+        If Me.TXTEnde.Text > "" Then
+            Me.LBLunit.Visible = True
+            Me.TXTunit.Visible = True
         Else
-            FRMKALI3.LBLunit.Visible = False
-            FRMKALI3.TXTunit.Visible = False
+            Me.LBLunit.Visible = False
+            Me.TXTunit.Visible = False
         End If
-        RAMSBASIC.MBE3.Text = FRMKALI3.TXTEnde.Text
-        FRMKALIkor3.TXTEnde.Text = FRMKALI3.TXTEnde.Text
+        RAMSBASIC.MBE3.Text = Me.TXTEnde.Text
+        FRMKALIkor3.TXTEnde.Text = Me.TXTEnde.Text
         ' The 17 support points divide the range evenly: start + (end - start) * k / 16. A range
         ' of 0 to 400 gives 0, 25, ..., 400. Val reads blank or non-numeric text as 0. These
         ' update only when TXTEnde changes.
-        FRMKALI3.STP0.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 0) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP1.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 1) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP2.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 2) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP3.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 3) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP4.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 4) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP5.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 5) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP6.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 6) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP7.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 7) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP8.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 8) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP9.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 9) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP10.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 10) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP11.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 11) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP12.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 12) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP13.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 13) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP14.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 14) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP15.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 15) + Val(FRMKALI3.TXTAnfang.Text)
-        FRMKALI3.STP16.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 16) + Val(FRMKALI3.TXTAnfang.Text)
+        Me.STP0.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 0) + Val(Me.TXTAnfang.Text)
+        Me.STP1.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 1) + Val(Me.TXTAnfang.Text)
+        Me.STP2.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 2) + Val(Me.TXTAnfang.Text)
+        Me.STP3.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 3) + Val(Me.TXTAnfang.Text)
+        Me.STP4.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 4) + Val(Me.TXTAnfang.Text)
+        Me.STP5.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 5) + Val(Me.TXTAnfang.Text)
+        Me.STP6.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 6) + Val(Me.TXTAnfang.Text)
+        Me.STP7.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 7) + Val(Me.TXTAnfang.Text)
+        Me.STP8.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 8) + Val(Me.TXTAnfang.Text)
+        Me.STP9.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 9) + Val(Me.TXTAnfang.Text)
+        Me.STP10.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 10) + Val(Me.TXTAnfang.Text)
+        Me.STP11.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 11) + Val(Me.TXTAnfang.Text)
+        Me.STP12.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 12) + Val(Me.TXTAnfang.Text)
+        Me.STP13.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 13) + Val(Me.TXTAnfang.Text)
+        Me.STP14.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 14) + Val(Me.TXTAnfang.Text)
+        Me.STP15.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 15) + Val(Me.TXTAnfang.Text)
+        Me.STP16.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 16) + Val(Me.TXTAnfang.Text)
     End Sub
 
     Private Sub CBparameter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBparameter.SelectedIndexChanged
@@ -499,97 +499,97 @@ Partial Public Class FRMKALI3
         ' When the first point is 400 or more, the points are kept and only the mirrors below
         ' update. Otherwise a new parameter clears all points and shows only the first row, and
         ' choosing Bez(49) hides the point panel.
-        If Val(FRMKALI3.ST0.Text) >= 400 Then
-        ElseIf Not FRMKALI3.CBparameter.Text = MDIRAMS.Bez(49) Then
-            RAMSBASIC.Para3.Text = FRMKALI3.CBparameter.Text
-            FRMKALI3.Pb.Visible = True
-            FRMKALI3.ST0.Text = vbNullString
-            FRMKALI3.ST1.Text = vbNullString
-            FRMKALI3.ST2.Text = vbNullString
-            FRMKALI3.ST3.Text = vbNullString
-            FRMKALI3.ST4.Text = vbNullString
-            FRMKALI3.ST5.Text = vbNullString
-            FRMKALI3.ST6.Text = vbNullString
-            FRMKALI3.ST7.Text = vbNullString
-            FRMKALI3.ST8.Text = vbNullString
-            FRMKALI3.ST9.Text = vbNullString
-            FRMKALI3.ST10.Text = vbNullString
-            FRMKALI3.ST11.Text = vbNullString
-            FRMKALI3.ST12.Text = vbNullString
-            FRMKALI3.ST13.Text = vbNullString
-            FRMKALI3.ST14.Text = vbNullString
-            FRMKALI3.ST15.Text = vbNullString
-            FRMKALI3.ST16.Text = vbNullString
-            FRMKALI3.L0.Visible = True
-            FRMKALI3.ST0.Visible = True
-            FRMKALI3.L1.Visible = False
-            FRMKALI3.L2.Visible = False
-            FRMKALI3.L3.Visible = False
-            FRMKALI3.L4.Visible = False
-            FRMKALI3.L5.Visible = False
-            FRMKALI3.L6.Visible = False
-            FRMKALI3.L7.Visible = False
-            FRMKALI3.L8.Visible = False
-            FRMKALI3.L9.Visible = False
-            FRMKALI3.L10.Visible = False
-            FRMKALI3.L11.Visible = False
-            FRMKALI3.L12.Visible = False
-            FRMKALI3.L13.Visible = False
-            FRMKALI3.L14.Visible = False
-            FRMKALI3.L15.Visible = False
-            FRMKALI3.L16.Visible = False
-            FRMKALI3.ST1.Visible = False
-            FRMKALI3.ST2.Visible = False
-            FRMKALI3.ST3.Visible = False
-            FRMKALI3.ST4.Visible = False
-            FRMKALI3.ST5.Visible = False
-            FRMKALI3.ST6.Visible = False
-            FRMKALI3.ST7.Visible = False
-            FRMKALI3.ST8.Visible = False
-            FRMKALI3.ST9.Visible = False
-            FRMKALI3.ST10.Visible = False
-            FRMKALI3.ST11.Visible = False
-            FRMKALI3.ST12.Visible = False
-            FRMKALI3.ST13.Visible = False
-            FRMKALI3.ST14.Visible = False
-            FRMKALI3.ST15.Visible = False
-            FRMKALI3.ST16.Visible = False
-            FRMKALI3.K1.Visible = False
-            FRMKALI3.K2.Visible = False
-            FRMKALI3.K3.Visible = False
-            FRMKALI3.K4.Visible = False
-            FRMKALI3.K5.Visible = False
-            FRMKALI3.K6.Visible = False
-            FRMKALI3.K7.Visible = False
-            FRMKALI3.K8.Visible = False
-            FRMKALI3.K9.Visible = False
-            FRMKALI3.K10.Visible = False
-            FRMKALI3.K11.Visible = False
-            FRMKALI3.K12.Visible = False
-            FRMKALI3.K13.Visible = False
-            FRMKALI3.K14.Visible = False
-            FRMKALI3.K15.Visible = False
-            FRMKALI3.K16.Visible = False
+        If Val(Me.ST0.Text) >= 400 Then
+        ElseIf Not Me.CBparameter.Text = MDIRAMS.Bez(49) Then
+            RAMSBASIC.Para3.Text = Me.CBparameter.Text
+            Me.Pb.Visible = True
+            Me.ST0.Text = vbNullString
+            Me.ST1.Text = vbNullString
+            Me.ST2.Text = vbNullString
+            Me.ST3.Text = vbNullString
+            Me.ST4.Text = vbNullString
+            Me.ST5.Text = vbNullString
+            Me.ST6.Text = vbNullString
+            Me.ST7.Text = vbNullString
+            Me.ST8.Text = vbNullString
+            Me.ST9.Text = vbNullString
+            Me.ST10.Text = vbNullString
+            Me.ST11.Text = vbNullString
+            Me.ST12.Text = vbNullString
+            Me.ST13.Text = vbNullString
+            Me.ST14.Text = vbNullString
+            Me.ST15.Text = vbNullString
+            Me.ST16.Text = vbNullString
+            Me.L0.Visible = True
+            Me.ST0.Visible = True
+            Me.L1.Visible = False
+            Me.L2.Visible = False
+            Me.L3.Visible = False
+            Me.L4.Visible = False
+            Me.L5.Visible = False
+            Me.L6.Visible = False
+            Me.L7.Visible = False
+            Me.L8.Visible = False
+            Me.L9.Visible = False
+            Me.L10.Visible = False
+            Me.L11.Visible = False
+            Me.L12.Visible = False
+            Me.L13.Visible = False
+            Me.L14.Visible = False
+            Me.L15.Visible = False
+            Me.L16.Visible = False
+            Me.ST1.Visible = False
+            Me.ST2.Visible = False
+            Me.ST3.Visible = False
+            Me.ST4.Visible = False
+            Me.ST5.Visible = False
+            Me.ST6.Visible = False
+            Me.ST7.Visible = False
+            Me.ST8.Visible = False
+            Me.ST9.Visible = False
+            Me.ST10.Visible = False
+            Me.ST11.Visible = False
+            Me.ST12.Visible = False
+            Me.ST13.Visible = False
+            Me.ST14.Visible = False
+            Me.ST15.Visible = False
+            Me.ST16.Visible = False
+            Me.K1.Visible = False
+            Me.K2.Visible = False
+            Me.K3.Visible = False
+            Me.K4.Visible = False
+            Me.K5.Visible = False
+            Me.K6.Visible = False
+            Me.K7.Visible = False
+            Me.K8.Visible = False
+            Me.K9.Visible = False
+            Me.K10.Visible = False
+            Me.K11.Visible = False
+            Me.K12.Visible = False
+            Me.K13.Visible = False
+            Me.K14.Visible = False
+            Me.K15.Visible = False
+            Me.K16.Visible = False
         Else
-            FRMKALI3.Pb.Visible = False
+            Me.Pb.Visible = False
         End If
         ' This runs in every branch, so the mirrored texts always follow the selection.
-        RAMSBASIC.Para3.Text = FRMKALI3.CBparameter.Text
-        FRMKALIkor3.TXTparameter.Text = FRMKALI3.CBparameter.Text
+        RAMSBASIC.Para3.Text = Me.CBparameter.Text
+        FRMKALIkor3.TXTparameter.Text = Me.CBparameter.Text
     End Sub
 
     ''' <summary>
     ''' The warnings do not reject input. Any non-empty text reveals the next point row.
     ''' </summary>
     Private Sub ST0_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ST0.TextChanged
-        If FRMKALI3.ST0.Text.Length > 4 Then MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        If Not IsNumeric(FRMKALI3.ST0.Text) And Not FRMKALI3.ST0.Text = vbNullString Then MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        If Not FRMKALI3.ST0.Text = vbNullString Then
-            FRMKALI3.ST1.Visible = True
-            FRMKALI3.L1.Visible = True
+        If Me.ST0.Text.Length > 4 Then MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        If Not IsNumeric(Me.ST0.Text) And Not Me.ST0.Text = vbNullString Then MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        If Not Me.ST0.Text = vbNullString Then
+            Me.ST1.Visible = True
+            Me.L1.Visible = True
         End If
         ' With k = 0 this is always Val(TXTAnfang).
-        FRMKALI3.STP0.Text = ((Val(FRMKALI3.TXTEnde.Text) - Val(FRMKALI3.TXTAnfang.Text)) / 16 * 0) + Val(FRMKALI3.TXTAnfang.Text)
+        Me.STP0.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 0) + Val(Me.TXTAnfang.Text)
     End Sub
 
 End Class

@@ -956,8 +956,10 @@ Hier:
         Dim PLesenREADID(5) As Byte
         Dim PSchreibenREADID(2) As Byte
         Dim n As Integer
-        ' If COM-nr.txt exists, the port search is skipped completely and the main view opens.
+        ' If COM-nr.txt exists, its first line names the port, the port search is skipped and the
+        ' main view opens.
         If System.IO.File.Exists(Instpfad & "\COM-nr.txt") = True Then
+            RAMSBASIC.COMnr = System.IO.File.ReadAllLines(Instpfad & "\COM-nr.txt")(0)
         Else
             PortNames = System.IO.Ports.SerialPort.GetPortNames()
             ' The ports are probed from the last name to the first. The first port that answers is

@@ -376,6 +376,7 @@ Partial Public Class RAMSBASIC
             AkuZ = (103 Xor Val(SNR))
             X(0) = 103
             X(1) = Val(SNR)
+            X(2) = AkuZ
             Akku = PLesenSchreiben(X, 2, 5, 5, 3)
             ' This runs after the write so that its update follows the new serial number.
             CBSystemdaten_Click(2, co)

@@ -1,0 +1,31 @@
+Imports System.IO
+
+''' <summary>The start and the language switch.</summary>
+Public Class StartTests
+    <TearDown> Public Sub Aufraeumen()
+        Programm.Beenden()
+    End Sub
+
+    <Test> Public Sub StartZeigtDeutschesMenueUndDieKonfiguration()
+        Dim Haupt = Programm.Starten()
+        Assert.That(Haupt.Mde.Checked, [Is].True)
+        Assert.That({Haupt.MDatei.Text, Haupt.Mladen.Text, Haupt.Mend.Text}, [Is].EqualTo({"Datei", "Laden", "Programm beenden"}))
+        Assert.That(Haupt.Mde.Image, [Is].Not.Null)
+        Assert.That(RAMSBASIC.MdiParent, [Is].SameAs(Haupt))
+        Assert.That(RAMSBASIC.Visible, [Is].True)
+        Assert.That(FRMAufz.MdiParent, [Is].SameAs(Haupt))
+        Assert.That(RAMSBASIC.CBlesen.Text, [Is].EqualTo("Messwerte lesen"))
+    End Sub
+
+    <Test> Public Sub SprachwechselBeschriftetNeuUndMerktSichDieSprache()
+        Dim Haupt = Programm.Starten()
+        Haupt.Men.PerformClick()
+        Assert.That({Haupt.MDatei.Text, RAMSBASIC.CBlesen.Text, FRMAufz.TAB.Columns("Uhrzeit").HeaderText}, [Is].EqualTo({"File", "Read values", "Time"}))
+        Assert.That(File.ReadAllLines("RAMS-spra.txt")(0), [Is].EqualTo("en"))
+        Haupt.Mfr.PerformClick()
+        Assert.That({Haupt.MDatei.Text, RAMSBASIC.CBlesen.Text}, [Is].EqualTo({"Fichier", "Lire les valeurs"}))
+        Assert.That(Haupt.Mfr.Checked And Not Haupt.Men.Checked, [Is].True)
+        Assert.That(File.ReadAllLines("RAMS-spra.txt")(0), [Is].EqualTo("fr"))
+        Assert.That(RAMSBASIC.TXTbetriebsart.Text, [Is].EqualTo(Haupt.Bez(62)))
+    End Sub
+End Class
