@@ -61,7 +61,10 @@ Public Module Programm
             If Feld IsNot Nothing AndAlso Feld.GetValue(Formen) IsNot Nothing Then p.SetValue(Formen, Nothing)
         Next
         For Each p As Process In Prozesse
-            If Not p.HasExited Then p.Kill()
+            Try
+                p.Kill()
+            Catch ex As System.ComponentModel.Win32Exception ' it ended meanwhile
+            End Try
             p.WaitForExit()
         Next
         Prozesse.Clear()
@@ -106,8 +109,11 @@ Public Class Dialoge
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If f.GetType().Name = "MessageBoxForm" And f.Visible Then
                 Texte.Add(f.GetType().GetField("msgbox_text", Privat).GetValue(f))
-                Dim Knoepfe As Button() = f.GetType().GetField("buttons", Privat).GetValue(f)
-                f.DialogResult = If(Antworten.Count > 0, Antworten.Dequeue(), Knoepfe(0).DialogResult)
+                If Antworten.Count > 0 Then
+                    f.DialogResult = Antworten.Dequeue()
+                Else
+                    CType(f.GetType().GetField("buttons", Privat).GetValue(f), Button())(0).PerformClick()
+                End If
             ElseIf f.GetType() Is GetType(Form) And f.Visible Then
                 Texte.Add(String.Join(vbLf, f.Controls.OfType(Of Label).Select(Function(l) l.Text)))
                 Dim a As Object = If(Antworten.Count > 0, Antworten.Dequeue(), Nothing)
