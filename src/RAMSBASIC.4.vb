@@ -217,7 +217,7 @@ Partial Public Class RAMSBASIC
     Private Sub CBmA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBmA.Click
         Panel12.Visible = True
     End Sub
-    Private Sub LSTmA_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LSTmA_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles LSTmA.MouseHover
 
         ToolTip1.ToolTipIcon = ToolTipIcon.Info
         ToolTip1.SetToolTip(LSTmA, MDIRAMS.Bez(89) & Chr(13) & Chr(10) & MDIRAMS.Bez(90))
@@ -269,7 +269,7 @@ Partial Public Class RAMSBASIC
 
     Private Sub CBfeuchtealarmaktivieren_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBfeuchtealarmaktivieren.MouseHover
         ToolTip1.ToolTipIcon = ToolTipIcon.Info
-        ToolTip1.SetToolTip(CBfeuchtealarmaktivieren, MDIRAMS.Bez(83) & Chr(13) & Chr(10) & MDIRAMS.Bez(94) & Chr(13) & Chr(10) & MDIRAMS.Bez(95) & Chr(13) & Chr(10) & MDIRAMS.Bez(96))
+        ToolTip1.SetToolTip(CBfeuchtealarmaktivieren, MDIRAMS.Bez(93) & Chr(13) & Chr(10) & MDIRAMS.Bez(94) & Chr(13) & Chr(10) & MDIRAMS.Bez(95) & Chr(13) & Chr(10) & MDIRAMS.Bez(96))
         Exit Sub
     End Sub
 
@@ -439,7 +439,7 @@ Partial Public Class RAMSBASIC
 
     End Sub
 
-    Private Sub CMaendern_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMaendern.Click
+    Private Sub CMaendern_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMaendern.Click, CMschaltverhalten.Click
 
         Dim Dezimal As Integer = 0
         Dim fehler As Boolean = False
@@ -682,6 +682,41 @@ Partial Public Class RAMSBASIC
         ' is not moved.
         P(Zeile, Spalte) = TAB1.CurrentCell.Value
 
+    End Sub
+
+    ''' <summary>
+    ''' Does what CMuebernehmen does for every value column 2 to 18 of the row.
+    ''' </summary>
+    Private Sub CMalleuebernehmen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMalleuebernehmen.Click
+        Dim Merker As Integer = Spalte
+        For Spalte = 2 To 18 Step 2
+            CMuebernehmen_Click(sender, e)
+        Next
+        Spalte = Merker
+    End Sub
+
+    ''' <summary>
+    ''' Empties the cell and its P entry. A set value (even column) takes its code in Spalte + 1
+    ''' along.
+    ''' </summary>
+    Private Sub CMloeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMloeschen.Click
+        TAB1(Spalte, Zeile).Value = Nothing
+        P(Zeile, Spalte - 1) = Nothing
+        If Spalte Mod 2 = 0 Then
+            TAB1(Spalte + 1, Zeile).Value = Nothing
+            P(Zeile, Spalte) = Nothing
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Empties the whole row except its number in column 0, its P entries and its product name.
+    ''' </summary>
+    Private Sub CMZeileloeschen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMZeileloeschen.Click
+        For i As Integer = 1 To 19
+            TAB1(i, Zeile).Value = Nothing
+            P(Zeile, i - 1) = Nothing
+        Next
+        Prod(Zeile) = Nothing
     End Sub
 
 End Class

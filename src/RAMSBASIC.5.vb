@@ -84,7 +84,7 @@ Partial Public Class RAMSBASIC
                     Case "a±16"
                         SDs((i - 2) / 2) = SDs((i - 2) / 2) & "10010"
                     Case "a±32"
-                        SDs((i - 2) / 2) = SDs((i - 2) / 2) & "10100"
+                        SDs((i - 2) / 2) = SDs((i - 2) / 2) & "10110"
                     Case "a±48"
                         SDs((i - 2) / 2) = SDs((i - 2) / 2) & "11010"
                     Case "a±64"
@@ -242,7 +242,7 @@ Partial Public Class RAMSBASIC
                     Case "10010"
                         TAB1.CurrentCell = TAB1(i + 1, j - 1)
                         TAB1.CurrentCell.Value = "a±16"
-                    Case "10100"
+                    Case "10110"
                         TAB1.CurrentCell = TAB1(i + 1, j - 1)
                         TAB1.CurrentCell.Value = "a±32"
                     Case "11010"

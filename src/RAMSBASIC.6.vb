@@ -279,10 +279,10 @@ Partial Public Class RAMSBASIC
 
     Private Sub CBaufzeichnen_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBaufzeichnen.MouseHover
         ToolTip1.ToolTipIcon = ToolTipIcon.Info
-        If CBzykl.Text = MDIRAMS.Bez(127) Then
-            ToolTip1.SetToolTip(Me.CBzykl, MDIRAMS.Bez(100))
+        If CBaufzeichnen.Text = MDIRAMS.Bez(127) Then
+            ToolTip1.SetToolTip(Me.CBaufzeichnen, MDIRAMS.Bez(100))
         Else
-            ToolTip1.SetToolTip(Me.CBzykl, MDIRAMS.Bez(98))
+            ToolTip1.SetToolTip(Me.CBaufzeichnen, MDIRAMS.Bez(98))
         End If
     End Sub
 

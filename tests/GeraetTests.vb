@@ -7,7 +7,7 @@ Public Class GeraetTests
     End Sub
 
     Private Function Bez(ByVal n As Integer) As String
-        Return WindowsApplication1.My.MyProject.Forms.MDIRAMS.Bez(n)
+        Return MDIRAMS().Bez(n)
     End Function
 
     <Test> Public Sub StartFuelltDieSystemdatenUndLegtDieProfileAn()

@@ -63,7 +63,7 @@ Public Module Programm
         For Each p As Process In Prozesse
             Try
                 p.Kill()
-            Catch ex As System.ComponentModel.Win32Exception ' it ended meanwhile
+            Catch ex As Exception ' it ended meanwhile
             End Try
             p.WaitForExit()
         Next
@@ -88,7 +88,8 @@ End Module
 
 ''' <summary>
 ''' Answers the program's dialogs while it waits in them: a message box gets the next DialogResult
-''' of the queue (else its first button), an InputBox the next String (Nothing cancels it).
+''' of the queue if one is next (else its first button is clicked), an InputBox the next String
+''' (Nothing cancels it).
 ''' Every text shown is kept in Texte.
 ''' </summary>
 Public Class Dialoge
@@ -109,7 +110,7 @@ Public Class Dialoge
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If f.GetType().Name = "MessageBoxForm" And f.Visible Then
                 Texte.Add(f.GetType().GetField("msgbox_text", Privat).GetValue(f))
-                If Antworten.Count > 0 Then
+                If Antworten.Count > 0 AndAlso TypeOf Antworten.Peek() Is DialogResult Then
                     f.DialogResult = Antworten.Dequeue()
                 Else
                     CType(f.GetType().GetField("buttons", Privat).GetValue(f), Button())(0).PerformClick()
@@ -134,6 +135,9 @@ End Class
 
 ''' <summary>The program's default form instances, as its own code names them.</summary>
 Public Module Formen
+    Function MDIRAMS() As WindowsApplication1.MDIRAMS
+        Return WindowsApplication1.My.MyProject.Forms.MDIRAMS
+    End Function
     ReadOnly Property RAMSBASIC As WindowsApplication1.RAMSBASIC
         Get
             Return WindowsApplication1.My.MyProject.Forms.RAMSBASIC
