@@ -23,7 +23,7 @@ Public Module Programm
         Beenden()
         Ordner = Path.Combine(Path.GetTempPath(), "rams-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(Ordner, "c:/RAMS_Projekte/Factory"))
-        For Each f In Directory.GetFiles(Bin, "RAMS-*.txt")
+        For Each f In Directory.GetFiles(Bin, "RAMS-*")
             File.Copy(f, Path.Combine(Ordner, Path.GetFileName(f)))
         Next
         Werte = Path.Combine(Ordner, "werte.txt")
@@ -68,6 +68,11 @@ Public Module Programm
             p.WaitForExit()
         Next
         Prozesse.Clear()
+    End Sub
+
+    ''' <summary>What a window manager does when a top-level window gets the focus (Xvfb has none).</summary>
+    Public Sub Aktivieren(ByVal Fenster As Form)
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Fenster, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Sets one value of the stand-in's values file (NR, RR, ..., temp, hum, light).</summary>
