@@ -212,8 +212,9 @@ Public Class MDIRAMS
         MessageBox.Show(Bez(289) & vbNewLine & Bez(290) & vbNewLine & Bez(291) & vbNewLine & Bez(292), Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End
     End Sub
-    Private Sub MDIRAMS_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ' On close the profile is saved just as it is from the menu. The sender is not used.
+    Private Sub MDIRAMS_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' On close the profile is saved just as it is from the menu. The sender is not used. This
+        ' runs while the views are still open: Mono disposes the MDI children before FormClosed.
         Mend_Click(2, Nothing)
     End Sub
     Private Sub MDIRAMS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

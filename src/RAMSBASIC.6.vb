@@ -91,6 +91,8 @@ Partial Public Class RAMSBASIC
                 If Antwort = DialogResult.Cancel Then
                     Aufzeichnen = False
                     CBaufzeichnen.Text = MDIRAMS.Bez(128)
+                    Dim l As Boolean = True
+                    EinAus(l)
                     Exit Sub
                 End If
             End If

@@ -10,7 +10,7 @@ Public Module Programm
     Public Ordner As String
     Public Werte As String
     Private Prozesse As New List(Of Process)
-    ReadOnly Bin As String = Path.GetDirectoryName(GetType(Programm).Assembly.Location)
+    Public ReadOnly Bin As String = Path.GetDirectoryName(GetType(Programm).Assembly.Location)
 
     ''' <summary>Starts the stand-in (processor, serial letters, serial number) and the program.</summary>
     Public Function Starten(ParamArray Sensor() As String) As MDIRAMS
@@ -81,9 +81,14 @@ Public Module Programm
         File.WriteAllLines(Werte, Zeilen)
     End Sub
 
-    ''' <summary>Lets the program's messages run until the condition holds (10 s at most).</summary>
-    Public Sub Warten(ByVal Bedingung As Func(Of Boolean))
-        Dim Ende As Date = Now.AddSeconds(10)
+    ''' <summary>A click of the user on a control that is not a button.</summary>
+    Public Sub Klicken(ByVal Ziel As Control, Optional ByVal Methode As String = "OnClick")
+        GetType(Control).GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ziel, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Lets the program's messages run until the condition holds (Sekunden at most).</summary>
+    Public Sub Warten(ByVal Bedingung As Func(Of Boolean), Optional ByVal Sekunden As Integer = 10)
+        Dim Ende As Date = Now.AddSeconds(Sekunden)
         While Not Bedingung() And Now < Ende
             Application.DoEvents()
             Threading.Thread.Sleep(20)
@@ -93,9 +98,8 @@ End Module
 
 ''' <summary>
 ''' Answers the program's dialogs while it waits in them: a message box gets the next DialogResult
-''' of the queue if one is next (else its first button is clicked), an InputBox the next String
-''' (Nothing cancels it).
-''' Every text shown is kept in Texte.
+''' of the queue if one is next (else its first button is clicked), an InputBox or a file dialog the
+''' next String (Nothing cancels it). Every text shown is kept in Texte (a file dialog's filter).
 ''' </summary>
 Public Class Dialoge
     Implements IDisposable
@@ -120,6 +124,12 @@ Public Class Dialoge
                 Else
                     CType(f.GetType().GetField("buttons", Privat).GetValue(f), Button())(0).PerformClick()
                 End If
+            ElseIf f.GetType().Name = "DialogForm" And f.Visible Then
+                Dim Dialog As FileDialog = f.GetType().GetFields(Privat Or BindingFlags.Public).Select(Function(x) x.GetValue(f)).OfType(Of FileDialog).First()
+                Texte.Add(Dialog.Filter)
+                Dim a As Object = If(Antworten.Count > 0, Antworten.Dequeue(), Nothing)
+                If a IsNot Nothing Then GetType(FileDialog).GetField("fileNameComboBox", Privat).GetValue(Dialog).Text = a
+                CType(GetType(FileDialog).GetField(If(a Is Nothing, "cancelButton", "openSaveButton"), Privat).GetValue(Dialog), Button).PerformClick()
             ElseIf f.GetType() Is GetType(Form) And f.Visible Then
                 Texte.Add(String.Join(vbLf, f.Controls.OfType(Of Label).Select(Function(l) l.Text)))
                 Dim a As Object = If(Antworten.Count > 0, Antworten.Dequeue(), Nothing)
