@@ -461,10 +461,10 @@ Partial Public Class FRMKALI2
             LBLende.Visible = False
             TXTEnde.Visible = False
         End If
-        ' The start value is copied to RAMSBASIC.MBA2 and FRMKALIkor1 on every change, including
+        ' The start value is copied to RAMSBASIC.MBA2 and FRMKALIkor2 on every change, including
         ' empty, non-numeric or over-long text.
         RAMSBASIC.MBA2.Text = TXTAnfang.Text
-        FRMKALIkor1.TXTAnfang.Text = (TXTAnfang.Text)
+        FRMKALIkor2.TXTAnfang.Text = (TXTAnfang.Text)
     End Sub
     Private Sub TXTunit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXTunit.TextChanged
         ' More than ten characters only triggers a warning. The text is still copied to

@@ -337,8 +337,7 @@ Partial Public Class FRMKALI2
 
                     Else
                         Byte11 = &H10
-                        ' Here index 11 adds 13 and 12 adds 15. The relay branch below uses 14 and
-                        ' 15 for the same indices.
+                        ' Here index 11 adds 13 and 12 adds 15, as in the relay branch below.
                         Select Case CBuebernahmeparameter.SelectedIndex
                             Case 0
                                 Byte11 = Byte11 + 1
@@ -383,7 +382,7 @@ Partial Public Class FRMKALI2
                     Else
 
                         Byte13 = &H10
-                        ' Index 11 adds 14 here, not 13 as in the undershoot branch.
+                        ' Index 11 adds 13 here, as in the undershoot branch.
                         Select Case CBuebernahmeparameter.SelectedIndex
                             Case 0
                                 Byte13 = Byte13 + 1
@@ -408,7 +407,7 @@ Partial Public Class FRMKALI2
                             Case 10
                                 Byte13 = Byte13 + 11
                             Case 11
-                                Byte13 = Byte13 + 14
+                                Byte13 = Byte13 + 13
                             Case 12
                                 Byte13 = Byte13 + 15
                         End Select

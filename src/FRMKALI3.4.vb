@@ -151,8 +151,8 @@ Partial Public Class FRMKALI3
                     Else
                         Byte17 = 16
                         Select Case Me.CBuebernahmeparameter.SelectedIndex
-                            ' In this list indices 11 and 12 add 14 and 15. The same list on the
-                            ' exceeding side, below, adds 13 and 14.
+                            ' In this list indices 11 and 12 add 13 and 14, as on the exceeding
+                            ' side below.
                             Case 0
                                 Byte17 = Byte17 + 1
                             Case 1
@@ -176,9 +176,9 @@ Partial Public Class FRMKALI3
                             Case 10
                                 Byte17 = Byte17 + 11
                             Case 11
-                                Byte17 = Byte17 + 14
+                                Byte17 = Byte17 + 13
                             Case 12
-                                Byte17 = Byte17 + 15
+                                Byte17 = Byte17 + 14
                         End Select
                         Byte18 = 0
                         Byte19 = 0

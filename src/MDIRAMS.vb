@@ -550,11 +550,12 @@ Hier:
         FRMkali1.CBschreiben.Text = Bez(139)
         FRMkali1.CBback.Text = Bez(41)
 
-        ' These three lists are cleared before filling so that repeated language switches do not
+        ' These lists are cleared before filling so that repeated language switches do not
         ' add the entries again.
         FRMkali1.CBparameter.Items.Clear()
         FRMkali1.CBvonparameter.Items.Clear()
         FRMkali1.CBuebernahmeparameter.Items.Clear()
+        FRMkali1.CBlinpara.Items.Clear()
 
         FRMkali1.CBuebernahmeparameter.Items.AddRange(New Object() {Bez(4), Bez(5), Bez(6), Bez(7), Bez(8), Bez(9), Bez(10), Bez(11), Bez(12), Bez(146), Bez(3), Bez(15), Bez(16)})
         FRMkali1.CBlinpara.Items.AddRange(New Object() {Bez(4), Bez(5), Bez(6), Bez(7), Bez(8), Bez(9), Bez(10), Bez(11), Bez(12), Bez(146), Bez(3), Bez(15), Bez(16)})
@@ -599,6 +600,7 @@ Hier:
         FRMKALI2.CBparameter.Items.Clear()
         FRMKALI2.CBvonparameter.Items.Clear()
         FRMKALI2.CBuebernahmeparameter.Items.Clear()
+        FRMKALI2.CBlinpara.Items.Clear()
 
         FRMKALI2.CBuebernahmeparameter.Items.AddRange(New Object() {Bez(4), Bez(5), Bez(6), Bez(7), Bez(8), Bez(9), Bez(10), Bez(11), Bez(12), Bez(146), Bez(3), Bez(14), Bez(16)})
         FRMKALI2.CBlinpara.Items.AddRange(New Object() {Bez(4), Bez(5), Bez(6), Bez(7), Bez(8), Bez(9), Bez(10), Bez(11), Bez(12), Bez(146), Bez(3), Bez(14), Bez(16)})
@@ -643,9 +645,10 @@ Hier:
         FRMKALI3.CBparameter.Items.Clear()
         FRMKALI3.CBvonparameter.Items.Clear()
         FRMKALI3.CBuebernahmeparameter.Items.Clear()
+        FRMKALI3.CBlinpara.Items.Clear()
 
         FRMKALI3.CBuebernahmeparameter.Items.AddRange(New Object() {Bez(4), Bez(5), Bez(6), Bez(7), Bez(8), Bez(9), Bez(10), Bez(11), Bez(12), Bez(146), Bez(3), Bez(14), Bez(15)})
-        FRMKALI3.CBlinpara.Items.AddRange(New Object() {Bez(4), Bez(5), Bez(6), Bez(7), Bez(8), Bez(9), Bez(10), Bez(11), Bez(12), Bez(146), Bez(3), Bez(14), Bez(16)})
+        FRMKALI3.CBlinpara.Items.AddRange(New Object() {Bez(4), Bez(5), Bez(6), Bez(7), Bez(8), Bez(9), Bez(10), Bez(11), Bez(12), Bez(146), Bez(3), Bez(14), Bez(15)})
         FRMKALI3.CBparameter.Items.AddRange(New Object() {Bez(49), Bez(4), Bez(5), Bez(6), Bez(7), Bez(8), Bez(9), Bez(10), Bez(11), Bez(12), Bez(146), Bez(3), Bez(14), Bez(15)})
         FRMKALI3.CBvonparameter.Items.AddRange(New Object() {Bez(4), Bez(5), Bez(6), Bez(7), Bez(8), Bez(9), Bez(10), Bez(11), Bez(12), Bez(146), Bez(3), Bez(14), Bez(15), Bez(16)})
 

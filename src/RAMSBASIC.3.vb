@@ -29,20 +29,7 @@ Partial Public Class RAMSBASIC
         CBkali2.Visible = False
         CBkali3.Visible = False
         Panel10.Visible = False
-        Dim dipfad As String
-        ' The project file is named after the serial number, so a missing file throws here before
-        ' the table or text fields are filled.
-        dipfad = "c:\RAMS_Projekte\" + TXTseriennummer.Text + ".rms"
-        STREAML = New StreamReader(dipfad)
-        Dim L As Integer
-        L = 0
-        Do
-            ' Exactly 165 lines are read into P1, so P1 must already hold at least 165 entries.
-            ' Past the end of a shorter file, ReadLine returns Nothing.
-            P1(L) = STREAML.ReadLine
-            L += 1
-        Loop Until L > 164
-        STREAML.Close()
+        Projekt_lesen()
 
         ' In the Bez(63) operating mode the table stays hidden and no serial exchange takes place.
         If TXTbetriebsart.Text = MDIRAMS.Bez(63) Then
@@ -168,6 +155,42 @@ Partial Public Class RAMSBASIC
 
 
         End If
+        Kopf_eintragen()
+        Prod(0) = P1(11)
+        Prod(1) = P1(30)
+        Prod(2) = P1(49)
+        Prod(3) = P1(68)
+        Prod(4) = P1(87)
+        Prod(5) = P1(106)
+        Prod(6) = P1(125)
+        Prod(7) = P1(144)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the project file c:\RAMS_Projekte\SERIAL.rms into P1.
+    ''' </summary>
+    Private Sub Projekt_lesen()
+        Dim STREAML As StreamReader
+        Dim dipfad As String
+        ' The project file is named after the serial number, so a missing file throws here before
+        ' the table or text fields are filled.
+        dipfad = "c:\RAMS_Projekte\" + TXTseriennummer.Text + ".rms"
+        STREAML = New StreamReader(dipfad)
+        Dim L As Integer
+        L = 0
+        Do
+            ' Exactly 165 lines are read into P1, so P1 must already hold at least 165 entries.
+            ' Past the end of a shorter file, ReadLine returns Nothing.
+            P1(L) = STREAML.ReadLine
+            L += 1
+        Loop Until L > 164
+        STREAML.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the header fields and the comment from P1.
+    ''' </summary>
+    Private Sub Kopf_eintragen()
         TXTam.Text = P1(8)
         TXTfeuchteam.Text = P1(7)
         If TXTerstelltam.Text = "" Then
@@ -189,14 +212,6 @@ Partial Public Class RAMSBASIC
 
         TXTgeaendertvon.Text = P1(6)
         TXTgeaendertam.Text = P1(5)
-        Prod(0) = P1(11)
-        Prod(1) = P1(30)
-        Prod(2) = P1(49)
-        Prod(3) = P1(68)
-        Prod(4) = P1(87)
-        Prod(5) = P1(106)
-        Prod(6) = P1(125)
-        Prod(7) = P1(144)
     End Sub
     Public Function PLesenSchreiben(ByVal outp() As Byte, ByVal B2 As Integer, ByVal Count As Integer, ByVal AnzahlBytes As Integer, ByVal AnzOutbyte As Integer)
         Dim KOMMISTOP As Boolean

@@ -444,8 +444,9 @@ Partial Public Class RAMSBASIC
             t = t & Chr(Inp(i))
         Next i
         FRMkali1.TXTAnfang.Text = t
+        ' Byte 19 is ST0 / 8, as CBschreiben sends it.
         empf = Inp(19) * 8
-        FRMkali1.ST0.Text = Inp(19)
+        FRMkali1.ST0.Text = empf
     End Sub
 
 End Class

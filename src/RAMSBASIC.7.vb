@@ -53,9 +53,9 @@ Partial Public Class RAMSBASIC
 
         FRMKALI2.TXTAnfang.Text = an
 
+        ' Byte 19 is ST0 / 8, as CBschreiben sends it.
         ein = inp(19) * 8
-        ' Byte 19 is shown as its number, not as a character.
-        FRMKALI2.ST0.Text = inp(19)
+        FRMKALI2.ST0.Text = ein
 
     End Sub
 
@@ -104,8 +104,9 @@ Partial Public Class RAMSBASIC
 
         FRMKALI3.TXTAnfang.Text = an
 
+        ' Byte 19 is ST0 / 8, as CBschreiben sends it.
         ein = inp(19) * 8
-        FRMKALI3.ST0.Text = inp(19)
+        FRMKALI3.ST0.Text = ein
 
     End Sub
     Private Sub CBansehen_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBansehen.MouseHover

@@ -241,7 +241,7 @@ Partial Public Class FRMKALI3
         ' it to white.
         If Val(K1.Text) > 255 Then
             ST1.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez(50) & vbNewLine & MDIRAMS.Bez(51) & vbNewLine & MDIRAMS.Bez(52), MDIRAMS.Bez(22), _
+            MessageBox.Show(MDIRAMS.Bez(50) & vbNewLine & MDIRAMS.Bez(53) & vbNewLine & MDIRAMS.Bez(54), MDIRAMS.Bez(22), _
                             MessageBoxButtons.OK, _
                             MessageBoxIcon.Warning)
             Exit Sub
@@ -252,7 +252,7 @@ Partial Public Class FRMKALI3
 
         If Val(K2.Text) > 255 Then
             ST2.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez(50) & vbNewLine & MDIRAMS.Bez(51) & vbNewLine & MDIRAMS.Bez(52), MDIRAMS.Bez(22), _
+            MessageBox.Show(MDIRAMS.Bez(50) & vbNewLine & MDIRAMS.Bez(53) & vbNewLine & MDIRAMS.Bez(54), MDIRAMS.Bez(22), _
                             MessageBoxButtons.OK, _
                             MessageBoxIcon.Warning)
             Exit Sub
@@ -263,7 +263,7 @@ Partial Public Class FRMKALI3
 
         If Val(K3.Text) > 255 Then
             ST3.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez(50) & vbNewLine & MDIRAMS.Bez(51) & vbNewLine & MDIRAMS.Bez(52), MDIRAMS.Bez(22), _
+            MessageBox.Show(MDIRAMS.Bez(50) & vbNewLine & MDIRAMS.Bez(53) & vbNewLine & MDIRAMS.Bez(54), MDIRAMS.Bez(22), _
                             MessageBoxButtons.OK, _
                             MessageBoxIcon.Warning)
             Exit Sub
@@ -274,7 +274,7 @@ Partial Public Class FRMKALI3
 
         If Val(K4.Text) > 255 Then
             ST4.BackColor = Color.LightPink
-            MessageBox.Show(MDIRAMS.Bez(50) & vbNewLine & MDIRAMS.Bez(51) & vbNewLine & MDIRAMS.Bez(52), MDIRAMS.Bez(22), _
+            MessageBox.Show(MDIRAMS.Bez(50) & vbNewLine & MDIRAMS.Bez(53) & vbNewLine & MDIRAMS.Bez(54), MDIRAMS.Bez(22), _
                              MessageBoxButtons.OK, _
                              MessageBoxIcon.Warning)
             Exit Sub

@@ -9,6 +9,8 @@ Imports System.Reflection
 Public Module Programm
     Public Ordner As String
     Public Werte As String
+    ''' <summary>The frames the stand-in received, as it prints them (hex bytes).</summary>
+    Public Empfangen As List(Of String)
     Private Prozesse As New List(Of Process)
     Public ReadOnly Bin As String = Path.GetDirectoryName(GetType(Programm).Assembly.Location)
 
@@ -32,7 +34,14 @@ Public Module Programm
         Starte("socat", String.Format("pty,raw,echo=0,link={0}RAMS pty,raw,echo=0,link={0}DEV", Tty))
         Warten(Function() File.Exists(Tty & "RAMS") And File.Exists(Tty & "DEV"))
         Dim Geraet As Process = Starte("mono", String.Join(" ", {Path.Combine(Bin, "RAMSstandin.exe"), Tty & "DEV", Werte}.Concat(Sensor)))
-        Geraet.StandardOutput.ReadLine()
+        Dim Liste As New List(Of String)
+        AddHandler Geraet.OutputDataReceived, Sub(s, e)
+                                                  If e.Data IsNot Nothing Then SyncLock Liste : Liste.Add(e.Data) : End SyncLock
+                                              End Sub
+        Geraet.BeginOutputReadLine()
+        Warten(Function() Liste.Count > 0)
+        Liste.Clear()
+        Empfangen = Liste
         File.WriteAllText(Path.Combine(Ordner, "COM-nr.txt"), Tty & "RAMS" & vbLf)
         Environment.CurrentDirectory = Ordner
     End Sub
@@ -53,13 +62,14 @@ Public Module Programm
         Return p
     End Function
 
-    ''' <summary>Disposes the program's forms and stops the stand-in.</summary>
-    Public Sub Beenden()
+    ''' <summary>Disposes the program's forms and stops the stand-in (unless Geraet is False).</summary>
+    Public Sub Beenden(Optional ByVal Geraet As Boolean = True)
         Dim Formen As Object = WindowsApplication1.My.MyProject.Forms
         For Each p As PropertyInfo In Formen.GetType().GetProperties()
             Dim Feld As FieldInfo = Formen.GetType().GetField("m_" & p.Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
             If Feld IsNot Nothing AndAlso Feld.GetValue(Formen) IsNot Nothing Then p.SetValue(Formen, Nothing)
         Next
+        If Not Geraet Then Return
         For Each p As Process In Prozesse
             Try
                 p.Kill()
@@ -158,6 +168,10 @@ Public Module Formen
             Return WindowsApplication1.My.MyProject.Forms.RAMSBASIC
         End Get
     End Property
+    ''' <summary>Any of the program's forms by its name (FRMkali1, FRMKALIkor2, ...).</summary>
+    Function Formular(ByVal Name As String) As Form
+        Return CallByName(WindowsApplication1.My.MyProject.Forms, Name, CallType.Get)
+    End Function
     ReadOnly Property FRMAufz As WindowsApplication1.FRMAufz
         Get
             Return WindowsApplication1.My.MyProject.Forms.FRMAufz

@@ -6,6 +6,7 @@
 '   processor      e.g. 00.47 (default), 00.41, 12.41 or 00.10
 '   series         two letters in front of the serial number, default RB
 '   serial number  1..255, default 42; 0 = the sensor has none yet
+' Every frame received is printed as a line of hex bytes (73-31-...).
 ' The values file holds lines NAME=value for NR RR GR BR NK RK GK BK exmA (0..2047), temp (deg C),
 ' hum (%) and light; it is read again for every 'a','m', 'a','b' and 'a','s'.
 Imports System.IO
@@ -41,6 +42,7 @@ Module RAMSstandin
                 Dim f As Byte() = Lesen(Port, 2)
                 Dim Laenge As Integer = If(f(0) = Asc("s") AndAlso f(1) >= Asc("1") AndAlso f(1) <= Asc("8"), 21, 3)
                 f = f.Concat(Lesen(Port, Laenge - 2)).ToArray()
+                Console.WriteLine(BitConverter.ToString(f))
                 Dim a As Byte() = Antwort(f)
                 Port.Write(a, 0, a.Length)
             Loop

@@ -1,0 +1,152 @@
+Imports System.IO
+
+''' <summary>Calibration: the three curve forms, writing curves, the corrections, KALI_Load.</summary>
+Public Class KaliTests
+    <SetUp> Public Sub Start()
+        Programm.Starten()
+        RAMSBASIC.CBkali.PerformClick()
+    End Sub
+
+    <TearDown> Public Sub Aufraeumen()
+        Programm.Beenden()
+    End Sub
+
+    Private Function Feld(ByVal F As Form, ByVal Name As String) As Object
+        Return F.Controls.Find(Name, True)(0)
+    End Function
+
+    ''' <summary>Opens calibration form n with its button on the main view.</summary>
+    Private Function Oeffnen(ByVal n As Integer) As Form
+        CType(Feld(RAMSBASIC, "CBkali" & n), Button).PerformClick()
+        Return Formular({"FRMkali1", "FRMKALI2", "FRMKALI3"}(n - 1))
+    End Function
+
+    ''' <summary>Range 0..160 %, parameter NIR refl., ST0..ST16 from Punkt, then "check".</summary>
+    Private Sub Kurve(ByVal F As Form, ByVal Punkt As Func(Of Integer, Integer))
+        Feld(F, "TXTAnfang").Text = "0"
+        Feld(F, "TXTEnde").Text = "160"
+        Feld(F, "TXTunit").Text = "%"
+        Feld(F, "CBparameter").SelectedIndex = 1
+        For i As Integer = 0 To 16
+            Feld(F, "ST" & i).Text = Punkt(i)
+        Next
+        Feld(F, "CBok").PerformClick()
+    End Sub
+
+    Private Function Gesendet(ByVal Anfang As String) As String
+        SyncLock Programm.Empfangen
+            Return Programm.Empfangen.LastOrDefault(Function(z) z.StartsWith(Anfang))
+        End SyncLock
+    End Function
+
+    <Test> Public Sub KurvePruefenSteigendFallendUndRichtungswechsel()
+        Dim F = Oeffnen(1)
+        Kurve(F, Function(i) 400 + 50 * i)
+        Assert.That(Feld(F, "TXTkurve").Text, [Is].EqualTo(MDIRAMS().Bez(19)))
+        Assert.That(Feld(F, "CBschreiben").Visible, [Is].True)
+        Kurve(F, Function(i) 1200 - 50 * i)
+        Assert.That(Feld(F, "TXTkurve").Text, [Is].EqualTo(MDIRAMS().Bez(20)))
+        Using d As New Dialoge()
+            Kurve(F, Function(i) If(i = 5, 580, 400 + 50 * i))
+            Assert.That(d.Texte, [Has].Exactly(1).StartsWith(MDIRAMS().Bez(50) & vbNewLine & MDIRAMS().Bez(51)))
+        End Using
+        Assert.That(Feld(F, "ST5").BackColor, [Is].EqualTo(Drawing.Color.LightPink))
+    End Sub
+
+    <Test> Public Sub Kalibrierung3MeldetZuGrosseSchritte()
+        Using d As New Dialoge()
+            Kurve(Oeffnen(3), Function(i) If(i = 0, 400, 720 + 10 * i))
+            Assert.That(d.Texte, [Has].Exactly(1).EqualTo(MDIRAMS().Bez(50) & vbNewLine & MDIRAMS().Bez(53) & vbNewLine & MDIRAMS().Bez(54)))
+        End Using
+    End Sub
+
+    <Test> Public Sub SchreibenOhneNachbehandlungUndBerechneterWert()
+        Dim F = Oeffnen(1)
+        Kurve(F, Function(i) 400 + 50 * i)
+        Feld(F, "CBschreiben").PerformClick()
+        Assert.That(Gesendet("73-31"), [Does].StartWith("73-31-61-32-32-32"))
+        Assert.That(Gesendet("73-37"), [Does].StartWith("73-37-00-00-00-00-00-00"))
+        Assert.That(Gesendet("73-34"), [Does].StartWith("73-34-01-00-30-30-A0-30-30-25-24"))
+        RAMSBASIC.CBlesen.PerformClick()
+        Assert.That({RAMSBASIC.KRU1.Text, RAMSBASIC.KMW1.Text}, [Is].EqualTo({"820", "42"}))
+        Assert.That(RAMSBASIC.CBkorr1.Enabled, [Is].True)
+    End Sub
+
+    <Test> Public Sub SchreibenMitLinearerNachbehandlung()
+        Dim F = Oeffnen(1)
+        Kurve(F, Function(i) 400 + 50 * i)
+        Feld(F, "RBnachja").Checked = True
+        Feld(F, "RBlin").Checked = True
+        Feld(F, "CBlinpara").SelectedIndex = 2
+        Feld(F, "TXTminus").Text = "80"
+        Feld(F, "TXTfaktor").Text = "1,5"
+        Feld(F, "RBadd").Checked = True
+        Feld(F, "CBschreiben").PerformClick()
+        Assert.That(Gesendet("73-31"), [Does].StartWith("73-31-71-32"))
+        Assert.That(Gesendet("73-37"), [Does].StartWith("73-37-23-0A-11-80-00-00-00"))
+        Assert.That(Feld(F, "TXTfaktor").Text, [Is].EqualTo("1.5"))
+    End Sub
+
+    ''' <summary>Lab value 40 against RAMS value 50 on the curve 400, 450, ... 1200 over 0..160.</summary>
+    <TestCase(1, "CBganz", New Integer() {400, 462, 525, 588, 650, 712, 775, 838, 900}, "735")>
+    <TestCase(2, "CBpartiell", New Integer() {400, 462, 525, 588, 650, 688, 725, 762, 800}, "735")>
+    <TestCase(3, "CBparallel", New Integer() {448, 500, 550, 600, 650, 700, 750, 800, 850}, "720")>
+    Public Sub Korrektur(ByVal n As Integer, ByVal Art As String, ByVal Punkte() As Integer, ByVal RAMSUnits As String)
+        Dim F = Oeffnen(n)
+        Kurve(F, Function(i) 400 + 50 * i)
+        Feld(F, "CBschreiben").PerformClick()
+        RAMSBASIC.CBlesen.PerformClick()
+        CType(Feld(RAMSBASIC, "CBkorr" & n), Button).PerformClick()
+        Dim K = Formular("FRMKALIkor" & n)
+        Assert.That(K.Visible, [Is].True)
+        Feld(K, "TXTlaborwert").Text = "40"
+        Feld(K, "TXTramswert").Text = "50"
+        Feld(K, Art).PerformClick()
+        Assert.That(Enumerable.Range(0, 9).Select(Function(i) Feld(F, "ST" & i).Text), [Is].EqualTo(Punkte.Select(Function(p) CStr(p))))
+        Assert.That(Gesendet("73-3" & n), [Does].StartWith("73-3" & n & "-61-" & (Punkte(0) \ 8).ToString("X2")))
+        RAMSBASIC.CBlesen.PerformClick()
+        Assert.That(CType(Feld(RAMSBASIC, "KRU" & n), TextBox).Text, [Is].EqualTo(RAMSUnits))
+    End Sub
+
+    ''' <summary>A calibration profile: curve 1 rising with linear post-processing, the others empty.</summary>
+    Private Function Profil(ByVal Datei As String) As String
+        Dim P(164) As String
+        P(1) = "RB042" : P(2) = "00.47" : P(10) = "True"
+        P(11) = "0" : P(12) = "160" : P(13) = "%" : P(14) = MDIRAMS().Bez(4)
+        For i As Integer = 0 To 16
+            P(15 + i) = 400 + 50 * i
+        Next
+        Dim Bytes() As Integer = {35, 10, 17, 128, 0, 0}
+        For i As Integer = 0 To 5
+            P(74 + i) = Bytes(i)
+        Next
+        P(92) = 113
+        File.WriteAllLines(Datei, P)
+        Return Path.GetFullPath(Datei)
+    End Function
+
+    <Test> Public Sub StartInKalibrierungStelltDieFormulareAusDerDateiWiederHer()
+        Profil("c:/RAMS_Projekte/RB042.rms")
+        Programm.Beenden(False)
+        Programm.Hauptfenster()
+        Assert.That(RAMSBASIC.SPEZIAL And RAMSBASIC.Panel10.Visible And Not RAMSBASIC.TAB1.Visible, [Is].True)
+        Dim F = Formular("FRMkali1")
+        Assert.That({Feld(F, "TXTAnfang").Text, Feld(F, "TXTEnde").Text, Feld(F, "TXTunit").Text, Feld(F, "ST16").Text, Feld(F, "TXTkurve").Text},
+                    [Is].EqualTo({"0", "160", "%", "1200", MDIRAMS().Bez(19)}))
+        Assert.That({Feld(F, "CBparameter").SelectedIndex, Feld(F, "CBlinpara").SelectedIndex}, [Is].EqualTo({1, 2}))
+        Assert.That({Feld(F, "RBnachja").Checked, Feld(F, "RBlin").Checked, Feld(F, "RBadd").Checked}, [Is].All.True)
+        CType(F, Object).CBschreiben_Click(Nothing, Nothing)
+        Assert.That(Gesendet("73-37"), [Does].StartWith("73-37-23-0A-11-80-00-00"), "written again as it was saved")
+    End Sub
+
+    <Test> Public Sub LadenEinerKalibrierdateiUndSchreibenAufWunsch()
+        Using d As New Dialoge(Profil("c:/RAMS_Projekte/Probe.rms"), DialogResult.Yes, DialogResult.Yes)
+            MDIRAMS().Mladen.PerformClick()
+            Assert.That(Feld(Formular("FRMkali1"), "ST16").Text, [Is].EqualTo("1200"))
+            Programm.Warten(Function() Gesendet("73-34") IsNot Nothing, 20)
+            Assert.That(d.Texte, [Has].Member(MDIRAMS().Bez(84) & vbNewLine & MDIRAMS().Bez(83)))
+        End Using
+        Assert.That(Gesendet("73-31"), [Does].StartWith("73-31-71-32-32-32"))
+        Assert.That(Gesendet("73-32"), [Is].Null, "calibration 2 is empty in the file")
+    End Sub
+End Class
