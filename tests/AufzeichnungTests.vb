@@ -2,17 +2,11 @@ Imports System.IO
 
 ''' <summary>Recording measured values into the day's .rma file and viewing it in FRMAufz.</summary>
 Public Class AufzeichnungTests
+    Inherits MitProgramm
+
     <SetUp> Public Sub Start()
         Programm.Starten()
     End Sub
-
-    <TearDown> Public Sub Aufraeumen()
-        Programm.Beenden()
-    End Sub
-
-    Private Function Bez(ByVal n As Integer) As String
-        Return MDIRAMS().Bez(n)
-    End Function
 
     <Test> Public Sub AufzeichnenSchreibtKopfUndSaetzeUndFRMAufzZeigtSie()
         Dim Uhr As New Timer With {.Interval = 10000}

@@ -2,13 +2,7 @@ Imports System.IO
 
 ''' <summary>The sensor: system data, measured values, zero point, modes, alarm, mA output, serial number.</summary>
 Public Class GeraetTests
-    <TearDown> Public Sub Aufraeumen()
-        Programm.Beenden()
-    End Sub
-
-    Private Function Bez(ByVal n As Integer) As String
-        Return MDIRAMS().Bez(n)
-    End Function
+    Inherits MitProgramm
 
     <Test> Public Sub StartFuelltDieSystemdatenUndLegtDieProfileAn()
         Programm.Starten()

@@ -3,9 +3,7 @@ Imports System.Reflection
 
 ''' <summary>The Info menu: version window, homepage, manual as PDF and as program.</summary>
 Public Class InfoTests
-    <TearDown> Public Sub Aufraeumen()
-        Programm.Beenden()
-    End Sub
+    Inherits MitProgramm
 
     <Test> Public Sub VersionZeigtNameUndVersionDerAssembly()
         Dim Haupt = Programm.Starten()

@@ -2,13 +2,11 @@ Imports System.IO
 
 ''' <summary>Calibration: the three curve forms, writing curves, the corrections, KALI_Load.</summary>
 Public Class KaliTests
+    Inherits MitProgramm
+
     <SetUp> Public Sub Start()
         Programm.Starten()
         RAMSBASIC.CBkali.PerformClick()
-    End Sub
-
-    <TearDown> Public Sub Aufraeumen()
-        Programm.Beenden()
     End Sub
 
     Private Function Feld(ByVal F As Form, ByVal Name As String) As Object
@@ -42,13 +40,13 @@ Public Class KaliTests
     <Test> Public Sub KurvePruefenSteigendFallendUndRichtungswechsel()
         Dim F = Oeffnen(1)
         Kurve(F, Function(i) 400 + 50 * i)
-        Assert.That(Feld(F, "TXTkurve").Text, [Is].EqualTo(MDIRAMS().Bez(19)))
+        Assert.That(Feld(F, "TXTkurve").Text, [Is].EqualTo(Bez(19)))
         Assert.That(Feld(F, "CBschreiben").Visible, [Is].True)
         Kurve(F, Function(i) 1200 - 50 * i)
-        Assert.That(Feld(F, "TXTkurve").Text, [Is].EqualTo(MDIRAMS().Bez(20)))
+        Assert.That(Feld(F, "TXTkurve").Text, [Is].EqualTo(Bez(20)))
         Using d As New Dialoge()
             Kurve(F, Function(i) If(i = 5, 580, 400 + 50 * i))
-            Assert.That(d.Texte, [Has].Exactly(1).StartsWith(MDIRAMS().Bez(50) & vbNewLine & MDIRAMS().Bez(51)))
+            Assert.That(d.Texte, [Has].Exactly(1).StartsWith(Bez(50) & vbNewLine & Bez(51)))
         End Using
         Assert.That(Feld(F, "ST5").BackColor, [Is].EqualTo(Drawing.Color.LightPink))
     End Sub
@@ -56,7 +54,7 @@ Public Class KaliTests
     <Test> Public Sub Kalibrierung3MeldetZuGrosseSchritte()
         Using d As New Dialoge()
             Kurve(Oeffnen(3), Function(i) If(i = 0, 400, 720 + 10 * i))
-            Assert.That(d.Texte, [Has].Exactly(1).EqualTo(MDIRAMS().Bez(50) & vbNewLine & MDIRAMS().Bez(53) & vbNewLine & MDIRAMS().Bez(54)))
+            Assert.That(d.Texte, [Has].Exactly(1).EqualTo(Bez(50) & vbNewLine & Bez(53) & vbNewLine & Bez(54)))
         End Using
     End Sub
 
@@ -112,7 +110,7 @@ Public Class KaliTests
     Private Function Profil(ByVal Datei As String) As String
         Dim P(164) As String
         P(1) = "RB042" : P(2) = "00.47" : P(10) = "True"
-        P(11) = "0" : P(12) = "160" : P(13) = "%" : P(14) = MDIRAMS().Bez(4)
+        P(11) = "0" : P(12) = "160" : P(13) = "%" : P(14) = Bez(4)
         For i As Integer = 0 To 16
             P(15 + i) = 400 + 50 * i
         Next
@@ -132,7 +130,7 @@ Public Class KaliTests
         Assert.That(RAMSBASIC.SPEZIAL And RAMSBASIC.Panel10.Visible And Not RAMSBASIC.TAB1.Visible, [Is].True)
         Dim F = Formular("FRMkali1")
         Assert.That({Feld(F, "TXTAnfang").Text, Feld(F, "TXTEnde").Text, Feld(F, "TXTunit").Text, Feld(F, "ST16").Text, Feld(F, "TXTkurve").Text},
-                    [Is].EqualTo({"0", "160", "%", "1200", MDIRAMS().Bez(19)}))
+                    [Is].EqualTo({"0", "160", "%", "1200", Bez(19)}))
         Assert.That({Feld(F, "CBparameter").SelectedIndex, Feld(F, "CBlinpara").SelectedIndex}, [Is].EqualTo({1, 2}))
         Assert.That({Feld(F, "RBnachja").Checked, Feld(F, "RBlin").Checked, Feld(F, "RBadd").Checked}, [Is].All.True)
         CType(F, Object).CBschreiben_Click(Nothing, Nothing)
@@ -144,7 +142,7 @@ Public Class KaliTests
             MDIRAMS().Mladen.PerformClick()
             Assert.That(Feld(Formular("FRMkali1"), "ST16").Text, [Is].EqualTo("1200"))
             Programm.Warten(Function() Gesendet("73-34") IsNot Nothing, 20)
-            Assert.That(d.Texte, [Has].Member(MDIRAMS().Bez(84) & vbNewLine & MDIRAMS().Bez(83)))
+            Assert.That(d.Texte, [Has].Member(Bez(84) & vbNewLine & Bez(83)))
         End Using
         Assert.That(Gesendet("73-31"), [Does].StartWith("73-31-71-32-32-32"))
         Assert.That(Gesendet("73-32"), [Is].Null, "calibration 2 is empty in the file")

@@ -2,12 +2,10 @@ Imports System.Reflection
 
 ''' <summary>The product table: the right-click menu, writing it to the sensor, reading it back, identification.</summary>
 Public Class ProduktTests
+    Inherits MitProgramm
+
     <SetUp> Public Sub Start()
         Programm.Starten()
-    End Sub
-
-    <TearDown> Public Sub Aufraeumen()
-        Programm.Beenden()
     End Sub
 
     ''' <summary>Left click on the cell, right click on it, then the menu item (which must be offered).</summary>
@@ -36,7 +34,7 @@ Public Class ProduktTests
             Assert.That(Zelle(2, 0), [Is].EqualTo("650"))
             Menue(1, 0, RAMSBASIC.CMaendern)
             Menue(2, 0, RAMSBASIC.CMaendern)
-            Assert.That(d.Texte.Where(Function(t) t = MDIRAMS().Bez(112) Or t = MDIRAMS().Bez(256)).Count, [Is].EqualTo(2), "300 refused, name cut")
+            Assert.That(d.Texte.Where(Function(t) t = Bez(112) Or t = Bez(256)).Count, [Is].EqualTo(2), "300 refused, name cut")
         End Using
         Assert.That({Zelle(1, 0), Zelle(2, 0), RAMSBASIC.Prod(0), RAMSBASIC.P(0, 1)}, [Is].EqualTo({"Espresso-Boh", "1999", "Espresso-Boh", " 1999"}))
     End Sub
@@ -75,13 +73,13 @@ Public Class ProduktTests
             RAMSBASIC.TAB1(3 + 2 * (n Mod 9), n \ 9).Value = Codes(n Mod 15)
         Next
         RAMSBASIC.CBProduktdatenschreiben.PerformClick()
-        Assert.That(RAMSBASIC.TXTverbindungsstatus.Text, [Is].EqualTo(MDIRAMS().Bez(121)))
+        Assert.That(RAMSBASIC.TXTverbindungsstatus.Text, [Is].EqualTo(Bez(121)))
         For n As Integer = 0 To 17
             RAMSBASIC.TAB1(2 + 2 * (n Mod 9), n \ 9).Value = Nothing
             RAMSBASIC.TAB1(3 + 2 * (n Mod 9), n \ 9).Value = Nothing
         Next
         RAMSBASIC.CBproduktdatenlesen.PerformClick()
-        Assert.That(RAMSBASIC.TXTverbindungsstatus.Text, [Is].EqualTo(MDIRAMS().Bez(123)))
+        Assert.That(RAMSBASIC.TXTverbindungsstatus.Text, [Is].EqualTo(Bez(123)))
         For n As Integer = 0 To 17
             Assert.That(Zelle(2 + 2 * (n Mod 9), n \ 9), [Is].EqualTo(CStr(400 + 37 * n)))
             Assert.That(Zelle(3 + 2 * (n Mod 9), n \ 9), [Is].EqualTo(Codes(n Mod 15)))
@@ -98,9 +96,9 @@ Public Class ProduktTests
         RAMSBASIC.TAB1(5, 2).Value = "<SP"
         RAMSBASIC.CBProduktdatenschreiben.PerformClick()
         RAMSBASIC.CBlesen.PerformClick()
-        Assert.That(RAMSBASIC.TXTident.Text, [Is].EqualTo("Kaffee " & MDIRAMS().Bez(261)))
+        Assert.That(RAMSBASIC.TXTident.Text, [Is].EqualTo("Kaffee " & Bez(261)))
         Programm.Setzen("NR", 620)
         RAMSBASIC.CBlesen.PerformClick()
-        Assert.That(RAMSBASIC.TXTident.Text, [Is].EqualTo(MDIRAMS().Bez(260)))
+        Assert.That(RAMSBASIC.TXTident.Text, [Is].EqualTo(Bez(260)))
     End Sub
 End Class

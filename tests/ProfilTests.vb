@@ -2,9 +2,7 @@ Imports System.IO
 
 ''' <summary>The .rms profile: saved when the program ends, read at the next start, loaded through Datei > Laden.</summary>
 Public Class ProfilTests
-    <TearDown> Public Sub Aufraeumen()
-        Programm.Beenden()
-    End Sub
+    Inherits MitProgramm
 
     <TestCase("Beenden"), TestCase("Schliessen")>
     Public Sub ProfilWirdBeimEndeGespeichertUndBeimNaechstenStartGezeigt(ByVal Weg As String)
@@ -38,8 +36,8 @@ Public Class ProfilTests
         Using d As New Dialoge(Profil("IDENT"), DialogResult.Yes, DialogResult.Yes)
             Haupt.Mladen.PerformClick()
             Assert.That({RAMSBASIC.TAB1(1, 0).Value, RAMSBASIC.TAB1(2, 0).Value, RAMSBASIC.TAB1(3, 0).Value}, [Is].EqualTo({"Kaffee", "612", "i±5"}))
-            Programm.Warten(Function() RAMSBASIC.TXTverbindungsstatus.Text = MDIRAMS().Bez(121), 20)
-            Assert.That(d.Texte, [Has].Member(MDIRAMS().Bez(82) & vbNewLine & MDIRAMS().Bez(83)))
+            Programm.Warten(Function() RAMSBASIC.TXTverbindungsstatus.Text = Bez(121), 20)
+            Assert.That(d.Texte, [Has].Member(Bez(82) & vbNewLine & Bez(83)))
         End Using
         RAMSBASIC.TAB1(2, 0).Value = Nothing
         RAMSBASIC.TAB1(3, 0).Value = Nothing
@@ -51,7 +49,7 @@ Public Class ProfilTests
         Dim Haupt = Programm.Starten()
         Using d As New Dialoge(Profil("STANDARD"), DialogResult.Yes)
             Haupt.Mladen.PerformClick()
-            Assert.That(d.Texte.Last(), [Is].EqualTo(MDIRAMS().Bez(287)))
+            Assert.That(d.Texte.Last(), [Is].EqualTo(Bez(287)))
         End Using
         Assert.That(RAMSBASIC.TAB1(1, 0).Value, [Is].Null)
     End Sub

@@ -160,6 +160,9 @@ End Class
 
 ''' <summary>The program's default form instances, as its own code names them.</summary>
 Public Module Formen
+    Function Bez(ByVal n As Integer) As String
+        Return MDIRAMS().Bez(n)
+    End Function
     Function MDIRAMS() As WindowsApplication1.MDIRAMS
         Return WindowsApplication1.My.MyProject.Forms.MDIRAMS
     End Function
@@ -178,3 +181,10 @@ Public Module Formen
         End Get
     End Property
 End Module
+
+''' <summary>A test class whose tests start the program: each ends with its forms and stand-in gone.</summary>
+Public MustInherit Class MitProgramm
+    <TearDown> Public Sub Aufraeumen()
+        Programm.Beenden()
+    End Sub
+End Class

@@ -2,9 +2,7 @@ Imports System.IO
 
 ''' <summary>The start and the language switch.</summary>
 Public Class StartTests
-    <TearDown> Public Sub Aufraeumen()
-        Programm.Beenden()
-    End Sub
+    Inherits MitProgramm
 
     <Test> Public Sub StartZeigtDeutschesMenueUndDieKonfiguration()
         Dim Haupt = Programm.Starten()
