@@ -31,7 +31,7 @@ Partial Public Class RAMSBASIC
         End If
         TXTfeuchtealarm.Text = If((Daten(15) And 2) = 2, MDIRAMS.Bez(92), MDIRAMS.Bez(91))
         KALIeins = (Daten(15) And 4) = 4
-        TXTtemperatur.Text = CSByte(If(Daten(17) > 127, Daten(17) - 256, Daten(17)))
+        TXTtemperatur.Text = If(Daten(17) > 127, Daten(17) - 256, Daten(17))
         TXTfeuchte.Text = Daten(18)
         TXTfremdlicht.Text = Daten(19)
         CHP()
@@ -45,9 +45,10 @@ Partial Public Class RAMSBASIC
     ''' </summary>
     Private Sub CHP()
         Dim Typ As String = TXTprozessor.Text.Substring(3, 2)
+        Dim Kalibrierbar As Boolean = (Typ = "41" Or Typ = "47")
         TXTkali.Visible = True
-        CBkali.Visible = (Typ = "41" Or Typ = "47")
-        SPEZIAL = CBkali.Visible And KALIeins
+        CBkali.Visible = Kalibrierbar
+        SPEZIAL = Kalibrierbar And KALIeins
         If SPEZIAL = False Then
             TXTkali.Text = "BASIC"
         ElseIf Typ = "47" Then
@@ -83,7 +84,7 @@ Partial Public Class RAMSBASIC
         CBkali2.Visible = TXTprozessor.Text <> "12.41"
         CBkali3.Visible = True
         CBkali1.Enabled = True
-        CBkali2.Enabled = CBkali2.Visible
+        CBkali2.Enabled = TXTprozessor.Text <> "12.41"
         CBkali3.Enabled = True
 
         If Q(10) = "True" Then
