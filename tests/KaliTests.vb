@@ -85,6 +85,26 @@ Public Class KaliTests
         Assert.That(Feld(F, "TXTfaktor").Text, [Is].EqualTo("1.5"))
     End Sub
 
+    ''' <summary>
+    ''' Limit 800 on NIR refl.; beyond it the form takes over calculated value 1 (list entry 11,
+    ''' code 13), when exceeded in FRMKALI2 and when fallen below in FRMKALI3.
+    ''' </summary>
+    <TestCase(2, "RBueberschreiten", "73-37-00-00-00-00-00-00-11-64-00-00-1D-00-00-00-00-00-00-00")>
+    <TestCase(3, "RBunterschreiten", "73-37-00-00-00-00-00-00-00-00-00-00-00-00-11-64-1D-00-00-00")>
+    Public Sub GrenzwertUebernimmtBerechnetenWert1(ByVal n As Integer, ByVal Richtung As String, ByVal Rahmen As String)
+        Dim F = Oeffnen(n)
+        Kurve(F, Function(i) 400 + 50 * i)
+        Feld(F, "RBnachja").Checked = True
+        Feld(F, "RBgk").Checked = True
+        Feld(F, "CBvonparameter").SelectedIndex = 0
+        Feld(F, "TXTgrenzwert").Text = "800"
+        Feld(F, "RBparameter").Checked = True
+        Feld(F, "CBuebernahmeparameter").SelectedIndex = 11
+        Feld(F, Richtung).Checked = True
+        Feld(F, "CBschreiben").PerformClick()
+        Assert.That(Gesendet("73-37"), [Does].StartWith(Rahmen))
+    End Sub
+
     ''' <summary>Lab value 40 against RAMS value 50 on the curve 400, 450, ... 1200 over 0..160.</summary>
     <TestCase(1, "CBganz", New Integer() {400, 462, 525, 588, 650, 712, 775, 838, 900}, "735")>
     <TestCase(2, "CBpartiell", New Integer() {400, 462, 525, 588, 650, 688, 725, 762, 800}, "735")>

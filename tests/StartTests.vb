@@ -25,5 +25,8 @@ Public Class StartTests
         Assert.That(Haupt.Mfr.Checked And Not Haupt.Men.Checked, [Is].True)
         Assert.That(File.ReadAllLines("RAMS-spra.txt")(0), [Is].EqualTo("fr"))
         Assert.That(RAMSBASIC.TXTbetriebsart.Text, [Is].EqualTo(Haupt.Bez(62)))
+        Dim Liste As ComboBox = Formular("FRMKALI3").Controls.Find("CBlinpara", True)(0)
+        Assert.That(Liste.Items.Count, [Is].EqualTo(13), "refilled, not appended")
+        Assert.That(Liste.Items(12), [Is].EqualTo(Haupt.Bez(15)), "calculated value 2, not itself")
     End Sub
 End Class
