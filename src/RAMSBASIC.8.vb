@@ -123,17 +123,16 @@ Partial Public Class RAMSBASIC
     ''' direction and post-processing from the curve's control byte.
     ''' </summary>
     Private Sub Kurve_eintragen(ByVal F As Form, ByVal Q() As String, ByVal b As Integer, ByVal Steuerbyte As Integer)
-        Dim Feld = Function(Name As String) F.Controls.Find(Name, True)(0)
-        Feld("TXTAnfang").Text = Q(b)
-        Feld("TXTEnde").Text = Q(b + 1)
-        Feld("TXTunit").Text = Q(b + 2)
-        Dim Parameter As ComboBox = Feld("CBparameter")
+        Feld(F, "TXTAnfang").Text = Q(b)
+        Feld(F, "TXTEnde").Text = Q(b + 1)
+        Feld(F, "TXTunit").Text = Q(b + 2)
+        Dim Parameter As ComboBox = Feld(F, "CBparameter")
         Parameter.SelectedIndex = Parameter.Items.IndexOf(Q(b + 3))
         For i As Integer = 0 To 16
-            Feld("ST" & i).Text = Q(b + 4 + i)
+            Feld(F, "ST" & i).Text = Q(b + 4 + i)
         Next
-        Feld("TXTkurve").Text = If((Steuerbyte And 32) = 32, MDIRAMS.Bez(19), MDIRAMS.Bez(20))
-        CType(Feld(If((Steuerbyte And 16) = 16, "RBnachja", "RBnachnein")), RadioButton).Checked = True
+        Feld(F, "TXTkurve").Text = If((Steuerbyte And 32) = 32, MDIRAMS.Bez(19), MDIRAMS.Bez(20))
+        CType(Feld(F, If((Steuerbyte And 16) = 16, "RBnachja", "RBnachnein")), RadioButton).Checked = True
     End Sub
 
     ''' <summary>
@@ -143,29 +142,33 @@ Partial Public Class RAMSBASIC
     ''' other calculated values (CBvonparameter has all three: 13, 14, 15).
     ''' </summary>
     Private Sub Nachbehandlung_eintragen(ByVal F As Form, ByVal B() As Byte, ByVal Andere() As Integer)
-        Dim Feld = Function(Name As String) F.Controls.Find(Name, True)(0)
-        Dim Waehlen = Sub(Name As String) CType(Feld(Name), RadioButton).Checked = True
+        Dim Waehlen = Sub(Name As String) CType(Feld(F, Name), RadioButton).Checked = True
         Dim Eintrag = Function(Code As Integer, Liste() As Integer) If(Code <= 11, Code - 1, 11 + Array.IndexOf(Liste, Code))
         If (B(0) And 16) = 16 Then
             Waehlen("RBgk")
-            CType(Feld("CBvonparameter"), ComboBox).SelectedIndex = Eintrag(B(0) And 15, {13, 14, 15})
-            Feld("TXTgrenzwert").Text = B(1) * 8
+            CType(Feld(F, "CBvonparameter"), ComboBox).SelectedIndex = Eintrag(B(0) And 15, {13, 14, 15})
+            Feld(F, "TXTgrenzwert").Text = B(1) * 8
             Dim Aktion As Integer = If(B(2) <> 0, 2, 4)
             If (B(Aktion) And 32) = 32 Then
                 Waehlen("RBFestwert")
-                Feld("TXTfestwert").Text = B(Aktion + 1) * 8
+                Feld(F, "TXTfestwert").Text = B(Aktion + 1) * 8
             Else
                 Waehlen("RBparameter")
-                CType(Feld("CBuebernahmeparameter"), ComboBox).SelectedIndex = Eintrag(B(Aktion) And 15, Andere)
+                CType(Feld(F, "CBuebernahmeparameter"), ComboBox).SelectedIndex = Eintrag(B(Aktion) And 15, Andere)
             End If
             Waehlen(If(Aktion = 2, "RBunterschreiten", "RBueberschreiten"))
         ElseIf (B(0) And 32) = 32 Then
             Waehlen("RBlin")
-            CType(Feld("CBlinpara"), ComboBox).SelectedIndex = Eintrag(B(0) And 15, Andere)
-            Feld("TXTminus").Text = B(1) * 8
-            Feld("TXTfaktor").Text = Math.Round((B(2) And 15) + B(3) * 0.0039063, 3)
+            CType(Feld(F, "CBlinpara"), ComboBox).SelectedIndex = Eintrag(B(0) And 15, Andere)
+            Feld(F, "TXTminus").Text = B(1) * 8
+            Feld(F, "TXTfaktor").Text = Math.Round((B(2) And 15) + B(3) * 0.0039063, 3)
             Waehlen(If((B(2) And 32) = 32, "RBsub", "RBadd"))
         End If
     End Sub
+
+    ''' <summary>The control of that name on one of the three curve forms.</summary>
+    Private Function Feld(ByVal F As Form, ByVal Name As String) As Control
+        Return F.Controls.Find(Name, True)(0)
+    End Function
 
 End Class
