@@ -44,7 +44,7 @@ Partial Public Class RAMSBASIC
     ''' xx.47.
     ''' </summary>
     Private Sub CHP()
-        Dim Typ As String = TXTprozessor.Text.Substring(3, 2)
+        Dim Typ As String = Mid(TXTprozessor.Text, 4, 2)
         Dim Kalibrierbar As Boolean = (Typ = "41" Or Typ = "47")
         TXTkali.Visible = True
         CBkali.Visible = Kalibrierbar

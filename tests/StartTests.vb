@@ -15,6 +15,18 @@ Public Class StartTests
         Assert.That(RAMSBASIC.CBlesen.Text, [Is].EqualTo("Messwerte lesen"))
     End Sub
 
+    <Test> Public Sub PortDerNichtAufgehtGibtDieErsatzantwortOhneAusnahme()
+        For Each Port In {"COM7", ""}
+            Programm.Vorbereiten()
+            File.WriteAllText("COM-nr.txt", Port)
+            Using d As New Dialoge()
+                Programm.Hauptfenster()
+                Assert.That(d.Texte, [Is].Empty, Port)
+            End Using
+            Assert.That(RAMSBASIC.TXTseriennummer.Text, [Is].EqualTo("22050"), Port)
+        Next
+    End Sub
+
     <Test> Public Sub SprachwechselBeschriftetNeuUndMerktSichDieSprache()
         Dim Haupt = Programm.Starten()
         Haupt.Men.PerformClick()
