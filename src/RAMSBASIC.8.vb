@@ -29,6 +29,9 @@ Partial Public Class RAMSBASIC
             TXTbetriebsart.Text = MDIRAMS.Bez(63)
             TXTmA.Text = MDIRAMS.Bez(88)
         End If
+        ' The ident field follows the mode, as in CBbetriebsart_Click.
+        LBLident.Visible = (Daten(15) And 1) = 1
+        TXTident.Visible = LBLident.Visible
         TXTfeuchtealarm.Text = If((Daten(15) And 2) = 2, MDIRAMS.Bez(92), MDIRAMS.Bez(91))
         KALIeins = (Daten(15) And 4) = 4
         TXTtemperatur.Text = If(Daten(17) > 127, Daten(17) - 256, Daten(17))

@@ -1830,6 +1830,7 @@ Partial Class RAMSBASIC
         '
         'TAB1
         '
+        Me.TAB1.AllowUserToAddRows = False
         Me.TAB1.AllowUserToDeleteRows = False
         Me.TAB1.AllowUserToResizeColumns = False
         Me.TAB1.AllowUserToResizeRows = False

@@ -69,20 +69,20 @@ Public Class ProduktTests
     <Test> Public Sub TabelleSchreibenUndZurueckLesenMitAllenCodes()
         Dim Codes() As String = {"ina", "<SP", ">SP", "i±5", "i±9", "i±17", "i±33", "i±49", "i±65", "a±4", "a±8", "a±16", "a±32", "a±48", "a±64"}
         For n As Integer = 0 To 17
-            RAMSBASIC.TAB1(2 + 2 * (n Mod 9), n \ 9).Value = 400 + 37 * n
-            RAMSBASIC.TAB1(3 + 2 * (n Mod 9), n \ 9).Value = Codes(n Mod 15)
+            RAMSBASIC.TAB1(2 + 2 * (n Mod 9), 7 * (n \ 9)).Value = 400 + 37 * n
+            RAMSBASIC.TAB1(3 + 2 * (n Mod 9), 7 * (n \ 9)).Value = Codes(n Mod 15)
         Next
         RAMSBASIC.CBProduktdatenschreiben.PerformClick()
         Assert.That(RAMSBASIC.TXTverbindungsstatus.Text, [Is].EqualTo(Bez(121)))
         For n As Integer = 0 To 17
-            RAMSBASIC.TAB1(2 + 2 * (n Mod 9), n \ 9).Value = Nothing
-            RAMSBASIC.TAB1(3 + 2 * (n Mod 9), n \ 9).Value = Nothing
+            RAMSBASIC.TAB1(2 + 2 * (n Mod 9), 7 * (n \ 9)).Value = Nothing
+            RAMSBASIC.TAB1(3 + 2 * (n Mod 9), 7 * (n \ 9)).Value = Nothing
         Next
         RAMSBASIC.CBproduktdatenlesen.PerformClick()
         Assert.That(RAMSBASIC.TXTverbindungsstatus.Text, [Is].EqualTo(Bez(123)))
         For n As Integer = 0 To 17
-            Assert.That(Zelle(2 + 2 * (n Mod 9), n \ 9), [Is].EqualTo(CStr(400 + 37 * n)))
-            Assert.That(Zelle(3 + 2 * (n Mod 9), n \ 9), [Is].EqualTo(Codes(n Mod 15)))
+            Assert.That(Zelle(2 + 2 * (n Mod 9), 7 * (n \ 9)), [Is].EqualTo(CStr(400 + 37 * n)))
+            Assert.That(Zelle(3 + 2 * (n Mod 9), 7 * (n \ 9)), [Is].EqualTo(Codes(n Mod 15)))
         Next
     End Sub
 
@@ -96,6 +96,7 @@ Public Class ProduktTests
         RAMSBASIC.TAB1(5, 2).Value = "<SP"
         RAMSBASIC.CBProduktdatenschreiben.PerformClick()
         RAMSBASIC.CBlesen.PerformClick()
+        Assert.That(RAMSBASIC.TXTident.Visible, [Is].True)
         Assert.That(RAMSBASIC.TXTident.Text, [Is].EqualTo("Kaffee " & Bez(261)))
         Programm.Setzen("NR", 620)
         RAMSBASIC.CBlesen.PerformClick()
