@@ -403,7 +403,8 @@ Hier:
         End If
         ' A string compares greater than Nothing whenever it is not empty. So each pair of tests
         ' is true when the start field of that calibration (P(11), P(32) or P(53)) holds any text.
-        If P(11) > "0" Or P(11) > Nothing Or P(32) > "0" Or P(32) > Nothing Or P(53) > "0" Or P(53) > Nothing Then
+        ' P(10) says whether the file holds calibration data at all (in a table file they are cells).
+        If P(10) = "True" And (P(11) > "0" Or P(11) > Nothing Or P(32) > "0" Or P(32) > Nothing Or P(53) > "0" Or P(53) > Nothing) Then
             answer = MsgBox(Bez(84) & vbNewLine & Bez(83), MsgBoxStyle.YesNo _
                       + MsgBoxStyle.Critical + MsgBoxStyle.Question)
             ' Each calibration form is written only if its start field in the file is not empty.

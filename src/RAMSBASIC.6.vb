@@ -433,7 +433,6 @@ Partial Public Class RAMSBASIC
             If Inp(i) = Asc("?") Or Inp(i) = Asc("$") Then Exit For
             S = S & Chr(Inp(i))
         Next i
-        FRMkali1.TXTEnde.Text = S
         For i = 8 To 14 'Text 2
             If Inp(i) = Asc("?") Or Inp(i) = Asc("$") Then Exit For
             s1 = s1 & Chr(Inp(i))
@@ -444,6 +443,8 @@ Partial Public Class RAMSBASIC
             t = t & Chr(Inp(i))
         Next i
         FRMkali1.TXTAnfang.Text = t
+        ' The end comes after the start: TXTEnde's handler computes the set points from TXTAnfang.
+        FRMkali1.TXTEnde.Text = S
         ' Byte 19 is ST0 / 8, as CBschreiben sends it.
         empf = Inp(19) * 8
         FRMkali1.ST0.Text = empf

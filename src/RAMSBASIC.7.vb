@@ -36,8 +36,6 @@ Partial Public Class RAMSBASIC
             adr = adr & Chr(inp(i))
         Next
 
-        FRMKALI2.TXTEnde.Text = adr
-
         ' The unit uses bytes 8 to 14, so it is at most 7 characters long.
         For i = 8 To 14
             If (inp(i) = 63) Or (inp(i) = 36) Then Exit For
@@ -52,6 +50,7 @@ Partial Public Class RAMSBASIC
         Next
 
         FRMKALI2.TXTAnfang.Text = an
+        FRMKALI2.TXTEnde.Text = adr
 
         ' Byte 19 is ST0 / 8, as CBschreiben sends it.
         ein = inp(19) * 8
@@ -89,8 +88,6 @@ Partial Public Class RAMSBASIC
             adr = adr & Chr(inp(i))
         Next
 
-        FRMKALI3.TXTEnde.Text = adr
-
         For i = 8 To 14
             If (inp(i) = 63) Or (inp(i) = 36) Then Exit For
 
@@ -103,6 +100,7 @@ Partial Public Class RAMSBASIC
         Next
 
         FRMKALI3.TXTAnfang.Text = an
+        FRMKALI3.TXTEnde.Text = adr
 
         ' Byte 19 is ST0 / 8, as CBschreiben sends it.
         ein = inp(19) * 8

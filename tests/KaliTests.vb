@@ -157,6 +157,21 @@ Public Class KaliTests
         Assert.That(Gesendet("73-37"), [Does].StartWith("73-37-23-0A-11-80-00-00"), "written again as it was saved")
     End Sub
 
+    <Test> Public Sub StartInKalibrierungOhneKalibrierdatenLiestDieKoepfeVomGeraet()
+        For n As Integer = 1 To 3
+            Dim F = Oeffnen(n)
+            Kurve(F, Function(i) 400 + 50 * i)
+            Feld(F, "TXTAnfang").Text = "32"
+            Feld(F, "CBschreiben").PerformClick()
+        Next
+        Programm.Beenden(False)
+        Programm.Hauptfenster()
+        For n As Integer = 1 To 3
+            Dim F = Formular({"FRMkali1", "FRMKALI2", "FRMKALI3"}(n - 1))
+            Assert.That({Feld(F, "TXTAnfang").Text, Feld(F, "TXTEnde").Text, Feld(F, "STP0").Text, Feld(F, "STP8").Text, Feld(F, "ST0").Text}, [Is].EqualTo({"32", "160", "32", "96", "400"}), "calibration " & n)
+        Next
+    End Sub
+
     <Test> Public Sub LadenEinerKalibrierdateiUndSchreibenAufWunsch()
         Using d As New Dialoge(Profil("c:/RAMS_Projekte/Probe.rms"), DialogResult.Yes, DialogResult.Yes)
             MDIRAMS().Mladen.PerformClick()

@@ -45,6 +45,16 @@ Public Class ProfilTests
         Assert.That({RAMSBASIC.TAB1(2, 0).Value, RAMSBASIC.TAB1(3, 0).Value}, [Is].EqualTo({612, "i±5"}), "the sensor holds them")
     End Sub
 
+    <Test> Public Sub TabelleNichtSchreibenBietetKeineKalibrierungAn()
+        Dim Haupt = Programm.Starten()
+        Using d As New Dialoge(Profil("IDENT"), DialogResult.Yes, DialogResult.No, DialogResult.No)
+            Haupt.Mladen.PerformClick()
+            Programm.Warten(Function() Not Haupt.Timer1.Enabled, 20)
+            Assert.That(d.Texte, [Has].Member(Bez(82) & vbNewLine & Bez(83)))
+            Assert.That(d.Texte, [Has].No.Member(Bez(84) & vbNewLine & Bez(83)))
+        End Using
+    End Sub
+
     <Test> Public Sub LadenEinerDateiDerAnderenBetriebsartWirdAbgelehnt()
         Dim Haupt = Programm.Starten()
         Using d As New Dialoge(Profil("STANDARD"), DialogResult.Yes)
