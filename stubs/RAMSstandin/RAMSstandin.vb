@@ -9,12 +9,17 @@
 ' Every frame received is printed as a line of hex bytes (73-31-...).
 ' The values file holds lines NAME=value for NR RR GR BR NK RK GK BK exmA (0..2047), temp (deg C),
 ' hum (%) and light; it is read again for every 'a','m', 'a','b' and 'a','s'.
+' What a sensor keeps when it is switched off (serial number, modes, mA source, zero-point offsets,
+' product table, curves, headers, post-processing) is kept in zustand.txt beside the values file:
+' read at the start, written after every command that changes it. Without that file the sensor is
+' fresh, and only then does the serial-number argument count.
 Imports System.IO
 Imports System.IO.Ports
 
 Module RAMSstandin
     Dim Werte As New Dictionary(Of String, Integer)
     Dim Datei As String
+    Dim Zustand As String
     Dim Prozessor As String = "00.47"
     Dim Serie As String = "RB"
     Dim Seriennummer As Integer = 42
@@ -35,6 +40,8 @@ Module RAMSstandin
         If args.Length > 2 Then Prozessor = args(2)
         If args.Length > 3 Then Serie = args(3)
         If args.Length > 4 Then Seriennummer = CInt(args(4))
+        Zustand = Path.Combine(Path.GetDirectoryName(Path.GetFullPath(Datei)), "zustand.txt")
+        If File.Exists(Zustand) Then Laden()
         Using Port As New SerialPort(args(0), 1200, Parity.Even, 8, StopBits.Two)
             Port.Open()
             Console.WriteLine("RAMS stand-in on " & args(0))
@@ -44,10 +51,51 @@ Module RAMSstandin
                 f = f.Concat(Lesen(Port, Laenge - 2)).ToArray()
                 Console.WriteLine(BitConverter.ToString(f))
                 Dim a As Byte() = Antwort(f)
+                If f(0) <> Asc("a") And f(0) <> Asc("p") And Not (f(0) = Asc("i") And f(1) = Asc("d")) Then Speichern()
                 Port.Write(a, 0, a.Length)
             Loop
         End Using
     End Sub
+
+    ''' <summary>Writes the kept state to zustand.txt, one NAME=value line each, frames in hex.</summary>
+    Sub Speichern()
+        Dim z As New List(Of String) From {"Seriennummer=" & Seriennummer, "Ident=" & Ident, "Alarm=" & Alarm,
+            "Kalibrierung=" & Kalibrierung, "Quelle=" & Quelle, "Offset=" & String.Join(",", Offset), "Nachbehandlung=" & Rahmen(Nachbehandlung)}
+        For n As Integer = 1 To 8
+            z.Add("Produkt" & n & "=" & Rahmen(Produkt(n)))
+            If n <= 3 Then z.Add("Kurve" & n & "=" & Rahmen(Kurve(n)))
+            If n <= 3 Then z.Add("Kopf" & n & "=" & Rahmen(Kopf(n)))
+        Next
+        File.WriteAllLines(Zustand, z)
+    End Sub
+
+    Sub Laden()
+        Dim w As New Dictionary(Of String, String)
+        For Each z As String In File.ReadAllLines(Zustand)
+            w(z.Substring(0, z.IndexOf("="c))) = z.Substring(z.IndexOf("="c) + 1)
+        Next
+        Seriennummer = CInt(w("Seriennummer"))
+        Ident = CBool(w("Ident"))
+        Alarm = CBool(w("Alarm"))
+        Kalibrierung = CBool(w("Kalibrierung"))
+        Quelle = CInt(w("Quelle"))
+        Offset = w("Offset").Split(","c).Select(Function(o) CInt(o)).ToArray()
+        Nachbehandlung = Rahmen(w("Nachbehandlung"))
+        For n As Integer = 1 To 8
+            Produkt(n) = Rahmen(w("Produkt" & n))
+            If n <= 3 Then Kurve(n) = Rahmen(w("Kurve" & n))
+            If n <= 3 Then Kopf(n) = Rahmen(w("Kopf" & n))
+        Next
+    End Sub
+
+    ''' <summary>A frame as hex text and back; no frame is an empty text.</summary>
+    Function Rahmen(ByVal b As Byte()) As String
+        Return If(b Is Nothing, "", BitConverter.ToString(b))
+    End Function
+
+    Function Rahmen(ByVal s As String) As Byte()
+        Return If(s = "", Nothing, s.Split("-"c).Select(Function(x) Convert.ToByte(x, 16)).ToArray())
+    End Function
 
     Function Lesen(ByVal Port As SerialPort, ByVal n As Integer) As Byte()
         Dim b(n - 1) As Byte
