@@ -13,10 +13,12 @@ Public Class KaliTests
         Return F.Controls.Find(Name, True)(0)
     End Function
 
+    ReadOnly Kurvenformen() As String = {"FRMkali1", "FRMKALI2", "FRMKALI3"}
+
     ''' <summary>Opens calibration form n with its button on the main view.</summary>
     Private Function Oeffnen(ByVal n As Integer) As Form
         CType(Feld(RAMSBASIC, "CBkali" & n), Button).PerformClick()
-        Return Formular({"FRMkali1", "FRMKALI2", "FRMKALI3"}(n - 1))
+        Return Formular(Kurvenformen(n - 1))
     End Function
 
     ''' <summary>Range 0..160 %, parameter NIR refl., ST0..ST16 from Punkt, then "check".</summary>
@@ -167,7 +169,7 @@ Public Class KaliTests
         Programm.Beenden(False)
         Programm.Hauptfenster()
         For n As Integer = 1 To 3
-            Dim F = Formular({"FRMkali1", "FRMKALI2", "FRMKALI3"}(n - 1))
+            Dim F = Formular(Kurvenformen(n - 1))
             Assert.That({Feld(F, "TXTAnfang").Text, Feld(F, "TXTEnde").Text, Feld(F, "STP0").Text, Feld(F, "STP8").Text, Feld(F, "ST0").Text}, [Is].EqualTo({"32", "160", "32", "96", "400"}), "calibration " & n)
         Next
     End Sub

@@ -63,12 +63,15 @@ Module RAMSstandin
             "Kalibrierung=" & Kalibrierung, "Quelle=" & Quelle, "Offset=" & String.Join(",", Offset), "Nachbehandlung=" & Rahmen(Nachbehandlung)}
         For n As Integer = 1 To 8
             z.Add("Produkt" & n & "=" & Rahmen(Produkt(n)))
-            If n <= 3 Then z.Add("Kurve" & n & "=" & Rahmen(Kurve(n)))
-            If n <= 3 Then z.Add("Kopf" & n & "=" & Rahmen(Kopf(n)))
+            If n <= 3 Then
+                z.Add("Kurve" & n & "=" & Rahmen(Kurve(n)))
+                z.Add("Kopf" & n & "=" & Rahmen(Kopf(n)))
+            End If
         Next
         File.WriteAllLines(Zustand, z)
     End Sub
 
+    ''' <summary>Reads the kept state back from zustand.txt.</summary>
     Sub Laden()
         Dim w As New Dictionary(Of String, String)
         For Each z As String In File.ReadAllLines(Zustand)
@@ -83,8 +86,10 @@ Module RAMSstandin
         Nachbehandlung = Rahmen(w("Nachbehandlung"))
         For n As Integer = 1 To 8
             Produkt(n) = Rahmen(w("Produkt" & n))
-            If n <= 3 Then Kurve(n) = Rahmen(w("Kurve" & n))
-            If n <= 3 Then Kopf(n) = Rahmen(w("Kopf" & n))
+            If n <= 3 Then
+                Kurve(n) = Rahmen(w("Kurve" & n))
+                Kopf(n) = Rahmen(w("Kopf" & n))
+            End If
         Next
     End Sub
 
