@@ -7,7 +7,12 @@ Public Class FRMAufz
     Private AE As Boolean
     Public Ich As Boolean = False
 
-    Private Sub FRMAufz_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FRMAufz_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        ' The file is picked once each time the view is shown, not each time it regains the
+        ' focus. AE keeps the state already handled, since a show can be reported twice.
+        If Me.AE = Visible Then Exit Sub
+        Me.AE = Visible
+        If Not Visible Then Exit Sub
         Anzeigen = True
         Ich = True
 

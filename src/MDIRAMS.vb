@@ -394,7 +394,7 @@ Hier:
 
         If RAMSBASIC.TXTbetriebsart.Text = Bez(62) Then
             answer = MsgBox(Bez(82) & vbNewLine & Bez(83), MsgBoxStyle.YesNo _
-                      + MsgBoxStyle.Critical + MsgBoxStyle.Question)
+                      + MsgBoxStyle.Question)
             ' 6 is the value MsgBox returns for Yes.
             If answer = 6 Then
                 RAMSBASIC.CBProduktdatenschreiben_Click(2, emp3)
@@ -406,7 +406,7 @@ Hier:
         ' P(10) says whether the file holds calibration data at all (in a table file they are cells).
         If P(10) = "True" And (P(11) > "0" Or P(11) > Nothing Or P(32) > "0" Or P(32) > Nothing Or P(53) > "0" Or P(53) > Nothing) Then
             answer = MsgBox(Bez(84) & vbNewLine & Bez(83), MsgBoxStyle.YesNo _
-                      + MsgBoxStyle.Critical + MsgBoxStyle.Question)
+                      + MsgBoxStyle.Question)
             ' Each calibration form is written only if its start field in the file is not empty.
             If (P(11) > "0" Or P(11) > Nothing) AndAlso answer = 6 Then
                 FRMkali1.CBschreiben_Click(2, emp3)
@@ -767,9 +767,9 @@ Hier:
 
         AlsPDFToolStripMenuItem.Text = Bez(294)
         AlsProgrammToolStripMenuItem.Text = Bez(295)
-        ' A single space is set by the language handlers when the status text matched no entry. In
+        ' The language handlers set the index to -1 when the status text matched no entry. In
         ' that case the text is left untouched.
-        If RAMSBASIC.TXTverbindungsstatus.Text = " " Then
+        If EintragTXTverbindungsstatus = -1 Then
 
         Else
             ' Restores the same entry in the new language by using the index found before the
@@ -806,10 +806,10 @@ Hier:
             End If
             zahl = zahl + 1
         Loop Until zahl > 296
-        ' A single space marks a status text with no matching entry. Sprache_eintragen then leaves
+        ' An index of -1 marks a status text with no matching entry. Sprache_eintragen then leaves
         ' it as it is instead of replacing it.
         If Not gefunden Then
-            RAMSBASIC.TXTverbindungsstatus.Text = " "
+            EintragTXTverbindungsstatus = -1
         End If
 
         loc = Instpfad & "\RAMS-de.txt"
@@ -819,6 +819,7 @@ Hier:
         For zahl = 0 To 295
             Bez(zahl) = SpracheinlesenT.ReadLine()
         Next
+        SpracheinlesenT.Close()
 
         Mde.Checked = True
         Mne.Checked = False
@@ -852,7 +853,7 @@ Hier:
             zahl = zahl + 1
         Loop Until zahl > 296
         If Not gefunden Then
-            RAMSBASIC.TXTverbindungsstatus.Text = " "
+            EintragTXTverbindungsstatus = -1
         End If
 
         loc = Instpfad & "\RAMS-en.txt"
@@ -860,6 +861,7 @@ Hier:
         For zahl = 0 To 295
             Bez(zahl) = SpracheinlesenT.ReadLine()
         Next
+        SpracheinlesenT.Close()
 
         Mde.Checked = False
         Mne.Checked = False
@@ -890,7 +892,7 @@ Hier:
             zahl = zahl + 1
         Loop Until zahl > 296
         If Not gefunden Then
-            RAMSBASIC.TXTverbindungsstatus.Text = " "
+            EintragTXTverbindungsstatus = -1
         End If
 
         loc = Instpfad & "\RAMS-fr.txt"
@@ -898,6 +900,7 @@ Hier:
         For zahl = 0 To 295
             Bez(zahl) = SpracheinlesenT.ReadLine()
         Next
+        SpracheinlesenT.Close()
 
         Mde.Checked = False
         Mne.Checked = False
@@ -928,13 +931,14 @@ Hier:
             zahl = zahl + 1
         Loop Until zahl > 296
         If Not gefunden Then
-            RAMSBASIC.TXTverbindungsstatus.Text = " "
+            EintragTXTverbindungsstatus = -1
         End If
         loc = Instpfad & "\RAMS-ne.txt"
         SpracheinlesenT = New StreamReader(loc)
         For zahl = 0 To 295
             Bez(zahl) = SpracheinlesenT.ReadLine()
         Next
+        SpracheinlesenT.Close()
 
 
         Mde.Checked = False

@@ -300,8 +300,9 @@ Partial Public Class RAMSBASIC
 
         Catch ex As Exception
             ' Any exception, including a port that cannot be opened, returns an array starting
-            ' with five bytes of 50 and leaves Zeit unset, so callers decode it like a reply.
+            ' with five bytes of 50 and sets Zeit, so callers drop it like a timeout.
             ' AnzahlBytes must be at least 5 for this to work.
+            Zeit = True
             inp(0) = 50
             inp(1) = 50
             inp(2) = 50
@@ -492,6 +493,8 @@ Partial Public Class RAMSBASIC
             inp = PLesenSchreiben(outp, 2, 21, 21, 3)
             If Zeit = True Then
                 Zeit = False
+                KOMMISTOP = True
+                Call EinAus(KOMMISTOP)
                 Exit Sub
             End If
             ' Bytes 8/9, 10/11 and 12/13 of the "ab" reply hold the three raw calibration values,

@@ -314,13 +314,13 @@ Partial Public Class RAMSBASIC
 
 
     ''' <summary>
-    ''' Right-click menu rules. Column 1 is the product name. Even columns, column 0 included, take
-    ''' numeric values. Odd columns from 3 up open the switching settings. Which items are enabled
-    ''' depends on whether TAB1.CurrentCell is empty.
+    ''' Right-click menu rules. Column 0 holds the row numbers and has no menu. Column 1 is the
+    ''' product name. Even columns take numeric values. Odd columns from 3 up open the switching
+    ''' settings. Which items are enabled depends on whether TAB1.CurrentCell is empty.
     ''' </summary>
     Private Sub TAB1_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles TAB1.CellMouseClick
 
-        If e.Button = MouseButtons.Right Then
+        If e.Button = MouseButtons.Right And e.ColumnIndex > 0 Then
 
             If e.ColumnIndex = 1 Then
                 If TAB1.CurrentCell.Value = Nothing Then
@@ -466,11 +466,13 @@ Partial Public Class RAMSBASIC
 
             ' Repeats until an integer from 400 to 1999 is entered. Text that cannot convert to
             ' Integer throws, which is caught, and Dezimal keeps its last value, 0 on the first
-            ' pass, so the loop goes on. Cancel also gives "" and does not leave the loop.
+            ' pass, so the loop goes on. Cancel gives "" and leaves the entry unchanged.
             Do
                 fehler = False
                 Try
-                    Dezimal = InputBox(MDIRAMS.Bez(110), MDIRAMS.Bez(111))
+                    Eintrag = InputBox(MDIRAMS.Bez(110), MDIRAMS.Bez(111))
+                    If Eintrag = "" Then Exit Sub
+                    Dezimal = Eintrag
                     Application.DoEvents()
 
                 Catch ex As Exception
@@ -517,7 +519,9 @@ Partial Public Class RAMSBASIC
             Do
                 fehler = False
                 Try
-                    Dezimal = InputBox(MDIRAMS.Bez(110), MDIRAMS.Bez(111))
+                    Eintrag = InputBox(MDIRAMS.Bez(110), MDIRAMS.Bez(111))
+                    If Eintrag = "" Then Exit Sub
+                    Dezimal = Eintrag
                     Application.DoEvents()
 
                 Catch ex As Exception
@@ -677,9 +681,9 @@ Partial Public Class RAMSBASIC
 
         End Select
 
-        ' At this point CurrentCell is column Spalte + 1, so P(Zeile, Spalte) gets that column's
-        ' value, in line with the c - 1 offset. For Spalte values outside the cases, CurrentCell
-        ' is not moved.
+        ' With the c - 1 offset the reading in column Spalte goes to P(Zeile, Spalte - 1). At this
+        ' point CurrentCell is column Spalte + 1, so P(Zeile, Spalte) gets that column's code.
+        P(Zeile, Spalte - 1) = TAB1(Spalte, Zeile).Value
         P(Zeile, Spalte) = TAB1.CurrentCell.Value
 
     End Sub

@@ -120,7 +120,7 @@ Partial Public Class RAMSBASIC
         Dim Dateiw As IO.StreamWriter
         ' The loop runs inside the click that started it. A later click reaches
         ' CBaufzeichnen_Click through DoEvents and only clears Aufzeichnen, so recording stops
-        ' after the pending record has been written.
+        ' while waiting, without a further record.
         While Aufzeichnen = True
             ' This is checked again for every record, so a new file starts when the day changes or
             ' the serial number text changes.
@@ -135,24 +135,21 @@ Partial Public Class RAMSBASIC
                 Dateiw.Close()
             End Try
 
-            ' This loop never checks Aufzeichnen. It ends only when the interval has passed, so
-            ' stopping always waits for one more record.
-            Do While True
+            ' This loop ends when the interval has passed or recording is stopped.
+            Do While Aufzeichnen
                 ' The writer is closed on every pass so the file is not held open while waiting.
                 Dateiw.Close()
                 Jetzt = Now()                                 'Aktuelle Zeit
                 Delta = Jetzt - Startuhr                      'Differenz Stopp- und Aktuelle Uhr
                 My.Application.DoEvents()
-                ' These compare single components of Delta (Hours, Minutes, Seconds), not its
-                ' total length. Startuhr is reset before each read, so for intervals under 60 the
-                ' Seconds component reaches Zyklauf first. With Zyklauf = 120 the exit comes when
-                ' Minutes exceeds 1, which is at 2 minutes. With 90 it comes when Minutes exceeds
-                ' 0.5, which is at 1 minute.
+                ' Startuhr is reset before each read, so for intervals under 60 the Seconds
+                ' component reaches Zyklauf first. From 60 seconds on the whole length of Delta
+                ' counts, so an interval of 90 waits 90 seconds.
                 If Zyklauf = 3600 Then
                     If Delta.Hours > Zyklauf / 3600 - 1 Then Exit Do
                 Else
                     If Zyklauf >= 60 And Zyklauf <> 3600 Then
-                        If Delta.Minutes > Zyklauf / 60 - 1 Then Exit Do
+                        If Delta.TotalSeconds >= Zyklauf Then Exit Do
                     Else
                         If Zyklauf < 60 Then
                             If Delta.Seconds > Zyklauf - 1 Then
@@ -162,6 +159,7 @@ Partial Public Class RAMSBASIC
                     End If
                 End If
             Loop
+            If Not Aufzeichnen Then Exit While
 
             Letzt = Delta                                 'Speichern der letzten Laufzeit
             Dateiw = New IO.StreamWriter(Aufzpfad, True)  ' >>>> Hinzufügen
@@ -366,7 +364,7 @@ Partial Public Class RAMSBASIC
                     SNnein = True
                     Exit Do
                 End If
-                If Not IsNumeric(SNR) Or Val(SNR) > 255 Or Val(SNR) < 0 Then
+                If Not IsNumeric(SNR) Or Val(SNR) > 255 Or Val(SNR) < 1 Then
                     Antwort = MessageBox.Show(MDIRAMS.Bez(116), MDIRAMS.Bez(117), MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
                     If Antwort = DialogResult.Cancel Then
                         SNnein = True

@@ -8,17 +8,22 @@ Public Class AufzeichnungTests
         Programm.Starten()
     End Sub
 
-    <Test> Public Sub AufzeichnenSchreibtKopfUndSaetzeUndFRMAufzZeigtSie()
-        Dim Uhr As New Timer With {.Interval = 10000}
+    ''' <summary>Starts recording with the interval given and stops it after Dauer ms; the texts shown.</summary>
+    Private Function Aufzeichnen(ByVal Intervall As String, ByVal Dauer As Integer) As List(Of String)
+        Dim Uhr As New Timer With {.Interval = Dauer}
         AddHandler Uhr.Tick, Sub()
                                  Uhr.Stop()
                                  RAMSBASIC.CBaufzeichnen.PerformClick()
                              End Sub
-        Using d As New Dialoge("3")
+        Using d As New Dialoge(Intervall)
             Uhr.Start()
             RAMSBASIC.CBaufzeichnen.PerformClick()
-            Assert.That(d.Texte, [Is].EqualTo({Bez(129) & vbCrLf & Bez(130)}))
+            Return d.Texte
         End Using
+    End Function
+
+    <Test> Public Sub AufzeichnenSchreibtKopfUndSaetzeUndFRMAufzZeigtSie()
+        Assert.That(Aufzeichnen("3", 10000), [Is].EqualTo({Bez(129) & vbCrLf & Bez(130)}))
         Assert.That(RAMSBASIC.CBlesen.Enabled And RAMSBASIC.CBaufzeichnen.Text = Bez(128), [Is].True)
 
         Dim Datei = Path.GetFullPath("c:/RAMS_Projekte/RB042-" & Now.Day & "-" & Now.Month & "-" & Now.Year & ".rma")
@@ -35,6 +40,8 @@ Public Class AufzeichnungTests
             Assert.That(d.Texte(0), [Is].EqualTo(Bez(0)))
             Assert.That(FRMAufz.TAB.RowCount, [Is].EqualTo(Saetze + 2), "header row, records, one empty row")
             Assert.That({FRMAufz.TAB(1, 0).Value, FRMAufz.TAB(3, 1).Value, FRMAufz.TAB(12, 1).Value, FRMAufz.TAB(13, 1).Value}, [Is].EqualTo({Bez(146), "610", Bez(260), Nothing}))
+            Programm.Aktivieren(FRMAufz)
+            Assert.That(d.Texte.Count, [Is].EqualTo(1), "back in focus: no second file dialog")
             FRMAufz.CBinfo.PerformClick()
             Assert.That(d.Texte.Last(), [Does].StartWith(Bez(234)))
             MDIRAMS().Mladen.PerformClick()
@@ -44,6 +51,12 @@ Public Class AufzeichnungTests
         FRMAufz.CBRAMS.PerformClick()
         Assert.That(FRMAufz.Visible, [Is].False)
         Assert.That(FRMAufz.TAB.RowCount, [Is].EqualTo(0))
+    End Sub
+
+    <Test> Public Sub IntervallUeberEinerMinuteZaehltInSekunden()
+        Aufzeichnen("90", 70000)
+        Dim Datei = "c:/RAMS_Projekte/RB042-" & Now.Day & "-" & Now.Month & "-" & Now.Year & ".rma"
+        Assert.That(File.ReadAllLines(Datei).Length, [Is].EqualTo(18 + 16), "one record in 70 s at 90 s")
     End Sub
 
     <Test> Public Sub UngueltigesIntervallWirdAbgelehnt()

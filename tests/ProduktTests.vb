@@ -39,6 +39,16 @@ Public Class ProduktTests
         Assert.That({Zelle(1, 0), Zelle(2, 0), RAMSBASIC.Prod(0), RAMSBASIC.P(0, 1)}, [Is].EqualTo({"Espresso-Boh", "1999", "Espresso-Boh", " 1999"}))
     End Sub
 
+    <Test> Public Sub SollwertEingabeAbbrechenUndZeilennummern()
+        RAMSBASIC.TAB1(2, 0).Value = 650
+        Using d As New Dialoge(Nothing, "700")
+            Menue(2, 0, RAMSBASIC.CMaendern)
+        End Using
+        Assert.That(Zelle(2, 0), [Is].EqualTo("650"), "Cancel keeps the set point")
+        Ausloesen(RAMSBASIC.TAB1, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(0, 0, 3, 3, New MouseEventArgs(MouseButtons.Right, 1, 3, 3, 0)))
+        Assert.That(RAMSBASIC.CMenu1.Visible, [Is].False, "no menu on the row numbers")
+    End Sub
+
     <Test> Public Sub BedingungSetzen()
         Menue(3, 0, RAMSBASIC.CMschaltverhalten)
         Assert.That(RAMSBASIC.Panel11.Visible, [Is].True)
@@ -51,6 +61,7 @@ Public Class ProduktTests
         RAMSBASIC.CBlesen.PerformClick()
         Menue(4, 1, RAMSBASIC.CMuebernehmen)
         Assert.That({Zelle(4, 1), Zelle(5, 1)}, [Is].EqualTo({"590", "ina"}))
+        Assert.That({RAMSBASIC.P(1, 3), RAMSBASIC.P(1, 4)}, [Is].EqualTo({"590", "ina"}))
         Using d As New Dialoge("Tee")
             Menue(1, 2, RAMSBASIC.CMneuesProdukt)
         End Using

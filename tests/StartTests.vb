@@ -15,7 +15,7 @@ Public Class StartTests
         Assert.That(RAMSBASIC.CBlesen.Text, [Is].EqualTo("Messwerte lesen"))
     End Sub
 
-    <Test> Public Sub PortDerNichtAufgehtGibtDieErsatzantwortOhneAusnahme()
+    <Test> Public Sub PortDerNichtAufgehtZeigtKeineErsatzwerteAlsMesswerte()
         For Each Port In {"COM7", ""}
             Programm.Vorbereiten()
             File.WriteAllText("COM-nr.txt", Port)
@@ -23,7 +23,7 @@ Public Class StartTests
                 Programm.Hauptfenster()
                 Assert.That(d.Texte, [Is].Empty, Port)
             End Using
-            Assert.That(RAMSBASIC.TXTseriennummer.Text, [Is].EqualTo("22050"), Port)
+            Assert.That({RAMSBASIC.TXTseriennummer.Text, RAMSBASIC.TXTprozessor.Text, RAMSBASIC.TXTtemperatur.Text}, [Is].All.Empty, Port)
         Next
     End Sub
 
