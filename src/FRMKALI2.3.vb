@@ -9,8 +9,8 @@ Partial Public Class FRMKALI2
 
         ' ST0 is snapped to the nearest multiple of 8 and written back before any comparison reads
         ' it. Math.Round rounds halves to even, so 13 gives 16 and 12 (1.5) gives 16, but 20 (2.5)
-        ' also gives 16. The implicit string-to-Double conversion needs ST0 to hold a number.
-        ST0.Text = Math.Round(ST0.Text / 8) * 8
+        ' also gives 16. Val reads empty or non-numeric text as 0.
+        ST0.Text = Math.Round(Val(ST0.Text) / 8) * 8
 
         ' The first pair fixes the direction in sk for the whole curve, and sk is not changed
         ' again. Only > counts as rising, so a rising curve must rise at every step while a
@@ -446,7 +446,7 @@ Partial Public Class FRMKALI2
         ' tests mean the same. Invalid or over-long input only shows a message on each keystroke,
         ' and the text is kept.
         If TXTAnfang.Text > "" Or TXTAnfang.Text > Nothing Then
-            If Not IsNumeric(TXTAnfang.Text) Then
+            If Not (IsNumeric(TXTAnfang.Text) And InStr(TXTAnfang.Text, ",") = 0) Then
                 MessageBox.Show(MDIRAMS.Bez(21), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
@@ -465,6 +465,8 @@ Partial Public Class FRMKALI2
         ' empty, non-numeric or over-long text.
         RAMSBASIC.MBA2.Text = TXTAnfang.Text
         FRMKALIkor2.TXTAnfang.Text = (TXTAnfang.Text)
+        ' The steps follow a change of the start.
+        TXTEnde_TextChanged(sender, e)
     End Sub
     Private Sub TXTunit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXTunit.TextChanged
         ' More than ten characters only triggers a warning. The text is still copied to

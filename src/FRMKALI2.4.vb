@@ -8,7 +8,7 @@ Partial Class FRMKALI2
     Private Sub TXTEnde_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXTEnde.TextChanged
         ' Text > "" holds for any non-empty text, so an empty box never gets the numeric warning.
         If TXTEnde.Text > "" Or TXTEnde.Text > vbNullString Then
-            If Not (IsNumeric(TXTEnde.Text)) Then
+            If Not (IsNumeric(TXTEnde.Text) And InStr(TXTEnde.Text, ",") = 0) Then
                 MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         End If
@@ -155,19 +155,26 @@ Partial Class FRMKALI2
 
     Private Sub ST0_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ST0.TextChanged
         ' The limit counts characters, so a sign or decimal point uses one of the four. An
-        ' over-long or non-numeric value stays in this box and only the warning is shown.
+        ' over-long or non-numeric value is cleared after the warning, as in the other boxes.
         If ST0.Text.Length > 4 Then
             MessageBox.Show(MDIRAMS.BEZ(47), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ST0.Text = ""
         End If
         ' IsNumeric follows the current culture but Val always reads a period as the decimal
-        ' point. So "1,5" can pass this check and still be read as 1 by the gap calculation.
-        If Not (IsNumeric(ST0.Text)) And Not (ST0.Text = vbNullString) Then
+        ' point, so a comma counts as not numeric here.
+        If Not (IsNumeric(ST0.Text) And InStr(ST0.Text, ",") = 0) And Not (ST0.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ST0.Text = ""
         End If
         If ST0.Text <> vbNullString Then
             ST1.Visible = True
             L1.Visible = True
+        Else
+            ST1.Visible = False
+            L1.Visible = False
         End If
+        ' The gap K1 to the second reading follows a change of the first.
+        ST1_TextChanged(sender, e)
 
         ' Step 0 is always equal to Val of the start value.
         STP0.Text = (Val(TXTEnde.Text) - Val(TXTAnfang.Text)) / 16 * 0 + Val(TXTAnfang.Text)
@@ -185,7 +192,7 @@ Partial Class FRMKALI2
             ' both checks and hides ST2 and L2. Then this call continues with the empty text.
             ST1.Text = ""
         End If
-        If Not (IsNumeric(ST1.Text)) And Not (ST1.Text = vbNullString) Then
+        If Not (IsNumeric(ST1.Text) And InStr(ST1.Text, ",") = 0) And Not (ST1.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST1.Text = ""
         End If
@@ -216,7 +223,7 @@ Partial Class FRMKALI2
             MessageBox.Show(MDIRAMS.BEZ(47), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST2.Text = ""
         End If
-        If Not (IsNumeric(ST2.Text)) And Not (ST2.Text = vbNullString) Then
+        If Not (IsNumeric(ST2.Text) And InStr(ST2.Text, ",") = 0) And Not (ST2.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST2.Text = ""
         End If
@@ -242,7 +249,7 @@ Partial Class FRMKALI2
             MessageBox.Show(MDIRAMS.BEZ(47), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST3.Text = ""
         End If
-        If Not (IsNumeric(ST3.Text)) And Not (ST3.Text = vbNullString) Then
+        If Not (IsNumeric(ST3.Text) And InStr(ST3.Text, ",") = 0) And Not (ST3.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST3.Text = ""
         End If
@@ -268,7 +275,7 @@ Partial Class FRMKALI2
             MessageBox.Show(MDIRAMS.BEZ(47), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST4.Text = ""
         End If
-        If Not (IsNumeric(ST4.Text)) And Not (ST4.Text = vbNullString) Then
+        If Not (IsNumeric(ST4.Text) And InStr(ST4.Text, ",") = 0) And Not (ST4.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST4.Text = ""
         End If
@@ -297,7 +304,7 @@ Partial Class FRMKALI2
             MessageBox.Show(MDIRAMS.BEZ(47), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST5.Text = ""
         End If
-        If Not (IsNumeric(ST5.Text)) And Not (ST5.Text = vbNullString) Then
+        If Not (IsNumeric(ST5.Text) And InStr(ST5.Text, ",") = 0) And Not (ST5.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
             ST5.Text = ""
@@ -324,7 +331,7 @@ Partial Class FRMKALI2
             MessageBox.Show(MDIRAMS.BEZ(47), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST6.Text = ""
         End If
-        If Not (IsNumeric(ST6.Text)) And Not (ST6.Text = vbNullString) Then
+        If Not (IsNumeric(ST6.Text) And InStr(ST6.Text, ",") = 0) And Not (ST6.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST6.Text = ""
         End If
@@ -350,7 +357,7 @@ Partial Class FRMKALI2
             MessageBox.Show(MDIRAMS.BEZ(47), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST7.Text = ""
         End If
-        If Not (IsNumeric(ST7.Text)) And Not (ST7.Text = vbNullString) Then
+        If Not (IsNumeric(ST7.Text) And InStr(ST7.Text, ",") = 0) And Not (ST7.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST7.Text = ""
         End If
@@ -376,7 +383,7 @@ Partial Class FRMKALI2
             MessageBox.Show(MDIRAMS.BEZ(47), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST8.Text = ""
         End If
-        If Not (IsNumeric(ST8.Text)) And Not (ST8.Text = vbNullString) Then
+        If Not (IsNumeric(ST8.Text) And InStr(ST8.Text, ",") = 0) And Not (ST8.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST8.Text = ""
         End If
@@ -402,7 +409,7 @@ Partial Class FRMKALI2
             MessageBox.Show(MDIRAMS.BEZ(47), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST9.Text = ""
         End If
-        If Not (IsNumeric(ST9.Text)) And Not (ST9.Text = vbNullString) Then
+        If Not (IsNumeric(ST9.Text) And InStr(ST9.Text, ",") = 0) And Not (ST9.Text = vbNullString) Then
             MessageBox.Show(MDIRAMS.BEZ(46), MDIRAMS.BEZ(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST9.Text = ""
         End If

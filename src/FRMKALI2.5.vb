@@ -13,7 +13,7 @@ Partial Public Class FRMKALI2
         End If
         ' Text <> Nothing is also false for an empty string, so an empty box passes without a
         ' message.
-        If Not (IsNumeric(ST10.Text)) And ST10.Text <> Nothing Then
+        If Not (IsNumeric(ST10.Text) And InStr(ST10.Text, ",") = 0) And ST10.Text <> Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST10.Text = ""
         End If
@@ -39,7 +39,7 @@ Partial Public Class FRMKALI2
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST11.Text = ""
         End If
-        If Not (IsNumeric(ST11.Text)) And ST11.Text <> Nothing Then
+        If Not (IsNumeric(ST11.Text) And InStr(ST11.Text, ",") = 0) And ST11.Text <> Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST11.Text = ""
         End If
@@ -64,7 +64,7 @@ Partial Public Class FRMKALI2
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST12.Text = ""
         End If
-        If Not (IsNumeric(ST12.Text)) And ST12.Text <> Nothing Then
+        If Not (IsNumeric(ST12.Text) And InStr(ST12.Text, ",") = 0) And ST12.Text <> Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST12.Text = ""
         End If
@@ -89,7 +89,7 @@ Partial Public Class FRMKALI2
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST13.Text = ""
         End If
-        If Not (IsNumeric(ST13.Text)) And ST13.Text <> Nothing Then
+        If Not (IsNumeric(ST13.Text) And InStr(ST13.Text, ",") = 0) And ST13.Text <> Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST13.Text = ""
         End If
@@ -114,7 +114,7 @@ Partial Public Class FRMKALI2
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST14.Text = ""
         End If
-        If Not (IsNumeric(ST14.Text)) And ST14.Text <> Nothing Then
+        If Not (IsNumeric(ST14.Text) And InStr(ST14.Text, ",") = 0) And ST14.Text <> Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST14.Text = ""
         End If
@@ -141,7 +141,7 @@ Partial Public Class FRMKALI2
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST15.Text = ""
         End If
-        If Not (IsNumeric(ST15.Text)) And ST15.Text <> Nothing Then
+        If Not (IsNumeric(ST15.Text) And InStr(ST15.Text, ",") = 0) And ST15.Text <> Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST15.Text = ""
         End If
@@ -171,7 +171,7 @@ Partial Public Class FRMKALI2
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST16.Text = ""
         End If
-        If Not (IsNumeric(ST16.Text)) And ST16.Text <> Nothing Then
+        If Not (IsNumeric(ST16.Text) And InStr(ST16.Text, ",") = 0) And ST16.Text <> Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST16.Text = ""
         End If
@@ -320,10 +320,9 @@ Partial Public Class FRMKALI2
                     Case 13
                         Byte9 = Byte9 + 15
                 End Select
-                ' The limit uses the same scaling. 2044 / 8 = 255.5 rounds to even 256, which
-                ' Convert.ToByte rejects with OverflowException, so the limit must stay at or
-                ' below 2043.
-                Dim mydec As Decimal = Math.Round(Val(TXTgrenzwert.Text) / 8, 0)
+                ' The limit uses the same scaling. 2044 / 8 = 255.5 rounds to even 256, so limits
+                ' from 2044 up give 255.
+                Dim mydec As Decimal = Math.Min(Math.Round(Val(TXTgrenzwert.Text) / 8, 0), 255)
                 Byte10 = System.Convert.ToByte(mydec)
 
                 If RBunterschreiten.Checked = True Then
@@ -452,9 +451,9 @@ Partial Public Class FRMKALI2
                         Byte9 = Byte9 + 15
                 End Select
 
-                ' The division applies to the text itself, so it is converted to a number first.
-                ' Int then drops the fraction toward minus infinity: 100 gives 12.
-                Byte10 = Int(Val(TXTminus.Text / 8)) 'minuswert
+                ' Val reads empty or non-numeric text as 0. Int then drops the fraction toward
+                ' minus infinity: 100 gives 12.
+                Byte10 = Int(Val(TXTminus.Text) / 8) 'minuswert
                 ', wenn add bisschen intergratorkonstante die so klein ist das man kaum was darein speichern
                 '          kann, wenn man den minimum anhebt
                 If RBsub.Checked = True Then
@@ -466,7 +465,7 @@ Partial Public Class FRMKALI2
                 End If
                 ' Val stops at a comma, so "1,5" still yields the integer part 1 here, even before
                 ' the comma is replaced below.
-                Byte11 = Byte11 + Int(Val(TXTfaktor.Text)) 'faktor , wenn add bisschen intergratorkonstante die so klein 
+                Byte11 = Byte11 + Math.Min(Int(Val(TXTfaktor.Text)), 15) 'faktor , wenn add bisschen intergratorkonstante die so klein 
                 '               ist das man kaum was darein speichern kann, wenn man den minimum anhebt
                 For i = 0 To TXTfaktor.Text.Length - 1
                     If TXTfaktor.Text.Substring(i, 1) = "," Then
@@ -476,8 +475,8 @@ Partial Public Class FRMKALI2
                     End If
                 Next
                 ' The fraction is stored in steps of about 1/256. Factor 1.5 gives Byte11 + 1 and
-                ' Byte12 = Round(0.5 / 0.0039063) = 128.
-                Byte12 = Math.Round((Val(TXTfaktor.Text) - Int((Val((TXTfaktor.Text))))) / 0.0039063, 0)
+                ' Byte12 = Round(0.5 / 0.0039063) = 128. Fractions from about 0.998 up give 255.
+                Byte12 = Math.Min(Math.Round((Val(TXTfaktor.Text) - Int((Val((TXTfaktor.Text))))) / 0.0039063, 0), 255)
 
 
                 'faktor

@@ -134,10 +134,8 @@ Partial Public Class FRMKALI3
                 End Select
 
                 ' Math.Round with 0 digits rounds halves to even, so a limit of 12 gives 1.5 and
-                ' becomes 2, and 20 gives 2.5 and also becomes 2. Convert.ToByte throws
-                ' OverflowException when the rounded result is outside 0 to 255, so limits from
-                ' 2044 upward fail.
-                b = Math.Round(Val(Me.TXTgrenzwert.Text) / 8, 0)
+                ' becomes 2, and 20 gives 2.5 and also becomes 2. Limits from 2044 upward give 255.
+                b = Math.Min(Math.Round(Val(Me.TXTgrenzwert.Text) / 8, 0), 255)
                 Byte16 = Convert.ToByte(b)
                 ' A falling-below rule carries its action in Byte17 and Byte18, an exceeding rule
                 ' in Byte19 and Byte20. In both, 32 means a fixed value (value / 8 follows) and 16
@@ -258,15 +256,14 @@ Partial Public Class FRMKALI3
                     Case 12
                         Byte15 = Byte15 + 14
                 End Select
-                ' The text is divided by 8 before Val sees it, so VB first converts the string to
-                ' Double. Empty or non-numeric text throws InvalidCastException here. Int
-                ' truncates, so 20 gives 2.5 and becomes 2, where the limit above rounds instead.
-                Byte16 = Int(Val(Me.TXTminus.Text / 8))
+                ' Val reads empty or non-numeric text as 0. Int truncates, so 20 gives 2.5 and
+                ' becomes 2, where the limit above rounds instead.
+                Byte16 = Int(Val(Me.TXTminus.Text) / 8)
                 If Me.RBsub.Checked = True Then Byte17 = 32 Else Byte17 = 16
-                ' The integer part of the factor shares this byte with the add/sub flag. It stays
-                ' in the low four bits only while it is under 16, for example add with 2.5 gives
-                ' 16 + 2 = 18.
-                Byte17 = Byte17 + Int(Val(Me.TXTfaktor.Text))
+                ' The integer part of the factor shares this byte with the add/sub flag. It is kept
+                ' under 16 so it stays in the low four bits, for example add with 2.5 gives 16 + 2
+                ' = 18.
+                Byte17 = Byte17 + Math.Min(Int(Val(Me.TXTfaktor.Text)), 15)
                 ' Val reads only "." as a decimal point, so "2,5" would read as 2 and lose the
                 ' fraction. Every comma is replaced on the first hit and written back to the box
                 ' before the fraction is taken.
@@ -278,9 +275,8 @@ Partial Public Class FRMKALI3
                     End If
                 Next
                 ' The fraction is counted in steps of about 1/256. A factor of 2.5 gives 0.5 /
-                ' 0.0039063, which rounds to 128. Fractions from about 0.999 upward round to 256,
-                ' which does not fit in a Byte.
-                Byte18 = Math.Round((Val(Me.TXTfaktor.Text) - Int(Val(Me.TXTfaktor.Text))) / 0.0039063, 0)
+                ' 0.0039063, which rounds to 128. Fractions from about 0.998 upward give 255.
+                Byte18 = Math.Min(Math.Round((Val(Me.TXTfaktor.Text) - Int(Val(Me.TXTfaktor.Text))) / 0.0039063, 0), 255)
             End If
         Else
             ' With no rule, the second frame is still sent, with bytes 14 to 19 all zero.
@@ -416,7 +412,7 @@ Partial Public Class FRMKALI3
         ' Both comparisons are true for any non-empty text, so an empty box skips the numeric
         ' check.
         If Me.TXTAnfang.Text > "" Or Me.TXTAnfang.Text > vbNullString Then
-            If Not IsNumeric(Me.TXTAnfang.Text) Then
+            If Not (IsNumeric(Me.TXTAnfang.Text) And InStr(Me.TXTAnfang.Text, ",") = 0) Then
                 MessageBox.Show(MDIRAMS.Bez(21), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             End If
@@ -437,6 +433,8 @@ Partial Public Class FRMKALI3
         ' The range start is mirrored to RAMSBASIC and FRMKALIkor3 on every keystroke.
         RAMSBASIC.MBA3.Text = Me.TXTAnfang.Text
         FRMKALIkor3.TXTAnfang.Text = Me.TXTAnfang.Text
+        ' The support points follow a change of the start.
+        TXTEnde_TextChanged(sender, e)
     End Sub
 
 
@@ -456,7 +454,7 @@ Partial Public Class FRMKALI3
 
     Private Sub TXTEnde_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTEnde.TextChanged
         If Me.TXTEnde.Text > "" Or Me.TXTEnde.Text > vbNullString Then
-            If Not IsNumeric(Me.TXTEnde.Text) Then
+            If Not (IsNumeric(Me.TXTEnde.Text) And InStr(Me.TXTEnde.Text, ",") = 0) Then
                 MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
@@ -474,7 +472,7 @@ Partial Public Class FRMKALI3
         FRMKALIkor3.TXTEnde.Text = Me.TXTEnde.Text
         ' The 17 support points divide the range evenly: start + (end - start) * k / 16. A range
         ' of 0 to 400 gives 0, 25, ..., 400. Val reads blank or non-numeric text as 0. These
-        ' update only when TXTEnde changes.
+        ' update when TXTEnde or TXTAnfang changes.
         Me.STP0.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 0) + Val(Me.TXTAnfang.Text)
         Me.STP1.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 1) + Val(Me.TXTAnfang.Text)
         Me.STP2.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 2) + Val(Me.TXTAnfang.Text)
@@ -582,12 +580,24 @@ Partial Public Class FRMKALI3
     ''' The warnings do not reject input. Any non-empty text reveals the next point row.
     ''' </summary>
     Private Sub ST0_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ST0.TextChanged
-        If Me.ST0.Text.Length > 4 Then MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        If Not IsNumeric(Me.ST0.Text) And Not Me.ST0.Text = vbNullString Then MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ' An over-long or non-numeric first reading is cleared after the message, as in the other
+        ' boxes. Clearing hides ST1 and L1 again, and K1 follows a change of the first reading.
+        If Me.ST0.Text.Length > 4 Then
+            MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Me.ST0.Text = vbNullString
+        End If
+        If Not (IsNumeric(Me.ST0.Text) And InStr(Me.ST0.Text, ",") = 0) And Not Me.ST0.Text = vbNullString Then
+            MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Me.ST0.Text = vbNullString
+        End If
         If Not Me.ST0.Text = vbNullString Then
             Me.ST1.Visible = True
             Me.L1.Visible = True
+        Else
+            Me.ST1.Visible = False
+            Me.L1.Visible = False
         End If
+        ST1_TextChanged(sender, e)
         ' With k = 0 this is always Val(TXTAnfang).
         Me.STP0.Text = ((Val(Me.TXTEnde.Text) - Val(Me.TXTAnfang.Text)) / 16 * 0) + Val(Me.TXTAnfang.Text)
     End Sub

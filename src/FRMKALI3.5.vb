@@ -31,7 +31,7 @@ Partial Public Class FRMKALI3
         ' In Visual Basic, comparing a string with Nothing treats Nothing as the empty string, so
         ' this test leaves out an empty box. Without it, clearing the box would itself raise the
         ' non-numeric warning, since IsNumeric("") is False.
-        If IsNumeric(ST1.Text) = False And ST1.Text <> Nothing Then
+        If (IsNumeric(ST1.Text) And InStr(ST1.Text, ",") = 0) = False And ST1.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -83,7 +83,7 @@ Partial Public Class FRMKALI3
             ST2.Text = ""
         End If
 
-        If IsNumeric(ST2.Text) = False And ST2.Text <> Nothing Then
+        If (IsNumeric(ST2.Text) And InStr(ST2.Text, ",") = 0) = False And ST2.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -118,7 +118,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST3.Text = ""
         End If
-        If IsNumeric(ST3.Text) = False And ST3.Text <> Nothing Then
+        If (IsNumeric(ST3.Text) And InStr(ST3.Text, ",") = 0) = False And ST3.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -151,7 +151,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST4.Text = ""
         End If
-        If IsNumeric(ST4.Text) = False And ST4.Text <> Nothing Then
+        If (IsNumeric(ST4.Text) And InStr(ST4.Text, ",") = 0) = False And ST4.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -183,7 +183,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST5.Text = ""
         End If
-        If IsNumeric(ST5.Text) = False And ST5.Text <> Nothing Then
+        If (IsNumeric(ST5.Text) And InStr(ST5.Text, ",") = 0) = False And ST5.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -215,7 +215,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST6.Text = ""
         End If
-        If IsNumeric(ST6.Text) = False And ST6.Text <> Nothing Then
+        If (IsNumeric(ST6.Text) And InStr(ST6.Text, ",") = 0) = False And ST6.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -243,7 +243,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST7.Text = ""
         End If
-        If IsNumeric(ST7.Text) = False And ST7.Text <> Nothing Then
+        If (IsNumeric(ST7.Text) And InStr(ST7.Text, ",") = 0) = False And ST7.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -271,7 +271,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST8.Text = ""
         End If
-        If IsNumeric(ST8.Text) = False And ST8.Text <> Nothing Then
+        If (IsNumeric(ST8.Text) And InStr(ST8.Text, ",") = 0) = False And ST8.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -299,7 +299,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST9.Text = ""
         End If
-        If IsNumeric(ST9.Text) = False And ST9.Text <> Nothing Then
+        If (IsNumeric(ST9.Text) And InStr(ST9.Text, ",") = 0) = False And ST9.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -327,7 +327,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST10.Text = ""
         End If
-        If IsNumeric(ST10.Text) = False And ST10.Text <> Nothing Then
+        If (IsNumeric(ST10.Text) And InStr(ST10.Text, ",") = 0) = False And ST10.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -355,7 +355,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST11.Text = ""
         End If
-        If IsNumeric(ST11.Text) = False And ST11.Text <> Nothing Then
+        If (IsNumeric(ST11.Text) And InStr(ST11.Text, ",") = 0) = False And ST11.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -383,7 +383,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST12.Text = ""
         End If
-        If IsNumeric(ST12.Text) = False And ST12.Text <> Nothing Then
+        If (IsNumeric(ST12.Text) And InStr(ST12.Text, ",") = 0) = False And ST12.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -411,7 +411,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST13.Text = ""
         End If
-        If IsNumeric(ST13.Text) = False And ST13.Text <> Nothing Then
+        If (IsNumeric(ST13.Text) And InStr(ST13.Text, ",") = 0) = False And ST13.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -439,7 +439,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST14.Text = ""
         End If
-        If IsNumeric(ST14.Text) = False And ST14.Text <> Nothing Then
+        If (IsNumeric(ST14.Text) And InStr(ST14.Text, ",") = 0) = False And ST14.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK
@@ -471,7 +471,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(message, caption, buttons, icon)
             ST15.Text = ""
         End If
-        If IsNumeric(ST15.Text) = False And ST15.Text <> Nothing Then
+        If (IsNumeric(ST15.Text) And InStr(ST15.Text, ",") = 0) = False And ST15.Text <> Nothing Then
             Dim message As String = MDIRAMS.Bez(46)
             Dim caption As String = MDIRAMS.Bez(134)
             Dim buttons As MessageBoxButtons = MessageBoxButtons.OK

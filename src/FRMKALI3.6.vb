@@ -12,7 +12,7 @@ Partial Public Class FRMKALI3
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST16.Text = ""
         End If
-        If Not IsNumeric(ST16.Text) And Not ST16.Text = Nothing Then
+        If Not (IsNumeric(ST16.Text) And InStr(ST16.Text, ",") = 0) And Not ST16.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ST16.Text = ""
         End If
@@ -101,34 +101,36 @@ Partial Public Class FRMKALI3
         Dim Z As Integer, CheckSumme As Byte
         Dim KOPFDATEN(20) As Byte
         Dim EMPFDAT(5) As Byte
+        ' The encoding below holds 0 to 2047, so the range is sent within those bounds.
+        Dim Anfang As Double = Math.Min(Math.Max(Val(TXTAnfang.Text), 0), 2047)
+        Dim Ende As Double = Math.Min(Math.Max(Val(TXTEnde.Text), 0), 2047)
         KOPFDATEN(0) = 115      's
         KOPFDATEN(1) = 54       '6
         ' A parameter must be selected, since SelectedIndex -1 cannot convert to Byte.
         KOPFDATEN(2) = CByte(CBparameter.SelectedIndex)
         ' Values above 255 are sent as the quotient by 8, the remainder and the flag '1', e.g.
-        ' 1000 gives 125, 0, '1'. Values above 2047 do not fit the quotient byte and fail the
-        ' conversion.
-        If Val(TXTAnfang.Text) > 255 Then
-            KOPFDATEN(3) = Int(Val(TXTAnfang.Text) / 8)
-            KOPFDATEN(4) = Val(TXTAnfang.Text) Mod 8
+        ' 1000 gives 125, 0, '1'.
+        If Anfang > 255 Then
+            KOPFDATEN(3) = Int(Anfang / 8)
+            KOPFDATEN(4) = Anfang Mod 8
             KOPFDATEN(5) = 49       '1
         Else
-            KOPFDATEN(3) = Val(TXTAnfang.Text)
+            KOPFDATEN(3) = Anfang
             KOPFDATEN(4) = 48       '0
             KOPFDATEN(5) = 48       '0
         End If
-        If Val(TXTEnde.Text) > 255 Then
-            KOPFDATEN(6) = Int(Val(TXTEnde.Text) / 8)
-            KOPFDATEN(7) = Val(TXTEnde.Text) Mod 8
+        If Ende > 255 Then
+            KOPFDATEN(6) = Int(Ende / 8)
+            KOPFDATEN(7) = Ende Mod 8
             KOPFDATEN(8) = 49       '1
         Else
-            KOPFDATEN(6) = Val(TXTEnde.Text)
+            KOPFDATEN(6) = Ende
             KOPFDATEN(7) = 48       '0
             KOPFDATEN(8) = 48       '0
         End If
         ' The unit fills bytes 9 to 19, so at most 11 characters fit. Shorter units are padded
         ' with '$'.
-        For Z = 9 To 9 + TXTunit.Text.Length - 1
+        For Z = 9 To 9 + Math.Min(TXTunit.Text.Length, 11) - 1
             KOPFDATEN(Z) = Asc(TXTunit.Text.Substring(Z - 9, 1))
         Next
         For Z = 9 + TXTunit.Text.Length To 19

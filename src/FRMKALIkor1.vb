@@ -18,7 +18,8 @@ Public Class FRMKALIkor1
     Private Sub CBback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBback.Click
         Me.Hide()
     End Sub
-    Private Sub FRMKALIkor1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FRMKALIkor1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        If Not Visible Then Exit Sub
         TextBox1.Text = MDIRAMS.Bez(43)
         TextBox2.Text = MDIRAMS.Bez(44)
         TextBox3.Text = MDIRAMS.Bez(45)
@@ -37,8 +38,7 @@ Public Class FRMKALIkor1
         CBparallel.Text = MDIRAMS.Bez(32)
         Button1.Text = MDIRAMS.Bez(31)
         CBback.Text = MDIRAMS.Bez(41)
-        ' These copies are taken only in Load. Load runs before the first display of this
-        ' instance, and Hide keeps the instance, so a later Show does not reload them from
+        ' These copies are taken each time the form is shown, so they follow later changes of
         ' FRMkali1.
         MB16(0) = FRMkali1.STP0.Text
         MB16(1) = FRMkali1.STP1.Text
@@ -102,8 +102,9 @@ Public Class FRMKALIkor1
         If FRMkali1.TXTkurve.Text = MDIRAMS.Bez(19) Then
             For i = 0 To 16
                 ' The text is converted to Double for this comparison. The first point whose MB16
-                ' exceeds the lab value closes the segment, and index1 is the point before it.
-                If MB16(i) > TXTlaborwert.Text Then
+                ' exceeds the lab value closes the segment, and index1 is the point before it. A
+                ' value at the end of the range takes the last segment.
+                If MB16(i) > TXTlaborwert.Text Or i = 16 Then
                     xstart = STP(i)
                     stw = STP(i - 1)
                     ystart = MB16(i)
@@ -114,7 +115,7 @@ Public Class FRMKALIkor1
             Next i
             ' The same search runs for the device value and gives the segment y2/y4 to y1/y3.
             For i = 0 To 16
-                If MB16(i) > TXTramswert.Text Then
+                If MB16(i) > TXTramswert.Text Or i = 16 Then
                     y1 = STP(i)
                     y2 = STP(i - 1)
                     y3 = MB16(i)
@@ -133,7 +134,8 @@ Public Class FRMKALIkor1
             B = Math.Round((100 / (y3 - y4)) * (TXTramswert.Text - y4), 0)
             delta = Math.Round(B * (y1 - 400 - (y2 - 400)) / 100 + (y2 - 400))
             ' B becomes the scale factor in percent, delta divided by A times 100. For 125 against
-            ' 150 this is about 83.33.
+            ' 150 this is about 83.33. An A of 0 gives no factor, and nothing is changed.
+            If A = 0 Then Exit Sub
             B = (100 / A) * delta
             For i = 0 To 16
                 ' Every point is scaled about 400, so a point at 400 stays where it is. With B =
@@ -142,7 +144,7 @@ Public Class FRMKALIkor1
             Next
         Else
             For i = 0 To 16
-                If MB16(i) > TXTlaborwert.Text Then
+                If MB16(i) > TXTlaborwert.Text Or i = 16 Then
                     xstart = STP(i)
                     stw = STP(i - 1)
                     ystart = MB16(i)
@@ -152,7 +154,7 @@ Public Class FRMKALIkor1
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > TXTramswert.Text Then
+                If MB16(i) > TXTramswert.Text Or i = 16 Then
                     y1 = STP(i)
                     y2 = STP(i - 1)
                     y3 = MB16(i)
@@ -164,6 +166,7 @@ Public Class FRMKALIkor1
             A = Math.Round(A * (xstart - 400 - (stw - 400)) / 100 + (stw - 400))
             B = Math.Round((100 / (y3 - y4)) * (TXTramswert.Text - y4), 0)
             delta = Math.Round(B * (y1 - 400 - (y2 - 400)) / 100 + (y2 - 400))
+            If A = 0 Then Exit Sub
             B = (100 / A) * delta
             For i = 0 To 16
                 STP(i) = Math.Round(((STP(i) - 400) / 100) * B, 0) + 400
@@ -204,7 +207,7 @@ Public Class FRMKALIkor1
         ' The two branches differ only in the sign of the DIFF steps in the rebuild loops.
         If FRMkali1.TXTkurve.Text = MDIRAMS.Bez(19) Then
             For i = 0 To 16
-                If MB16(i) > TXTlaborwert.Text Then
+                If MB16(i) > TXTlaborwert.Text Or i = 16 Then
                     xstart = STP(i)
                     stw = STP(i - 1)
                     ystart = MB16(i)
@@ -214,7 +217,7 @@ Public Class FRMKALIkor1
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > TXTramswert.Text Then
+                If MB16(i) > TXTramswert.Text Or i = 16 Then
                     y1 = STP(i)
                     y2 = STP(i - 1)
                     y3 = MB16(i)
@@ -242,7 +245,7 @@ Public Class FRMKALIkor1
             Next
         Else
             For i = 0 To 16
-                If MB16(i) > TXTlaborwert.Text Then
+                If MB16(i) > TXTlaborwert.Text Or i = 16 Then
                     xstart = STP(i)
                     stw = STP(i - 1)
                     ystart = MB16(i)
@@ -252,7 +255,7 @@ Public Class FRMKALIkor1
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > TXTramswert.Text Then
+                If MB16(i) > TXTramswert.Text Or i = 16 Then
                     y1 = STP(i)
                     y2 = STP(i - 1)
                     y3 = MB16(i)
@@ -308,24 +311,25 @@ Public Class FRMKALIkor1
             TXTlaborwert.Text = ""
         Else
             ' Accepted values must lie between TXTAnfang and TXTEnde inclusive. Both bounds are
-            ' read with Val.
-            If Val(TXTlaborwert.Text) > Val(TXTEnde.Text) Then
+            ' read with Val, the value with CDbl as the corrections read it. The buttons open only
+            ' when the other value is there too.
+            If CDbl(TXTlaborwert.Text) > Val(TXTEnde.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(23) & vbCrLf & MDIRAMS.Bez(24), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 CBganz.Enabled = False
                 CBpartiell.Enabled = False
                 CBparallel.Enabled = False
                 TXTlaborwert.Text = ""
             Else
-                If Val(TXTlaborwert.Text) < Val(TXTAnfang.Text) Then
+                If CDbl(TXTlaborwert.Text) < Val(TXTAnfang.Text) Then
                     MessageBox.Show(MDIRAMS.Bez(25) & vbCrLf & MDIRAMS.Bez(26), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     CBganz.Enabled = False
                     CBpartiell.Enabled = False
                     CBparallel.Enabled = False
                     TXTlaborwert.Text = ""
                 Else
-                    CBganz.Enabled = True
-                    CBpartiell.Enabled = True
-                    CBparallel.Enabled = True
+                    CBganz.Enabled = TXTramswert.Text > ""
+                    CBpartiell.Enabled = TXTramswert.Text > ""
+                    CBparallel.Enabled = TXTramswert.Text > ""
                 End If
             End If
         End If
@@ -338,23 +342,23 @@ Public Class FRMKALIkor1
             CBparallel.Enabled = False
             TXTramswert.Text = ""
         Else
-            If Val(TXTramswert.Text) > Val(TXTEnde.Text) Then
+            If CDbl(TXTramswert.Text) > Val(TXTEnde.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(23) & vbCrLf & MDIRAMS.Bez(24), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 CBganz.Enabled = False
                 CBpartiell.Enabled = False
                 CBparallel.Enabled = False
                 TXTramswert.Text = ""
             Else
-                If Val(TXTramswert.Text) < Val(TXTAnfang.Text) Then
+                If CDbl(TXTramswert.Text) < Val(TXTAnfang.Text) Then
                     MessageBox.Show(MDIRAMS.Bez(25) & vbCrLf & MDIRAMS.Bez(26), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     CBganz.Enabled = False
                     CBpartiell.Enabled = False
                     CBparallel.Enabled = False
                     TXTramswert.Text = ""
                 Else
-                    CBganz.Enabled = True
-                    CBpartiell.Enabled = True
-                    CBparallel.Enabled = True
+                    CBganz.Enabled = TXTlaborwert.Text > ""
+                    CBpartiell.Enabled = TXTlaborwert.Text > ""
+                    CBparallel.Enabled = TXTlaborwert.Text > ""
                 End If
             End If
         End If
@@ -376,7 +380,7 @@ Public Class FRMKALIkor1
         Dim xstart, stw, delta, ystart, ystw, y1, y2, y3, y4, A, B As Double
         If FRMkali1.TXTkurve.Text = MDIRAMS.Bez(19) Then
             For i = 0 To 16
-                If MB16(i) > TXTlaborwert.Text Then
+                If MB16(i) > TXTlaborwert.Text Or i = 16 Then
                     xstart = STP(i)
                     stw = STP(i - 1)
                     ystart = MB16(i)
@@ -386,7 +390,7 @@ Public Class FRMKALIkor1
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > TXTramswert.Text Then
+                If MB16(i) > TXTramswert.Text Or i = 16 Then
                     y1 = STP(i)
                     y2 = STP(i - 1)
                     y3 = MB16(i)
@@ -413,7 +417,7 @@ Public Class FRMKALIkor1
 
         Else
             For i = 0 To 16
-                If MB16(i) > TXTlaborwert.Text Then
+                If MB16(i) > TXTlaborwert.Text Or i = 16 Then
                     xstart = STP(i)
                     stw = STP(i - 1)
                     ystart = MB16(i)
@@ -423,7 +427,7 @@ Public Class FRMKALIkor1
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > TXTramswert.Text Then
+                If MB16(i) > TXTramswert.Text Or i = 16 Then
                     y1 = STP(i)
                     y2 = STP(i - 1)
                     y3 = MB16(i)

@@ -9,11 +9,12 @@ Public Class FRMKALIkor2
     Public DIFF(16) As Double
 
     ''' <summary>
-    ''' Load runs only on the first show of this instance. After Hide, the arrays are not reread
-    ''' when the form is shown again. Every source field must hold text convertible to Double.
+    ''' Runs each time the form is shown, so the arrays follow later changes of FRMKALI2. Every
+    ''' source field must hold text convertible to Double.
     ''' DIFF(0) stays 0.
     ''' </summary>
-    Private Sub FRMKALIkor2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FRMKALIkor2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        If Not Visible Then Exit Sub
         TextBox1.Text = MDIRAMS.Bez(43)
         TextBox2.Text = MDIRAMS.Bez(44)
         TextBox3.Text = MDIRAMS.Bez(45)
@@ -115,9 +116,9 @@ Public Class FRMKALIkor2
             nr = 0
             Do
                 ' Finds the first point whose MB16 exceeds the lab value, so MB16 must rise with
-                ' the index. The text is converted to Double for the comparison. A bracketing pair
-                ' nr - 1, nr exists only when MB16(0) <= value < MB16(16).
-                If MB16(nr) > TXTlaborwert.Text Then
+                ' the index. The text is converted to Double for the comparison. A value at the
+                ' end of the range takes the last pair 15, 16.
+                If MB16(nr) > TXTlaborwert.Text Or nr = 16 Then
                     vgSTP = STP(nr)
                     vgSTM = STP(nr - 1)
                     vgMBP = MB16(nr)
@@ -129,7 +130,7 @@ Public Class FRMKALIkor2
             Loop Until nr > 16
             nr = 0
             Do
-                If MB16(nr) > TXTramswert.Text Then
+                If MB16(nr) > TXTramswert.Text Or nr = 16 Then
                     nSTP = STP(nr)
                     nSTM = STP(nr - 1)
                     nMBP = MB16(nr)
@@ -149,8 +150,9 @@ Public Class FRMKALIkor2
             nA = Math.Round(100 / (nMBP - nMBM) * (TXTramswert.Text - nMBM), 0)
             nB = Math.Round(nA * (nSTP - ST0 - (nSTM - ST0)) / 100 + (nSTM - ST0))
             ' Ratio of the two offsets in percent. With vgB = 150 and nB = 165 the result is 110,
-            ' so every point moves 10 percent farther from ST0. A vgB of 0 gives an infinite
-            ' Double here, not an exception.
+            ' so every point moves 10 percent farther from ST0. A vgB of 0 gives no ratio, and
+            ' nothing is changed.
+            If vgB = 0 Then Exit Sub
             vgaall = 100 / vgB * nB
 
             nr = 0
@@ -163,7 +165,7 @@ Public Class FRMKALIkor2
         Else
             nr = 0
             Do
-                If MB16(nr) > TXTlaborwert.Text Then
+                If MB16(nr) > TXTlaborwert.Text Or nr = 16 Then
                     vgSTP = STP(nr)
                     vgSTM = STP(nr - 1)
                     vgMBP = MB16(nr)
@@ -175,7 +177,7 @@ Public Class FRMKALIkor2
             Loop Until nr > 16
             nr = 0
             Do
-                If MB16(nr) > TXTramswert.Text Then
+                If MB16(nr) > TXTramswert.Text Or nr = 16 Then
                     nSTP = STP(nr)
                     nSTM = STP(nr - 1)
                     nMBP = MB16(nr)
@@ -189,6 +191,7 @@ Public Class FRMKALIkor2
 
             nA = Math.Round(100 / (nMBP - nMBM) * (TXTramswert.Text - nMBM), 0)
             nB = Math.Round(nA * (nSTP - ST0 - (nSTM - ST0)) / 100 + (nSTM - ST0))
+            If vgB = 0 Then Exit Sub
             vgaall = 100 / vgB * nB
 
             nr = 0
@@ -238,7 +241,7 @@ Public Class FRMKALIkor2
         If FRMKALI2.TXTkurve.Text = MDIRAMS.Bez(19) Then
             nr = 0
             Do
-                If MB16(nr) > TXTlaborwert.Text Then
+                If MB16(nr) > TXTlaborwert.Text Or nr = 16 Then
                     vgSTP = STP(nr)
                     vgSTM = STP(nr - 1)
                     vgMBP = MB16(nr)
@@ -252,7 +255,7 @@ Public Class FRMKALIkor2
             Loop Until nr > 16
             nr = 0
             Do
-                If MB16(nr) > TXTramswert.Text Then
+                If MB16(nr) > TXTramswert.Text Or nr = 16 Then
                     nSTP = STP(nr)
                     nSTM = STP(nr - 1)
                     nMBP = MB16(nr)
@@ -282,7 +285,7 @@ Public Class FRMKALIkor2
         Else
             nr = 0
             Do
-                If MB16(nr) > TXTlaborwert.Text Then
+                If MB16(nr) > TXTlaborwert.Text Or nr = 16 Then
                     vgSTP = STP(nr)
                     vgSTM = STP(nr - 1)
                     vgMBP = MB16(nr)
@@ -295,7 +298,7 @@ Public Class FRMKALIkor2
 
             nr = 0
             Do
-                If MB16(nr) > TXTramswert.Text Then
+                If MB16(nr) > TXTramswert.Text Or nr = 16 Then
                     nSTP = STP(nr)
                     nSTM = STP(nr - 1)
                     nMBP = MB16(nr)
@@ -355,7 +358,7 @@ Public Class FRMKALIkor2
         If FRMKALI2.TXTkurve.Text = MDIRAMS.Bez(19) Then
             nr = 0
             Do
-                If MB16(nr) > TXTlaborwert.Text Then
+                If MB16(nr) > TXTlaborwert.Text Or nr = 16 Then
                     vgSTP = STP(nr)
                     vgSTM = STP(nr - 1)
                     vgMBP = MB16(nr)
@@ -367,7 +370,7 @@ Public Class FRMKALIkor2
             Loop Until nr > 16
             nr = 0
             Do
-                If MB16(nr) > TXTramswert.Text Then
+                If MB16(nr) > TXTramswert.Text Or nr = 16 Then
                     nSTP = STP(nr)
                     nSTM = STP(nr - 1)
                     nMBP = MB16(nr)
@@ -396,7 +399,7 @@ Public Class FRMKALIkor2
         Else
             nr = 0
             Do
-                If MB16(nr) > TXTlaborwert.Text Then
+                If MB16(nr) > TXTlaborwert.Text Or nr = 16 Then
                     vgSTP = STP(nr)
                     vgSTM = STP(nr - 1)
                     vgMBP = MB16(nr)
@@ -409,7 +412,7 @@ Public Class FRMKALIkor2
 
             nr = 0
             Do
-                If MB16(nr) > TXTramswert.Text Then
+                If MB16(nr) > TXTramswert.Text Or nr = 16 Then
                     nSTP = STP(nr)
                     nSTM = STP(nr - 1)
                     nMBP = MB16(nr)
@@ -470,27 +473,27 @@ Public Class FRMKALIkor2
             CBparallel.Enabled = False
             TXTlaborwert.Text = ""
         Else
-            ' Limits come from the Anfang and Ende fields, both read with Val. Out-of-range input
-            ' is cleared, and clearing disables the buttons again through TextChanged.
-            If Val(TXTlaborwert.Text) > Val(TXTEnde.Text) Then
+            ' Limits come from the Anfang and Ende fields, both read with Val; the value is read
+            ' with CDbl, as the corrections read it. Out-of-range input is cleared, and clearing
+            ' disables the buttons again through TextChanged.
+            If CDbl(TXTlaborwert.Text) > Val(TXTEnde.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(23) + vbCrLf + MDIRAMS.Bez(24), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 CBganz.Enabled = False
                 CBpartiell.Enabled = False
                 CBparallel.Enabled = False
                 TXTlaborwert.Text = ""
             Else
-                If Val(TXTlaborwert.Text) < Val(TXTAnfang.Text) Then
+                If CDbl(TXTlaborwert.Text) < Val(TXTAnfang.Text) Then
                     MessageBox.Show(MDIRAMS.Bez(25) + vbCrLf + MDIRAMS.Bez(26), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     CBganz.Enabled = False
                     CBpartiell.Enabled = False
                     CBparallel.Enabled = False
                     TXTlaborwert.Text = ""
                 Else
-                    ' Enables the buttons from this box alone; the other box is checked only in
-                    ' the TextChanged handlers.
-                    CBganz.Enabled = True
-                    CBpartiell.Enabled = True
-                    CBparallel.Enabled = True
+                    ' The buttons open only when the other box holds a value too.
+                    CBganz.Enabled = TXTramswert.Text > ""
+                    CBpartiell.Enabled = TXTramswert.Text > ""
+                    CBparallel.Enabled = TXTramswert.Text > ""
                 End If
             End If
         End If
@@ -506,23 +509,23 @@ Public Class FRMKALIkor2
             CBparallel.Enabled = False
             TXTramswert.Text = ""
         Else
-            If Val(TXTramswert.Text) > Val(TXTEnde.Text) Then
+            If CDbl(TXTramswert.Text) > Val(TXTEnde.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(23) + vbCrLf + MDIRAMS.Bez(24), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 CBganz.Enabled = False
                 CBpartiell.Enabled = False
                 CBparallel.Enabled = False
                 TXTramswert.Text = ""
             Else
-                If Val(TXTramswert.Text) < Val(TXTAnfang.Text) Then
+                If CDbl(TXTramswert.Text) < Val(TXTAnfang.Text) Then
                     MessageBox.Show(MDIRAMS.Bez(25) + vbCrLf + MDIRAMS.Bez(26), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     CBganz.Enabled = False
                     CBpartiell.Enabled = False
                     CBparallel.Enabled = False
                     TXTramswert.Text = ""
                 Else
-                    CBganz.Enabled = True
-                    CBpartiell.Enabled = True
-                    CBparallel.Enabled = True
+                    CBganz.Enabled = TXTlaborwert.Text > ""
+                    CBpartiell.Enabled = TXTlaborwert.Text > ""
+                    CBparallel.Enabled = TXTlaborwert.Text > ""
                 End If
             End If
         End If

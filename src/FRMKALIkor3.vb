@@ -8,11 +8,11 @@ Public Class FRMKALIkor3
     Public MB16(16) As Double
     Public DIFF(16) As Double
     ''' <summary>
-    ''' Load runs only the first time this instance is shown. Hide keeps the instance, so a later
-    ''' Show does not reread the arrays from FRMKALI3. CDbl throws if any of the source boxes holds
-    ''' non-numeric text.
+    ''' Runs each time the form is shown, so the arrays follow later changes of FRMKALI3. CDbl
+    ''' throws if any of the source boxes holds non-numeric text.
     ''' </summary>
-    Private Sub FRMKALIkor3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FRMKALIkor3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        If Not Visible Then Exit Sub
         TextBox1.Text = MDIRAMS.Bez(43)
         TextBox2.Text = MDIRAMS.Bez(44)
         TextBox3.Text = MDIRAMS.Bez(45)
@@ -118,7 +118,7 @@ Public Class FRMKALIkor3
             ' position of 0. The value must lie above MB16(0) so that i-1 is a valid index, and
             ' below MB16(16) so that a segment is found.
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTlaborwert.Text) Then
+                If MB16(i) > CDbl(TXTlaborwert.Text) Or i = 16 Then
                     V_STPa = STP(i)
                     V_STPd = STP(i - 1)
                     V_MB16a = MB16(i)
@@ -128,7 +128,7 @@ Public Class FRMKALIkor3
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTramswert.Text) Then
+                If MB16(i) > CDbl(TXTramswert.Text) Or i = 16 Then
                     V_STPe = STP(i)
                     V_STPs = STP(i - 1)
                     V_MB16b = MB16(i)
@@ -145,8 +145,9 @@ Public Class FRMKALIkor3
             ' Same interpolation for the instrument value, giving V_MB16 on the same offset scale.
             V_MBerg = Math.Round(100 / (V_MB16b - V_MB16c) * (CDbl(TXTramswert.Text) - V_MB16c), 0)
             V_MB16 = Math.Round(V_MBerg * ((V_STPe - 400) - (V_STPs - 400)) / 100 + (V_STPs - 400))
-            ' Ratio in percent between the two interpolated points, so V_STP must not be 0. With
-            ' 1200 and 1080 it is 111.11.
+            ' Ratio in percent between the two interpolated points. With 1200 and 1080 it is
+            ' 111.11. A V_STP of 0 gives no ratio, and nothing is changed.
+            If V_STP = 0 Then Exit Sub
             V_STPerg = 100 / V_STP * V_MB16
             For i = 0 To 16
                 ' Scales each point's distance from 400, so a point at 400 stays fixed. With the
@@ -157,7 +158,7 @@ Public Class FRMKALIkor3
         Else
             ' This branch computes exactly what the Bez(19) branch does.
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTlaborwert.Text) Then
+                If MB16(i) > CDbl(TXTlaborwert.Text) Or i = 16 Then
                     V_STPa = STP(i)
                     V_STPd = STP(i - 1)
                     V_MB16a = MB16(i)
@@ -167,7 +168,7 @@ Public Class FRMKALIkor3
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTramswert.Text) Then
+                If MB16(i) > CDbl(TXTramswert.Text) Or i = 16 Then
                     V_STPe = STP(i)
                     V_STPs = STP(i - 1)
                     V_MB16b = MB16(i)
@@ -179,6 +180,7 @@ Public Class FRMKALIkor3
             V_STP = Math.Round(V_k * ((V_STPa - 400) - (V_STPd - 400)) / 100 + (V_STPd - 400))
             V_MBerg = Math.Round(100 / (V_MB16b - V_MB16c) * (CDbl(TXTramswert.Text) - V_MB16c), 0)
             V_MB16 = Math.Round(V_MBerg * ((V_STPe - 400) - (V_STPs - 400)) / 100 + (V_STPs - 400))
+            If V_STP = 0 Then Exit Sub
             V_STPerg = 100 / V_STP * V_MB16
             For i = 0 To 16
                 STP(i) = Math.Round((STP(i) - 400) / 100 * V_STPerg, 0) + 400
@@ -237,7 +239,7 @@ Public Class FRMKALIkor3
 
         If FRMKALI3.TXTkurve.Text = MDIRAMS.Bez(19) Then
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTlaborwert.Text) Then
+                If MB16(i) > CDbl(TXTlaborwert.Text) Or i = 16 Then
                     V_STPa = STP(i)
                     V_STPd = STP(i - 1)
                     V_MB16a = MB16(i)
@@ -248,7 +250,7 @@ Public Class FRMKALIkor3
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTramswert.Text) Then
+                If MB16(i) > CDbl(TXTramswert.Text) Or i = 16 Then
                     V_STPe = STP(i)
                     V_STPs = STP(i - 1)
                     V_MB16b = MB16(i)
@@ -277,7 +279,7 @@ Public Class FRMKALIkor3
             Next i
         Else
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTlaborwert.Text) Then
+                If MB16(i) > CDbl(TXTlaborwert.Text) Or i = 16 Then
                     V_STPa = STP(i)
                     V_STPd = STP(i - 1)
                     V_MB16a = MB16(i)
@@ -287,7 +289,7 @@ Public Class FRMKALIkor3
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTramswert.Text) Then
+                If MB16(i) > CDbl(TXTramswert.Text) Or i = 16 Then
                     V_STPe = STP(i)
                     V_STPs = STP(i - 1)
                     V_MB16b = MB16(i)
@@ -346,16 +348,16 @@ Public Class FRMKALIkor3
             CBparallel.Enabled = False
             TXTlaborwert.Text = ""
         Else
-            ' Val reads up to the first character it cannot parse and uses '.' as the decimal
-            ' point. IsNumeric and CDbl follow the current culture instead.
-            If Val(TXTlaborwert.Text) > Val(TXTEnde.Text) Then
+            ' The value is read with CDbl, as IsNumeric and the corrections read it, in the current
+            ' culture. The buttons open only when the other value is there too.
+            If CDbl(TXTlaborwert.Text) > Val(TXTEnde.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(23) & vbCrLf & MDIRAMS.Bez(24), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 CBganz.Enabled = False
                 CBpartiell.Enabled = False
                 CBparallel.Enabled = False
 
                 TXTlaborwert.Text = ""
-            ElseIf Val(TXTlaborwert.Text) < Val(TXTAnfang.Text) Then
+            ElseIf CDbl(TXTlaborwert.Text) < Val(TXTAnfang.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(25) & vbCrLf & MDIRAMS.Bez(26), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 CBganz.Enabled = False
                 CBpartiell.Enabled = False
@@ -363,9 +365,9 @@ Public Class FRMKALIkor3
 
                 TXTlaborwert.Text = ""
             Else
-                CBganz.Enabled = True
-                CBpartiell.Enabled = True
-                CBparallel.Enabled = True
+                CBganz.Enabled = TXTramswert.Text > ""
+                CBpartiell.Enabled = TXTramswert.Text > ""
+                CBparallel.Enabled = TXTramswert.Text > ""
             End If
         End If
     End Sub
@@ -380,22 +382,22 @@ Public Class FRMKALIkor3
             CBparallel.Enabled = False
             TXTramswert.Text = ""
         Else
-            If Val(TXTramswert.Text) > Val(TXTEnde.Text) Then
+            If CDbl(TXTramswert.Text) > Val(TXTEnde.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(23) & vbCrLf & MDIRAMS.Bez(24), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 CBganz.Enabled = False
                 CBpartiell.Enabled = False
                 CBparallel.Enabled = False
                 TXTramswert.Text = ""
-            ElseIf Val(TXTramswert.Text) < Val(TXTAnfang.Text) Then
+            ElseIf CDbl(TXTramswert.Text) < Val(TXTAnfang.Text) Then
                 MessageBox.Show(MDIRAMS.Bez(25) & vbCrLf & MDIRAMS.Bez(26), MDIRAMS.Bez(22), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 CBganz.Enabled = False
                 CBpartiell.Enabled = False
                 CBparallel.Enabled = False
                 TXTramswert.Text = ""
             Else
-                CBganz.Enabled = True
-                CBpartiell.Enabled = True
-                CBparallel.Enabled = True
+                CBganz.Enabled = TXTlaborwert.Text > ""
+                CBpartiell.Enabled = TXTlaborwert.Text > ""
+                CBparallel.Enabled = TXTlaborwert.Text > ""
             End If
         End If
     End Sub
@@ -430,7 +432,7 @@ Public Class FRMKALIkor3
 
         If FRMKALI3.TXTkurve.Text = MDIRAMS.Bez(19) Then
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTlaborwert.Text) Then
+                If MB16(i) > CDbl(TXTlaborwert.Text) Or i = 16 Then
                     V_STPa = STP(i)
                     V_STPd = STP(i - 1)
                     V_MB16a = MB16(i)
@@ -440,7 +442,7 @@ Public Class FRMKALIkor3
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTramswert.Text) Then
+                If MB16(i) > CDbl(TXTramswert.Text) Or i = 16 Then
                     V_STPe = STP(i)
                     V_STPs = STP(i - 1)
                     V_MB16b = MB16(i)
@@ -478,7 +480,7 @@ Public Class FRMKALIkor3
         Else
             ' This branch computes exactly what the Bez(19) branch does.
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTlaborwert.Text) Then
+                If MB16(i) > CDbl(TXTlaborwert.Text) Or i = 16 Then
                     V_STPa = STP(i)
                     V_STPd = STP(i - 1)
                     V_MB16a = MB16(i)
@@ -488,7 +490,7 @@ Public Class FRMKALIkor3
                 End If
             Next i
             For i = 0 To 16
-                If MB16(i) > CDbl(TXTramswert.Text) Then
+                If MB16(i) > CDbl(TXTramswert.Text) Or i = 16 Then
                     V_STPe = STP(i)
                     V_STPs = STP(i - 1)
                     V_MB16b = MB16(i)

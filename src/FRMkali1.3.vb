@@ -10,7 +10,7 @@ Partial Public Class FRMkali1
         ' Both comparisons are true only for non-empty text, since Nothing compares equal to "" as
         ' a string; an empty start therefore gets no numeric warning.
         If TXTAnfang.Text > "" Or TXTAnfang.Text > Nothing Then
-            If Not IsNumeric(TXTAnfang.Text) Then MessageBox.Show(MDIRAMS.Bez(21), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Not (IsNumeric(TXTAnfang.Text) And InStr(TXTAnfang.Text, ",") = 0) Then MessageBox.Show(MDIRAMS.Bez(21), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         ' The text is kept, so the warning repeats on every keystroke while it is longer than 4
         ' characters.
@@ -28,6 +28,8 @@ Partial Public Class FRMkali1
         End If
         FRMKALIkor1.TXTAnfang.Text = TXTAnfang.Text
         RAMSBASIC.MBA1.Text = TXTAnfang.Text
+        ' The setpoints follow a change of the start.
+        TXTEnde_TextChanged(sender, e)
         '------------------------------------------------------------------------------------------------------------------------------------
     End Sub
 
@@ -52,13 +54,13 @@ Partial Public Class FRMkali1
     End Sub
 
     ''' <summary>
-    ''' Setpoints are computed only here (STP0 also in the ST0 handler), so changing the start later
-    ''' leaves STP1–STP16 as they were until the end is edited again.
+    ''' Setpoints are computed here (STP0 also in the ST0 handler), for a change of the end and,
+    ''' through the start's handler, of the start.
     ''' </summary>
     Private Sub TXTEnde_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTEnde.TextChanged
 
         If TXTEnde.Text > "" Or TXTEnde.Text > Nothing Then
-            If Not IsNumeric(TXTEnde.Text) Then MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            If Not (IsNumeric(TXTEnde.Text) And InStr(TXTEnde.Text, ",") = 0) Then MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
 
         If TXTEnde.Text.Length > 4 Then
@@ -192,24 +194,26 @@ Partial Public Class FRMkali1
     End Sub
 
     Private Sub ST0_TextChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ST0.TextChanged
-        ' Unlike ST1–ST8, an over-long or non-numeric first reading is left in the box, so the
-        ' message repeats on each further keystroke.
+        ' As in ST1–ST8, an over-long or non-numeric first reading is cleared after the message.
         If ST0.Text.Length > 4 Then
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-
+            ST0.Text = ""
             ' wert eingabe
         End If
         ' An empty box equals Nothing in a VB string comparison, so clearing ST0 shows no message.
-        If Not IsNumeric(ST0.Text) And Not ST0.Text = Nothing Then
+        If Not (IsNumeric(ST0.Text) And InStr(ST0.Text, ",") = 0) And Not ST0.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ST0.Text = ""
         End If
-        ' There is no else branch, so clearing ST0 leaves ST1 and L1 open; only a parameter reset
-        ' hides them.
+        ' Clearing ST0 hides ST1 and L1 again, and K1 follows a change of the first reading.
         If Not ST0.Text = Nothing Then
             ST1.Visible = True
             L1.Visible = True
-
+        Else
+            ST1.Visible = False
+            L1.Visible = False
         End If
+        ST1_TextChanged(sender, e)
         ' Multiplying by 0 makes STP0 just Val(TXTAnfang.Text), so this refreshes STP0 after a
         ' later change of the start value.
         STP0.Text = (Val(TXTEnde.Text) - Val(TXTAnfang.Text)) / 16 * 0 + Val(TXTAnfang.Text)
@@ -231,7 +235,7 @@ Partial Public Class FRMkali1
             ' same way.
             ST1.Text = ""
         End If
-        If Not IsNumeric(ST1.Text) And Not ST1.Text = Nothing Then
+        If Not (IsNumeric(ST1.Text) And InStr(ST1.Text, ",") = 0) And Not ST1.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST1.Text = ""
         End If
@@ -266,7 +270,7 @@ Partial Public Class FRMkali1
             ST2.Text = ""
         End If
 
-        If Not IsNumeric(ST2.Text) And Not ST2.Text = Nothing Then
+        If Not (IsNumeric(ST2.Text) And InStr(ST2.Text, ",") = 0) And Not ST2.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST2.Text = ""
         End If
@@ -292,7 +296,7 @@ Partial Public Class FRMkali1
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST3.Text = ""
         End If
-        If Not IsNumeric(ST3.Text) And Not ST3.Text = Nothing Then
+        If Not (IsNumeric(ST3.Text) And InStr(ST3.Text, ",") = 0) And Not ST3.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST3.Text = ""
         End If
@@ -318,7 +322,7 @@ Partial Public Class FRMkali1
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST4.Text = ""
         End If
-        If Not IsNumeric(ST4.Text) And Not ST4.Text = Nothing Then
+        If Not (IsNumeric(ST4.Text) And InStr(ST4.Text, ",") = 0) And Not ST4.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST4.Text = ""
         End If
@@ -344,7 +348,7 @@ Partial Public Class FRMkali1
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST5.Text = ""
         End If
-        If Not IsNumeric(ST5.Text) And Not ST5.Text = Nothing Then
+        If Not (IsNumeric(ST5.Text) And InStr(ST5.Text, ",") = 0) And Not ST5.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST5.Text = ""
         End If
@@ -370,7 +374,7 @@ Partial Public Class FRMkali1
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST6.Text = ""
         End If
-        If Not IsNumeric(ST6.Text) And Not ST6.Text = Nothing Then
+        If Not (IsNumeric(ST6.Text) And InStr(ST6.Text, ",") = 0) And Not ST6.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST6.Text = ""
         End If
@@ -396,7 +400,7 @@ Partial Public Class FRMkali1
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST7.Text = ""
         End If
-        If Not IsNumeric(ST7.Text) And Not ST7.Text = Nothing Then
+        If Not (IsNumeric(ST7.Text) And InStr(ST7.Text, ",") = 0) And Not ST7.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST7.Text = ""
         End If
@@ -422,7 +426,7 @@ Partial Public Class FRMkali1
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST8.Text = ""
         End If
-        If Not IsNumeric(ST8.Text) And Not ST8.Text = Nothing Then
+        If Not (IsNumeric(ST8.Text) And InStr(ST8.Text, ",") = 0) And Not ST8.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST8.Text = ""
         End If

@@ -20,7 +20,7 @@ Partial Public Class FRMkali1
 
         ' An empty Text equals Nothing in a Visual Basic string comparison, so a cleared field
         ' passes this check.
-        If Not IsNumeric(ST9.Text) And Not ST9.Text = Nothing Then
+        If Not (IsNumeric(ST9.Text) And InStr(ST9.Text, ",") = 0) And Not ST9.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST9.Text = ""
         End If
@@ -56,7 +56,7 @@ Partial Public Class FRMkali1
             ST10.Text = ""
         End If
 
-        If Not IsNumeric(ST10.Text) And Not ST10.Text = Nothing Then
+        If Not (IsNumeric(ST10.Text) And InStr(ST10.Text, ",") = 0) And Not ST10.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST10.Text = ""
         End If
@@ -88,7 +88,7 @@ Partial Public Class FRMkali1
             ST11.Text = ""
         End If
 
-        If Not IsNumeric(ST11.Text) And Not ST11.Text = Nothing Then
+        If Not (IsNumeric(ST11.Text) And InStr(ST11.Text, ",") = 0) And Not ST11.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST11.Text = ""
         End If
@@ -120,7 +120,7 @@ Partial Public Class FRMkali1
             ST12.Text = ""
         End If
 
-        If Not IsNumeric(ST12.Text) And Not ST12.Text = Nothing Then
+        If Not (IsNumeric(ST12.Text) And InStr(ST12.Text, ",") = 0) And Not ST12.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST12.Text = ""
         End If
@@ -153,7 +153,7 @@ Partial Public Class FRMkali1
             ST13.Text = ""
         End If
 
-        If Not IsNumeric(ST13.Text) And Not ST13.Text = Nothing Then
+        If Not (IsNumeric(ST13.Text) And InStr(ST13.Text, ",") = 0) And Not ST13.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST13.Text = ""
         End If
@@ -186,7 +186,7 @@ Partial Public Class FRMkali1
             ST14.Text = ""
         End If
 
-        If Not IsNumeric(ST14.Text) And Not ST14.Text = Nothing Then
+        If Not (IsNumeric(ST14.Text) And InStr(ST14.Text, ",") = 0) And Not ST14.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST14.Text = ""
         End If
@@ -219,7 +219,7 @@ Partial Public Class FRMkali1
             ST15.Text = ""
         End If
 
-        If Not IsNumeric(ST15.Text) And Not ST15.Text = Nothing Then
+        If Not (IsNumeric(ST15.Text) And InStr(ST15.Text, ",") = 0) And Not ST15.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST15.Text = ""
         End If
@@ -255,7 +255,7 @@ Partial Public Class FRMkali1
             ST16.Text = ""
         End If
 
-        If Not IsNumeric(ST16.Text) And Not ST16.Text = Nothing Then
+        If Not (IsNumeric(ST16.Text) And InStr(ST16.Text, ",") = 0) And Not ST16.Text = Nothing Then
             MessageBox.Show(MDIRAMS.Bez(46), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST16.Text = ""
         End If
@@ -416,9 +416,8 @@ Partial Public Class FRMkali1
                 End Select
 
                 ' Math.Round rounds halves to the even neighbour. Example: 1004 / 8 = 125.5 gives
-                ' 126, but 1012 / 8 = 126.5 also gives 126. Convert.ToByte throws for results
-                ' above 255.
-                ff = Round(Val(TXTgrenzwert.Text) / 8, 0)
+                ' 126, but 1012 / 8 = 126.5 also gives 126. Limits from 2044 up give 255.
+                ff = Math.Min(Round(Val(TXTgrenzwert.Text) / 8, 0), 255)
                 Byte4 = Convert.ToByte(ff)
 
                 If RBunterschreiten.Checked Then
@@ -544,7 +543,7 @@ Partial Public Class FRMkali1
                 End Select
 
                 ' This truncates instead of rounding. Example: 1007 / 8 = 125.875 gives 125.
-                Byte4 = Int(Val(TXTminus.Text / 8))
+                Byte4 = Int(Val(TXTminus.Text) / 8)
 
                 If RBsub.Checked Then
                     Byte5 = 32
@@ -552,9 +551,9 @@ Partial Public Class FRMkali1
                     Byte5 = 16
                 End If
 
-                ' The integer part of the factor is added onto the 16 or 32 flag. An integer part
-                ' of 16 or more carries into the flag bits.
-                Byte5 = Byte5 + Int(Val(TXTfaktor.Text))
+                ' The integer part of the factor is added onto the 16 or 32 flag. It is kept under
+                ' 16, so it does not carry into the flag bits.
+                Byte5 = Byte5 + Math.Min(Int(Val(TXTfaktor.Text)), 15)
 
                 ' Val reads only a period as the decimal point, so "1,5" would give a fraction of
                 ' 0 below. The replacement must happen before the fraction is computed. It also
@@ -568,8 +567,8 @@ Partial Public Class FRMkali1
                 Next
 
                 ' The fraction is sent in steps of about 1/256. Example: a factor of 1.5 gives 0.5
-                ' / 0.0039063 = 128.
-                Byte6 = Round(Round(((Val(TXTfaktor.Text)) - Int(Val(TXTfaktor.Text))) / 0.0039063, 0), 0)
+                ' / 0.0039063 = 128. Fractions from about 0.998 up give 255.
+                Byte6 = Math.Min(Round(Round(((Val(TXTfaktor.Text)) - Int(Val(TXTfaktor.Text))) / 0.0039063, 0), 0), 255)
 
             End If
         Else

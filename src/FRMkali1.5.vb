@@ -17,8 +17,8 @@ Partial Public Class FRMkali1
 
         ' Snaps the start point to the nearest multiple of 8 and writes it back before ST1 is
         ' compared, e.g. 13 becomes 16. Math.Round rounds halves to even, so 12 gives 16 and 20
-        ' also gives 16. Text that is not a number throws here, unlike the Val calls below.
-        ST0.Text = Round(ST0.Text / 8) * 8
+        ' also gives 16. Val reads text that is not a number as 0, as in the calls below.
+        ST0.Text = Round(Val(ST0.Text) / 8) * 8
 
         'ST1
         If Val(ST1.Text) > Val(ST0.Text) Then
@@ -423,36 +423,36 @@ Partial Public Class FRMkali1
         Dim LRC As Byte
         Dim sendarray(20) As Byte
         Dim empfang(5) As Byte
+        ' The encoding below holds 0 to 2047, so the range is sent within those bounds.
+        Dim Anfang As Double = Math.Min(Math.Max(Val(TXTAnfang.Text), 0), 2047)
+        Dim Ende As Double = Math.Min(Math.Max(Val(TXTEnde.Text), 0), 2047)
         sendarray(0) = 115 's
         sendarray(1) = 52 '4
         ' SelectedIndex is -1 when nothing is chosen, which does not fit a Byte and throws.
         sendarray(2) = CBparameter.SelectedIndex
         ' Above 255 the value is split into quotient and remainder by 8 with flag '1', e.g. 300
-        ' gives 37, 4, '1'. Otherwise the value goes in byte 3 followed by '0', '0'. From 2048
-        ' upward Int(v / 8) exceeds 255 and the Byte assignment throws; negative values throw as
-        ' well.
-        If Val(TXTAnfang.Text) > 255 Then
-            sendarray(3) = Int(Val(TXTAnfang.Text) / 8)
-            sendarray(4) = Val(TXTAnfang.Text) Mod 8
+        ' gives 37, 4, '1'. Otherwise the value goes in byte 3 followed by '0', '0'.
+        If Anfang > 255 Then
+            sendarray(3) = Int(Anfang / 8)
+            sendarray(4) = Anfang Mod 8
             sendarray(5) = 49 '1
         Else
-            sendarray(3) = Val(TXTAnfang.Text)
+            sendarray(3) = Anfang
             sendarray(4) = 48
             sendarray(5) = 48
         End If
         ' The end value uses the same encoding as the start value.
-        If Val(TXTEnde.Text) > 255 Then
-            sendarray(6) = Int(Val(TXTEnde.Text) / 8)
-            sendarray(7) = Val(TXTEnde.Text) Mod 8
+        If Ende > 255 Then
+            sendarray(6) = Int(Ende / 8)
+            sendarray(7) = Ende Mod 8
             sendarray(8) = 49 '1
         Else
-            sendarray(6) = Val(TXTEnde.Text)
+            sendarray(6) = Ende
             sendarray(7) = 48
             sendarray(8) = 48
         End If
-        ' There is room for 11 unit characters. A 12th lands on byte 20 and is overwritten by the
-        ' checksum; a 13th is past the array and throws.
-        For i = 9 To 9 + TXTunit.Text.Length - 1
+        ' There is room for 11 unit characters; any further ones are not sent.
+        For i = 9 To 9 + Math.Min(TXTunit.Text.Length, 11) - 1
             sendarray(i) = Asc(TXTunit.Text.Substring(i - 9, 1))
         Next
         ' Pads the rest of the unit field with '$'. With 11 or more characters this loop does not

@@ -19,10 +19,9 @@ Partial Public Class FRMKALI3
         Dim EINS As Boolean = True
 
         ' Math.Round uses banker's rounding, so a midpoint goes to the even multiple: 12 / 8 = 1.5
-        ' gives 16, and 20 / 8 = 2.5 also gives 16. CDbl throws on empty or non-numeric text, so
-        ' this line must see a number before any check runs. The rounded value is written back
-        ' before ST1 is compared against it.
-        ST0.Text = CStr(Round(CDbl(ST0.Text) / 8) * 8)
+        ' gives 16, and 20 / 8 = 2.5 also gives 16. Val reads empty or non-numeric text as 0. The
+        ' rounded value is written back before ST1 is compared against it.
+        ST0.Text = CStr(Round(Val(ST0.Text) / 8) * 8)
 
 
         ' Equal neighbours count as not rising, so a flat curve is treated as falling. Val reads

@@ -53,6 +53,41 @@ Public Class KaliTests
         Assert.That(Feld(F, "ST5").BackColor, [Is].EqualTo(Drawing.Color.LightPink))
     End Sub
 
+    <Test> Public Sub ErsterPunktLeerOderGeaendert()
+        For n As Integer = 1 To 3
+            Dim F = Oeffnen(n)
+            Kurve(F, Function(i) 400 + 50 * i)
+            Feld(F, "ST0").Text = "408"
+            Assert.That(Feld(F, "K1").Text, [Is].EqualTo("42"), "gap follows the first point, calibration " & n)
+            Feld(F, "ST0").Text = ""
+            Assert.That(Feld(F, "ST1").Visible, [Is].False, "calibration " & n)
+            Using d As New Dialoge()
+                Feld(F, "CBok").PerformClick()
+                Assert.That(d.Texte, [Has].Some.Contains(Bez(53)), "calibration " & n)
+            End Using
+            Assert.That(Feld(F, "ST0").Text, [Is].EqualTo("0"), "calibration " & n)
+        Next
+    End Sub
+
+    <Test> Public Sub DezimalkommaWirdAlsKeineZahlGemeldet()
+        For n As Integer = 1 To 3
+            Dim F = Oeffnen(n)
+            Using d As New Dialoge()
+                Feld(F, "TXTAnfang").Text = "2,5"
+                Assert.That(d.Texte, [Has].Member(Bez(21)), "calibration " & n)
+                Feld(F, "TXTAnfang").Text = "0"
+                Feld(F, "TXTEnde").Text = "1,5"
+                Assert.That(d.Texte, [Has].Member(Bez(46)), "calibration " & n)
+            End Using
+            Kurve(F, Function(i) 400 + 50 * i)
+            Using d As New Dialoge()
+                Feld(F, "ST3").Text = "5,5"
+                Assert.That(d.Texte, [Is].EqualTo({Bez(46)}), "calibration " & n)
+            End Using
+            Assert.That(Feld(F, "ST3").Text, [Is].Empty, "calibration " & n)
+        Next
+    End Sub
+
     <Test> Public Sub Kalibrierung3MeldetZuGrosseSchritte()
         Using d As New Dialoge()
             Kurve(Oeffnen(3), Function(i) If(i = 0, 400, 720 + 10 * i))
@@ -85,6 +120,43 @@ Public Class KaliTests
         Assert.That(Gesendet("73-31"), [Does].StartWith("73-31-71-32"))
         Assert.That(Gesendet("73-37"), [Does].StartWith("73-37-23-0A-11-80-00-00-00"))
         Assert.That(Feld(F, "TXTfaktor").Text, [Is].EqualTo("1.5"))
+    End Sub
+
+    ''' <summary>
+    ''' Empty minus value, factor 1.999, limit 2047, range -5..3000 and a unit of 13 characters:
+    ''' every value is sent within its byte, for each of the three curves.
+    ''' </summary>
+    <Test> Public Sub NachbehandlungUndKopfMitRandwerten()
+        For n As Integer = 1 To 3
+            Dim F = Oeffnen(n)
+            Kurve(F, Function(i) 400 + 50 * i)
+            Feld(F, "RBnachja").Checked = True
+            Feld(F, "RBlin").Checked = True
+            Feld(F, "CBlinpara").SelectedIndex = 2
+            Feld(F, "TXTminus").Text = ""
+            Feld(F, "TXTfaktor").Text = "1.999"
+            Feld(F, "RBadd").Checked = True
+            Feld(F, "CBschreiben").PerformClick()
+            Dim Bytes = Gesendet("73-37").Split("-"c).Skip(6 * n - 3).Take(3)
+            Assert.That(Bytes, [Is].EqualTo({"00", "11", "FF"}), "calibration " & n)
+            Oeffnen(n)
+            Using d As New Dialoge()
+                Feld(F, "TXTAnfang").Text = "-5"
+                Feld(F, "TXTEnde").Text = "3000"
+                Feld(F, "TXTunit").Text = "Wassergehalt %"
+                Feld(F, "CBok").PerformClick()
+            End Using
+            Feld(F, "RBnachja").Checked = True
+            Feld(F, "RBgk").Checked = True
+            Feld(F, "CBvonparameter").SelectedIndex = 0
+            Feld(F, "TXTgrenzwert").Text = "2047"
+            Feld(F, "RBFestwert").Checked = True
+            Feld(F, "TXTfestwert").Text = "800"
+            Feld(F, "RBueberschreiten").Checked = True
+            Feld(F, "CBschreiben").PerformClick()
+            Assert.That(Gesendet("73-37").Split("-"c)(6 * n - 3), [Is].EqualTo("FF"), "limit, calibration " & n)
+            Assert.That(Gesendet("73-3" & (3 + n)), [Does].StartWith("73-3" & (3 + n) & "-01-00-30-30-FF-07-31-57-61-73-73-65-72-67-65-68-61-6C-"), "header, calibration " & n)
+        Next
     End Sub
 
     ''' <summary>
@@ -126,6 +198,59 @@ Public Class KaliTests
         Assert.That(Gesendet("73-3" & n), [Does].StartWith("73-3" & n & "-61-" & (Punkte(0) \ 8).ToString("X2")))
         RAMSBASIC.CBlesen.PerformClick()
         Assert.That(CType(Feld(RAMSBASIC, "KRU" & n), TextBox).Text, [Is].EqualTo(RAMSUnits))
+    End Sub
+
+    ''' <summary>Opens correction n for the curve 400, 450, ... 1200 over 0..160 written to the sensor.</summary>
+    Private Function Korrekturformular(ByVal n As Integer) As Form
+        Dim F = Oeffnen(n)
+        Kurve(F, Function(i) 400 + 50 * i)
+        Feld(F, "CBschreiben").PerformClick()
+        RAMSBASIC.CBlesen.PerformClick()
+        CType(Feld(RAMSBASIC, "CBkorr" & n), Button).PerformClick()
+        Return Formular("FRMKALIkor" & n)
+    End Function
+
+    ''' <summary>
+    ''' The whole-curve correction at the ends of the range: a lab value at the end takes the last
+    ''' segment; one at 400 units gives no factor and changes nothing.
+    ''' </summary>
+    <Test> Public Sub KorrekturAmEndeUndAnfangDesBereichs()
+        For n As Integer = 1 To 3
+            Dim K = Korrekturformular(n)
+            Dim F = Formular(Kurvenformen(n - 1))
+            Feld(K, "TXTlaborwert").Text = "0"
+            Feld(K, "TXTramswert").Text = "50"
+            Using d As New Dialoge()
+                Feld(K, "CBganz").PerformClick()
+            End Using
+            Assert.That(Feld(F, "ST16").Text, [Is].EqualTo("1200"), "calibration " & n)
+            Feld(K, "TXTlaborwert").Text = "160"
+            Feld(K, "TXTramswert").Text = "150"
+            Feld(K, "CBganz").PerformClick()
+            Assert.That({Feld(F, "ST15").Text, Feld(F, "ST16").Text}, [Is].EqualTo({"1103", "1150"}), "calibration " & n)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A value past the end is refused; a value whose box is left while the other is empty opens
+    ''' no correction; a second showing works on the curve as it is then.
+    ''' </summary>
+    <Test> Public Sub KorrekturfeldVerlassenUndErneutOeffnen()
+        For n As Integer = 1 To 3
+            Dim K = Korrekturformular(n)
+            Using d As New Dialoge()
+                Feld(K, "TXTramswert").Text = "160,5"
+                Programm.Klicken(Feld(K, "TXTramswert"), "OnLostFocus")
+                Assert.That(d.Texte, [Has].Some.StartsWith(Bez(23)), "read as the correction reads it, calibration " & n)
+            End Using
+            Feld(K, "TXTlaborwert").Text = "40"
+            Programm.Klicken(Feld(K, "TXTlaborwert"), "OnLostFocus")
+            Assert.That(CType(Feld(K, "CBganz"), Button).Enabled, [Is].False, "calibration " & n)
+            Feld(K, "CBback").PerformClick()
+            Kurve(Formular(Kurvenformen(n - 1)), Function(i) 400 + 40 * i)
+            CType(Feld(RAMSBASIC, "CBkorr" & n), Button).PerformClick()
+            Assert.That(CType(K, Object).STP(16), [Is].EqualTo(1040), "calibration " & n)
+        Next
     End Sub
 
     ''' <summary>A calibration profile: curve 1 rising with linear post-processing, the others empty.</summary>
