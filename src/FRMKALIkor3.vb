@@ -115,8 +115,8 @@ Public Class FRMKALIkor3
         If FRMKALI3.TXTkurve.Text = MDIRAMS.Bez(19) Then
             ' The search needs MB16 ascending. The first point above the value closes the segment
             ' i-1 to i. A value equal to MB16(k) lands at the start of segment k to k+1 with a
-            ' position of 0. The value must lie above MB16(0) so that i-1 is a valid index, and
-            ' below MB16(16) so that a segment is found.
+            ' position of 0. The value must lie above MB16(0) so that i-1 is a valid index; one at
+            ' the end of the range takes the last segment 15 to 16.
             For i = 0 To 16
                 If MB16(i) > CDbl(TXTlaborwert.Text) Or i = 16 Then
                     V_STPa = STP(i)
