@@ -33,7 +33,13 @@ Public Class KaliTests
         Feld(F, "CBok").PerformClick()
     End Sub
 
+    ''' <summary>The last frame the stand-in printed that starts with Anfang, once its output has settled.</summary>
     Private Function Gesendet(ByVal Anfang As String) As String
+        Dim Vorher As Integer = -1
+        Do While Vorher <> Programm.Empfangen.Count
+            Vorher = Programm.Empfangen.Count
+            Threading.Thread.Sleep(200)
+        Loop
         SyncLock Programm.Empfangen
             Return Programm.Empfangen.LastOrDefault(Function(z) z.StartsWith(Anfang))
         End SyncLock
