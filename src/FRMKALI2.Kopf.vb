@@ -15,7 +15,7 @@ Partial Public Class FRMKALI2
         ' Values above 255 are sent as value \ 8, value Mod 8 and flag "1", so 1000 gives 125, 0,
         ' "1". Smaller values take one byte followed by "0", "0".
         If Anfang > 255 Then
-            writebuffer(3) = CInt(Int(Anfang / 8))
+            writebuffer(3) = Int(Anfang / 8)
             writebuffer(4) = Anfang Mod 8
             writebuffer(5) = &H31 '"1"
         Else
@@ -24,7 +24,7 @@ Partial Public Class FRMKALI2
             writebuffer(5) = &H30
         End If
         If Ende > 255 Then
-            writebuffer(6) = CInt(Int(Ende / 8))
+            writebuffer(6) = Int(Ende / 8)
             writebuffer(7) = Ende Mod 8
             writebuffer(8) = &H31
         Else

@@ -5,7 +5,7 @@ Partial Public Class FRMKALI2
     ''' Runs once, before the form is first shown, so the centering below is not redone if the
     ''' window is later resized or shown again after Hide.
     ''' </summary>
-    Private Sub FRMkali2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FRMKALI2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Width is the outer width including borders, so centering is against the window frame,
         ' not the client area. "/" gives a Double that is rounded to the Integer Left, e.g. (801 -
         ' 400) / 2 = 200.5 becomes 200.

@@ -136,7 +136,7 @@ Partial Public Class FRMKALI2
 
     End Sub
 
-    Private Sub ST15_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ST15.TextChanged
+    Private Sub ST15_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ST15.TextChanged
         If ST15.Text.Length > 4 Then
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ST15.Text = ""
@@ -595,7 +595,7 @@ Partial Public Class FRMKALI2
         Pfaktor.Visible = True
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXTfaktor.TextChanged
+    Private Sub TXTfaktor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXTfaktor.TextChanged
         Paddsub.Visible = True
     End Sub
 

@@ -79,7 +79,7 @@ Partial Public Class FRMKALI3
         Pfaktor.Visible = True
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTfaktor.TextChanged
+    Private Sub TXTfaktor_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTfaktor.TextChanged
         Paddsub.Visible = True
     End Sub
 
@@ -140,7 +140,7 @@ Partial Public Class FRMKALI3
         ' bytes long.
         CheckSumme = 0
         For Z = 0 To 19
-            CheckSumme = CheckSumme Xor CByte(KOPFDATEN(Z))
+            CheckSumme = CheckSumme Xor KOPFDATEN(Z)
         Next
         KOPFDATEN(20) = CheckSumme
         EMPFDAT = RAMSBASIC.PLesenSchreiben(KOPFDATEN, 2, 5, 5, 21)

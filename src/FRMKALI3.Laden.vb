@@ -2,10 +2,9 @@ Partial Public Class FRMKALI3
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The Handles clause, not the method name, binds this to the form's own Load event. Centring
-    ''' happens only here, so a later resize leaves both controls where they were.
+    ''' Centring happens only here, so a later resize leaves both controls where they were.
     ''' </summary>
-    Private Sub FRMkali1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FRMKALI3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Me.Width is the outer width including borders. CInt rounds halves to even: (500 - 301) /
         ' 2 = 99.5 gives 100, and 98.5 would give 98.
         Me.Panel1.Left = CInt((Me.Width - Panel1.Width) / 2)

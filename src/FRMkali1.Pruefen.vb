@@ -396,7 +396,7 @@ Partial Public Class FRMkali1
         Pfaktor.Visible = True
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXTfaktor.TextChanged
+    Private Sub TXTfaktor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXTfaktor.TextChanged
         Paddsub.Visible = True
     End Sub
 

@@ -193,7 +193,7 @@ Partial Public Class FRMkali1
         '------------------------------------------------------------------------------------------------------------------------------------
     End Sub
 
-    Private Sub ST0_TextChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ST0.TextChanged
+    Private Sub ST0_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ST0.TextChanged
         ' As in ST1–ST8, an over-long or non-numeric first reading is cleared after the message.
         If ST0.Text.Length > 4 Then
             MessageBox.Show(MDIRAMS.Bez(47), MDIRAMS.Bez(134), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

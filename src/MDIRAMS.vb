@@ -218,7 +218,6 @@ Public Class MDIRAMS
         Mend_Click(2, Nothing)
     End Sub
     Private Sub MDIRAMS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim sekunden As String
         Dim rm As String = ""
         Dim emp3 As EventArgs = Nothing
         ' Both folders are created before anything is loaded or saved, because all .rms files are

@@ -4,7 +4,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class RAMSBASIC
     Inherits System.Windows.Forms.Form
 
-    Private Sub LSTbedingung_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles LSTbedingung.SelectedIndexChanged
+    Private Sub LSTbedingung_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LSTbedingung.SelectedIndexChanged
         Dim a As Integer = 0
 
         Panel11.Visible = False
@@ -108,7 +108,6 @@ Partial Public Class RAMSBASIC
         Back()
     End Sub
     Public Sub Back()
-        Dim Stoppuhr As Date
         Dim Jetzt As Date
         Dim Startuhr As Date
         Dim Delta As TimeSpan = New TimeSpan   'Timespan für die Stoppuhr

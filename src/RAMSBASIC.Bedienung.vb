@@ -6,7 +6,6 @@ Partial Public Class RAMSBASIC
     ''' serial number. Afterwards it reads all channels and reports success or an error.
     ''' </summary>
     Private Sub CBnull_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBnull.Click
-        Dim dummy As Object
         Dim CBnullA As Byte
         Dim Daten(0 To 5) As Byte
         Dim Befehl(0 To 2) As Byte
@@ -71,7 +70,6 @@ Partial Public Class RAMSBASIC
 
         End If
 
-        dummy = 2
         CBlesen_Click(2, leer)
 
         ' The check is a plain text comparison against "296" on each channel. Any single match

@@ -41,8 +41,6 @@ Partial Public Class RAMSBASIC
         C1.BackColor = Color.Green
         C1.Text = Nothing
         Dim I As Integer
-        Dim K As Integer
-        Dim i1, i2, i3 As Boolean
         Dim Data As System.EventArgs = Nothing
 
         ' Numbers the eight rows 1 to 8 in the first column. The last row is left as the current

@@ -10,21 +10,13 @@ Partial Public Class RAMSBASIC
 
     Public Sub BASIC_Load()
         Dim MWin(8) As Integer
-        Dim dumm As Object
-        dumm = 2
         Dim Mwstelle As Integer
-        Dim OBYTE As Byte
         Dim Psw As Integer
         Dim Mww(7, 18) As String
         Dim outp(2) As Byte
-        Dim prompt As String
         Dim inp(20) As Byte
-        Dim Lesewdh As Boolean
-        Dim Schreibwdh As Boolean
-        Dim WDHE As Boolean
         Dim outp1(20) As Byte
         Dim Psws(8) As Integer
-        Dim STREAML As StreamReader
         CBkali1.Visible = False
         CBkali2.Visible = False
         CBkali3.Visible = False
@@ -227,7 +219,6 @@ Partial Public Class RAMSBASIC
             ' The port is opened for each exchange and closed when the Using block ends, at 1200
             ' baud, even parity, 8 data bits and two stop bits.
             Using COMP As IO.Ports.SerialPort = My.Computer.Ports.OpenSerialPort(Me.COMnr, 1200, Parity.Even, 8, StopBits.Two)
-                Dim res As Char
                 Dim msg As String = Nothing
                 Dim counter As Integer = 0
                 Dim received() As Char = New Char(AnzahlBytes - 1) {}
@@ -315,7 +306,6 @@ Partial Public Class RAMSBASIC
 
 
     Private Sub CBlesen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBlesen.Click
-        Dim kali As Integer
         Dim KOMMISTOP As Boolean
         Dim btyp As Byte
         ' The local n hides the class field n.

@@ -475,7 +475,7 @@ Partial Public Class RAMSBASIC
         FRMKALI3.Show()
     End Sub
 
-    Private Sub LSTmA_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles LSTmA.SelectedIndexChanged
+    Private Sub LSTmA_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LSTmA.SelectedIndexChanged
         Dim Datum(5), Sendebyte(2), Kontrollbyte As Byte
 
         Panel12.Visible = False
@@ -540,7 +540,7 @@ Partial Public Class RAMSBASIC
             Case 15
                 Quelle = "?"
         End Select
-        If MDIRAMS.GELADEN = True Then LSTmA_SelectedIndexChanged_1(2, Nothing)
+        If MDIRAMS.GELADEN = True Then LSTmA_SelectedIndexChanged(2, Nothing)
         Return Quelle
     End Function
 
