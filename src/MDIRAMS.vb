@@ -967,7 +967,7 @@ Hier:
         ' If COM-nr.txt exists, its first line names the port, the port search is skipped and the
         ' main view opens.
         If System.IO.File.Exists(Instpfad & "\COM-nr.txt") = True Then
-            RAMSBASIC.COMnr = System.IO.File.ReadAllText(Instpfad & "\COM-nr.txt").Split(Chr(13), Chr(10))(0)
+            RAMSBASIC.COMnr = System.IO.File.ReadAllText(Instpfad & "\COM-nr.txt").Split(ControlChars.Cr, ControlChars.Lf)(0)
         Else
             PortNames = System.IO.Ports.SerialPort.GetPortNames()
             ' The ports are probed from the last name to the first. The first port that answers is

@@ -73,7 +73,7 @@ Partial Public Class RAMSBASIC
         End If
 
         Do
-            Zyklus = InputBox(MDIRAMS.Bez(129) + Chr(13) + Chr(10) + MDIRAMS.Bez(130), MDIRAMS.Bez(131), "3")
+            Zyklus = InputBox(MDIRAMS.Bez(129) + vbNewLine + MDIRAMS.Bez(130), MDIRAMS.Bez(131), "3")
             ' Cancel in InputBox returns "", which compares equal to Nothing, so Cancel ends the
             ' start without recording.
             If Zyklus = Nothing Then
@@ -86,7 +86,7 @@ Partial Public Class RAMSBASIC
             ' Accepted intervals are 3 to 3600 seconds. The loop condition below must stay in step
             ' with this check.
             If Not IsNumeric(Zyklus) Or Val(Zyklus) < 3 Or Val(Zyklus) > 3600 Then
-                Antwort = MessageBox.Show(MDIRAMS.Bez(132) + Chr(13) + Chr(10) + MDIRAMS.Bez(133), MDIRAMS.Bez(134), MessageBoxButtons.OKCancel, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Antwort = MessageBox.Show(MDIRAMS.Bez(132) + vbNewLine + MDIRAMS.Bez(133), MDIRAMS.Bez(134), MessageBoxButtons.OKCancel, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 ' Cancel here drops back to the not-recording state instead of asking again.
                 If Antwort = DialogResult.Cancel Then
                     Aufzeichnen = False
@@ -335,11 +335,11 @@ Partial Public Class RAMSBASIC
     Private Sub C1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles C1.MouseHover
         If C1.BackColor = Color.Red Then
             ToolTip1.ToolTipIcon = ToolTipIcon.Info
-            ToolTip1.SetToolTip(C1, MDIRAMS.Bez(264) + Chr(13) + Chr(10) + MDIRAMS.Bez(265))
+            ToolTip1.SetToolTip(C1, MDIRAMS.Bez(264) + vbNewLine + MDIRAMS.Bez(265))
             ' The extra lines are shown only while recording, that is, while the button shows the
             ' stop text.
             If CBaufzeichnen.Text = MDIRAMS.Bez(127) Then
-                ToolTip1.SetToolTip(C1, MDIRAMS.Bez(264) + Chr(13) + Chr(10) + MDIRAMS.Bez(265) + Chr(13) + Chr(10) + Chr(13) + Chr(10) + MDIRAMS.Bez(267) + Chr(13) + Chr(10) + MDIRAMS.Bez(268))
+                ToolTip1.SetToolTip(C1, MDIRAMS.Bez(264) + vbNewLine + MDIRAMS.Bez(265) + vbNewLine + vbNewLine + MDIRAMS.Bez(267) + vbNewLine + MDIRAMS.Bez(268))
             End If
         End If
     End Sub

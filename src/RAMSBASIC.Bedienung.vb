@@ -218,7 +218,7 @@ Partial Public Class RAMSBASIC
     Private Sub LSTmA_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles LSTmA.MouseHover
 
         ToolTip1.ToolTipIcon = ToolTipIcon.Info
-        ToolTip1.SetToolTip(LSTmA, MDIRAMS.Bez(89) & Chr(13) & Chr(10) & MDIRAMS.Bez(90))
+        ToolTip1.SetToolTip(LSTmA, MDIRAMS.Bez(89) & vbNewLine & MDIRAMS.Bez(90))
         Exit Sub
     End Sub
 
@@ -267,7 +267,7 @@ Partial Public Class RAMSBASIC
 
     Private Sub CBfeuchtealarmaktivieren_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBfeuchtealarmaktivieren.MouseHover
         ToolTip1.ToolTipIcon = ToolTipIcon.Info
-        ToolTip1.SetToolTip(CBfeuchtealarmaktivieren, MDIRAMS.Bez(93) & Chr(13) & Chr(10) & MDIRAMS.Bez(94) & Chr(13) & Chr(10) & MDIRAMS.Bez(95) & Chr(13) & Chr(10) & MDIRAMS.Bez(96))
+        ToolTip1.SetToolTip(CBfeuchtealarmaktivieren, MDIRAMS.Bez(93) & vbNewLine & MDIRAMS.Bez(94) & vbNewLine & MDIRAMS.Bez(95) & vbNewLine & MDIRAMS.Bez(96))
         Exit Sub
     End Sub
 
@@ -285,9 +285,9 @@ Partial Public Class RAMSBASIC
     Private Sub CBbetriebsart_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBbetriebsart.MouseHover
         ToolTip1.ToolTipIcon = ToolTipIcon.Warning
         If TXTbetriebsart.Text = MDIRAMS.Bez(63) Then
-            ToolTip1.SetToolTip(CBbetriebsart, MDIRAMS.Bez(101) & Chr(13) & Chr(10) & MDIRAMS.Bez(102))
+            ToolTip1.SetToolTip(CBbetriebsart, MDIRAMS.Bez(101) & vbNewLine & MDIRAMS.Bez(102))
         Else
-            ToolTip1.SetToolTip(CBbetriebsart, MDIRAMS.Bez(103) & Chr(13) & Chr(10) & MDIRAMS.Bez(104))
+            ToolTip1.SetToolTip(CBbetriebsart, MDIRAMS.Bez(103) & vbNewLine & MDIRAMS.Bez(104))
         End If
         Exit Sub
     End Sub
@@ -300,7 +300,7 @@ Partial Public Class RAMSBASIC
 
     Private Sub CBmA_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBmA.MouseHover
         ToolTip1.ToolTipIcon = ToolTipIcon.Info
-        ToolTip1.SetToolTip(CBmA, MDIRAMS.Bez(106) & Chr(13) & Chr(10) & MDIRAMS.Bez(107))
+        ToolTip1.SetToolTip(CBmA, MDIRAMS.Bez(106) & vbNewLine & MDIRAMS.Bez(107))
         Exit Sub
     End Sub
 
