@@ -95,7 +95,6 @@ Public Class FRMKALIkor3
 
    
     Private Sub CBganz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBganz.Click
-        Dim c As EventArgs = Nothing
         Dim i As Integer
         Dim j As Integer
         Dim V_k As Double
@@ -210,7 +209,7 @@ Public Class FRMKALIkor3
 
         ' Called only after all seventeen ST boxes hold the new values, with 2 as sender and
         ' Nothing as EventArgs.
-        FRMKALI3.CBschreiben_Click(2, c)
+        FRMKALI3.CBschreiben_Click(2, Nothing)
         ' Clearing both boxes fires TextChanged, which disables the three correction buttons until
         ' both are filled again.
         TXTlaborwert.Text = ""
@@ -221,7 +220,6 @@ Public Class FRMKALIkor3
 
 
     Private Sub CBparallel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBparallel.Click
-        Dim c As EventArgs = Nothing
         Dim i As Integer
         Dim j As Integer
         Dim V_k As Double
@@ -328,7 +326,7 @@ Public Class FRMKALIkor3
         FRMKALI3.ST14.Text = STP(14)
         FRMKALI3.ST15.Text = STP(15)
         FRMKALI3.ST16.Text = STP(16)
-        FRMKALI3.CBschreiben_Click(2, c)
+        FRMKALI3.CBschreiben_Click(2, Nothing)
 
         TXTlaborwert.Text = ""
         TXTramswert.Text = ""
@@ -414,7 +412,6 @@ Public Class FRMKALIkor3
 
 
     Private Sub CBpartiell_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBpartiell.Click
-        Dim c As EventArgs = Nothing
         Dim i As Integer
         Dim j As Integer
         Dim V_k As Double
@@ -541,7 +538,7 @@ Public Class FRMKALIkor3
         FRMKALI3.ST14.Text = STP(14)
         FRMKALI3.ST15.Text = STP(15)
         FRMKALI3.ST16.Text = STP(16)
-        FRMKALI3.CBschreiben_Click(2, c)
+        FRMKALI3.CBschreiben_Click(2, Nothing)
         TXTlaborwert.Text = ""
         TXTramswert.Text = ""
         Me.Hide()

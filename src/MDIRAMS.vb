@@ -219,7 +219,6 @@ Public Class MDIRAMS
     End Sub
     Private Sub MDIRAMS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim rm As String = ""
-        Dim emp3 As EventArgs = Nothing
         ' Both folders are created before anything is loaded or saved, because all .rms files are
         ' written there.
         If System.IO.Directory.Exists("c:\RAMS_Projekte") Then
@@ -250,13 +249,13 @@ Public Class MDIRAMS
         ' designer still shows German.
         Select Case spran
             Case "de"
-                Mde_Click(2, emp3)
+                Mde_Click(2, Nothing)
             Case "en"
-                Men_Click(2, emp3)
+                Men_Click(2, Nothing)
             Case "fr"
-                Mfr_Click(2, emp3)
+                Mfr_Click(2, Nothing)
             Case "ne"
-                Mne_Click(2, emp3)
+                Mne_Click(2, Nothing)
         End Select
 
         ' This runs after the language is loaded, because its messages are taken from Bez.
@@ -271,7 +270,6 @@ Public Class MDIRAMS
         Betriebsart = RAMSBASIC.TXTbetriebsart.Text
         KALI = RAMSBASIC.TXTkali.Text
         Dim abbrechen As Boolean
-        Dim emp3 As EventArgs = Nothing
         Dim dlgErg As System.Windows.Forms.DialogResult
         Dim zahl As Integer = 0
         Dim zahl2 As Integer = 0
@@ -283,7 +281,7 @@ Public Class MDIRAMS
         ' load a file.
         If FRMAufz.Anzeigen = True Then
             FRMAufz.Hide()
-            RAMSBASIC.CBansehen_Click(2, emp3)
+            RAMSBASIC.CBansehen_Click(2, Nothing)
         Else
             GELADEN = True
             OpenFileDialog.Filter = Bez(239)
@@ -389,14 +387,13 @@ Hier:
         ' Timer1 was enabled.
         Timer1.Enabled = False
         answer = 0
-        Dim emp3 As EventArgs = Nothing
 
         If RAMSBASIC.TXTbetriebsart.Text = Bez(62) Then
             answer = MsgBox(Bez(82) & vbNewLine & Bez(83), MsgBoxStyle.YesNo _
                       + MsgBoxStyle.Question)
             ' 6 is the value MsgBox returns for Yes.
             If answer = 6 Then
-                RAMSBASIC.CBProduktdatenschreiben_Click(2, emp3)
+                RAMSBASIC.CBProduktdatenschreiben_Click(2, Nothing)
                 Exit Sub
             End If
         End If
@@ -408,13 +405,13 @@ Hier:
                       + MsgBoxStyle.Question)
             ' Each calibration form is written only if its start field in the file is not empty.
             If (P(11) > "0" Or P(11) > Nothing) AndAlso answer = 6 Then
-                FRMkali1.CBschreiben_Click(2, emp3)
+                FRMkali1.CBschreiben_Click(2, Nothing)
             End If
             If (P(32) > "0" Or P(32) > Nothing) AndAlso answer = 6 Then
-                FRMKALI2.CBschreiben_Click(2, emp3)
+                FRMKALI2.CBschreiben_Click(2, Nothing)
             End If
             If (P(53) > "0" Or P(53) > Nothing) AndAlso answer = 6 Then
-                FRMKALI3.CBschreiben_Click(2, emp3)
+                FRMKALI3.CBschreiben_Click(2, Nothing)
             End If
         End If
     End Sub
@@ -784,7 +781,6 @@ Hier:
     ''' </summary>
     Private Sub Mde_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mde.Click
         Dim loc As String = ""
-        Dim emp3 As EventArgs = Nothing
         Dim zahl As Integer = 0
         Dim SpracheinlesenT As StreamReader
         Dim loc2 As String
@@ -835,7 +831,6 @@ Hier:
 
     Private Sub Men_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Men.Click
         Dim loc As String = ""
-        Dim emp3 As EventArgs = Nothing
         Dim zahl As Integer = 0
         Dim SpracheinlesenT As StreamReader
         Dim loc2 As String
@@ -874,7 +869,6 @@ Hier:
     End Sub
     Private Sub Mfr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mfr.Click
         Dim loc As String = ""
-        Dim emp3 As EventArgs = Nothing
         Dim zahl As Integer = 0
         Dim SpracheinlesenT As StreamReader
         Dim loc2 As String
@@ -913,7 +907,6 @@ Hier:
     End Sub
     Private Sub Mne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mne.Click
         Dim loc As String = ""
-        Dim emp3 As EventArgs = Nothing
         Dim zahl As Integer = 0
         Dim SpracheinlesenT As StreamReader
         Dim schreibeinT As StreamWriter

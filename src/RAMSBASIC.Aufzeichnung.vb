@@ -57,7 +57,6 @@ Partial Public Class RAMSBASIC
     Private Sub CBaufzeichnen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBaufzeichnen.Click
         Dim Zyklus As String = "3"
         Dim Antwort As DialogResult
-        Dim co As EventArgs = Nothing
 
         If Not Aufzeichnen Then
             Aufzeichnen = True
@@ -98,7 +97,7 @@ Partial Public Class RAMSBASIC
             End If
         Loop Until IsNumeric(Zyklus) And Val(Zyklus) > 2 And Val(Zyklus) < 3601
 
-        CBlesen_Click(2, co)
+        CBlesen_Click(2, Nothing)
         ' Zyklauf holds the interval in seconds.
         Zyklauf = Val(Zyklus)
         Aufzpfadneu = "c:\RAMS_Projekte\" + TXTseriennummer.Text + "-" + Now.Day.ToString + "-" + Now.Month.ToString + "-" + Now.Year.ToString + ".rma"
@@ -112,7 +111,6 @@ Partial Public Class RAMSBASIC
         Dim Startuhr As Date
         Dim Delta As TimeSpan = New TimeSpan   'Timespan für die Stoppuhr
         Dim Letzt As TimeSpan = New TimeSpan
-        Dim co As EventArgs = Nothing
 
         Me.Focus()
 
@@ -167,8 +165,8 @@ Partial Public Class RAMSBASIC
             Startuhr = Now()
             ' The reads refresh the text boxes that are written below, so they must come before
             ' the WriteLine calls.
-            CBlesen_Click(2, co)
-            CBSystemdaten_Click(2, co)
+            CBlesen_Click(2, Nothing)
+            CBSystemdaten_Click(2, Nothing)
             Dateiw.WriteLine(Now.ToString("HH:mm:ss"))
             Dateiw.WriteLine(TXTtemperatur.Text)
             Dateiw.WriteLine(TXTfeuchte.Text)
@@ -348,7 +346,6 @@ Partial Public Class RAMSBASIC
         Dim X(2) As Byte
         Dim Akku(4) As Byte
         Dim AkuZ As Byte
-        Dim co As EventArgs = Nothing
         If SNnein Then
             Exit Sub
         End If
@@ -378,7 +375,7 @@ Partial Public Class RAMSBASIC
             X(2) = AkuZ
             Akku = PLesenSchreiben(X, 2, 5, 5, 3)
             ' This runs after the write so that its update follows the new serial number.
-            CBSystemdaten_Click(2, co)
+            CBSystemdaten_Click(2, Nothing)
         End If
     End Sub
 

@@ -9,7 +9,6 @@ Partial Public Class RAMSBASIC
         Dim CBnullA As Byte
         Dim Daten(0 To 5) As Byte
         Dim Befehl(0 To 2) As Byte
-        Dim leer As System.EventArgs = Nothing
 
         ' Substring(1, 1) needs a serial number at least two characters long; a shorter text
         ' throws before anything is sent.
@@ -23,7 +22,7 @@ Partial Public Class RAMSBASIC
             ' out-of-range rounds have passed. It does not check Zeit between rounds.
             Do
                 Daten = PLesenSchreiben(Befehl, 2, 5, 5, 3)
-                CBlesen_Click(2, leer)
+                CBlesen_Click(2, Nothing)
                 ' The accepted windows are 600 ± 6 (594..606) for the first four channels and 400
                 ' ± 6 (394..406) for the k channels. Val of an empty or non-numeric text is 0, so
                 ' such a field counts as out of range.
@@ -70,7 +69,7 @@ Partial Public Class RAMSBASIC
 
         End If
 
-        CBlesen_Click(2, leer)
+        CBlesen_Click(2, Nothing)
 
         ' The check is a plain text comparison against "296" on each channel. Any single match
         ' shows the error dialog instead of the success message.
@@ -92,7 +91,6 @@ Partial Public Class RAMSBASIC
     ''' then refreshes the system data, and the ident controls follow the resulting mode text.
     ''' </summary>
     Public Sub CBbetriebsart_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBbetriebsart.Click
-        Dim dummy As System.EventArgs = Nothing
         Dim MOD_A As Byte
         Dim result As DialogResult
         Dim ZeileP As Integer
@@ -194,7 +192,7 @@ Partial Public Class RAMSBASIC
 
         End If
 
-        CBSystemdaten_Click(2, dummy)
+        CBSystemdaten_Click(2, Nothing)
 
         ' The ident controls follow the final mode text, including when a branch above left it
         ' unchanged.
@@ -227,7 +225,6 @@ Partial Public Class RAMSBASIC
     ''' 'v','d',18 is sent, so a return on Zeit keeps the flipped text.
     ''' </summary>
     Private Sub CBfeuchtealarmaktivieren_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBfeuchtealarmaktivieren.Click
-        Dim dummy As System.EventArgs = Nothing
         Dim FA As Byte
         Dim Daten(0 To 5) As Byte
         Dim Befehl(0 To 2) As Byte
@@ -262,7 +259,7 @@ Partial Public Class RAMSBASIC
 
         End If
 
-        CBSystemdaten_Click(2, dummy)
+        CBSystemdaten_Click(2, Nothing)
     End Sub
 
     Private Sub CBfeuchtealarmaktivieren_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBfeuchtealarmaktivieren.MouseHover

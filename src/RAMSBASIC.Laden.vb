@@ -41,7 +41,6 @@ Partial Public Class RAMSBASIC
         C1.BackColor = Color.Green
         C1.Text = Nothing
         Dim I As Integer
-        Dim Data As System.EventArgs = Nothing
 
         ' Numbers the eight rows 1 to 8 in the first column. The last row is left as the current
         ' cell.
@@ -66,7 +65,7 @@ Partial Public Class RAMSBASIC
         Panel9.Left = Panel1.Left
         Panel11.Left = Panel2.Left
         Panel12.Left = Panel2.Left + CBmA.Left
-        CBSystemdaten_Click(2, Data)
+        CBSystemdaten_Click(2, Nothing)
         ' The file paths below use TXTseriennummer.Text as it stands after this call. The folder
         ' must already exist, because FileStream does not create folders. FileMode.Create would
         ' empty an existing file, but it is only reached when the file is missing, so it creates
@@ -92,7 +91,7 @@ Partial Public Class RAMSBASIC
 
         ' Runs when either the project file or the factory file was just created.
         If NEU = True Or NEUfactory = True Then
-            MDIRAMS.Mend_Click(2, Data)
+            MDIRAMS.Mend_Click(2, Nothing)
         End If
     End Sub
 

@@ -312,8 +312,8 @@ Partial Public Class RAMSBASIC
         Dim i, n As Integer
         Dim outp(2) As Byte
         Dim inp() As Byte
-        Dim dummy1 As Integer
-        Dim dummy As Integer
+        Dim Wert As Integer
+        Dim Messwert As Integer
         Dim ModBits(9) As String
         KOMMISTOP = False
         ' Each read that completes without a timeout ends with EinAus(True).
@@ -383,97 +383,97 @@ Partial Public Class RAMSBASIC
         ' and only the first 11 characters are kept. For 3 and 228 that leaves "00000011111",
         ' which is 31: the same value BASIC_Load gets from 3 * 8 + 7.
         For n = 2 To 18 Step 2
-            dummy1 = inp(n)
+            Wert = inp(n)
             For i = 7 To 0 Step -1
-                dummy1 = dummy1 - (2 ^ i)
-                If dummy1 > -1 Then
+                Wert = Wert - (2 ^ i)
+                If Wert > -1 Then
                     ModBits((n - 2) / 2) = ModBits((n - 2) / 2) & "1"
                 Else
                     ModBits((n - 2) / 2) = ModBits((n - 2) / 2) & "0"
-                    dummy1 = dummy1 + (2 ^ i)
+                    Wert = Wert + (2 ^ i)
                 End If
             Next i
-            dummy1 = inp(n + 1)
+            Wert = inp(n + 1)
             For i = 7 To 0 Step -1
-                dummy1 = dummy1 - (2 ^ i)
-                If dummy1 > -1 Then
+                Wert = Wert - (2 ^ i)
+                If Wert > -1 Then
                     ModBits((n - 2) / 2) = ModBits((n - 2) / 2) & "1"
                 Else
                     ModBits((n - 2) / 2) = ModBits((n - 2) / 2) & "0"
-                    dummy1 = dummy1 + (2 ^ i)
+                    Wert = Wert + (2 ^ i)
                 End If
             Next i
             ModBits((n - 2) / 2) = ModBits((n - 2) / 2).Substring(0, 11)
         Next n
-        ' dummy starts at 0 here as an uninitialised Integer, while each later block resets it
+        ' Messwert starts at 0 here as an uninitialised Integer, while each later block resets it
         ' explicitly.
         For i = 0 To 10
             If ModBits(0).Substring(i, 1) = "1" Then
-                dummy = dummy + (2 ^ (10 - i))
+                Messwert = Messwert + (2 ^ (10 - i))
             End If
         Next
-        TXTMWNR.Text = dummy
+        TXTMWNR.Text = Messwert
 
-        dummy = 0
+        Messwert = 0
         For i = 0 To 10
             If ModBits(1).Substring(i, 1) = "1" Then
-                dummy = dummy + (2 ^ (10 - i))
+                Messwert = Messwert + (2 ^ (10 - i))
             End If
         Next
-        TXTmwrr.Text = dummy
-        dummy = 0
+        TXTmwrr.Text = Messwert
+        Messwert = 0
         For i = 0 To 10
             If ModBits(2).Substring(i, 1) = "1" Then
-                dummy = dummy + (2 ^ (10 - i))
+                Messwert = Messwert + (2 ^ (10 - i))
             End If
         Next
-        TXTmwgr.Text = dummy
-        dummy = 0
+        TXTmwgr.Text = Messwert
+        Messwert = 0
         For i = 0 To 10
             If ModBits(3).Substring(i, 1) = "1" Then
-                dummy = dummy + (2 ^ (10 - i))
+                Messwert = Messwert + (2 ^ (10 - i))
             End If
         Next
-        TXTmwbr.Text = dummy
+        TXTmwbr.Text = Messwert
 
-        dummy = 0
+        Messwert = 0
         For i = 0 To 10
             If ModBits(4).Substring(i, 1) = "1" Then
-                dummy = dummy + (2 ^ (10 - i))
+                Messwert = Messwert + (2 ^ (10 - i))
             End If
         Next
-        TXTmwnk.Text = dummy
-        dummy = 0
+        TXTmwnk.Text = Messwert
+        Messwert = 0
         For i = 0 To 10
             If ModBits(5).Substring(i, 1) = "1" Then
-                dummy = dummy + (2 ^ (10 - i))
+                Messwert = Messwert + (2 ^ (10 - i))
             End If
         Next
-        TXTmwrk.Text = dummy
-        dummy = 0
+        TXTmwrk.Text = Messwert
+        Messwert = 0
         For i = 0 To 10
             If ModBits(6).Substring(i, 1) = "1" Then
-                dummy = dummy + (2 ^ (10 - i))
+                Messwert = Messwert + (2 ^ (10 - i))
             End If
         Next
-        TXTmwgk.Text = dummy
-        dummy = 0
+        TXTmwgk.Text = Messwert
+        Messwert = 0
         For i = 0 To 10
             If ModBits(7).Substring(i, 1) = "1" Then
-                dummy = dummy + (2 ^ (10 - i))
+                Messwert = Messwert + (2 ^ (10 - i))
             End If
         Next
-        TXTmwbk.Text = dummy
+        TXTmwbk.Text = Messwert
 
-        dummy = 0
+        Messwert = 0
         For i = 0 To 10
             If ModBits(8).Substring(i, 1) = "1" Then
-                dummy = dummy + (2 ^ (10 - i))
+                Messwert = Messwert + (2 ^ (10 - i))
             End If
         Next
-        TXTmwexmA.Text = dummy
+        TXTmwexmA.Text = Messwert
 
-        dummy = 0
+        Messwert = 0
 
         If SPEZIAL Then
             btyp = &H3
@@ -489,108 +489,108 @@ Partial Public Class RAMSBASIC
             End If
             ' Bytes 8/9, 10/11 and 12/13 of the "ab" reply hold the three raw calibration values,
             ' decoded the same way as the measured values.
-            dummy1 = inp(8)
+            Wert = inp(8)
             ModBits(0) = ""
             For i = 7 To 0 Step -1
-                dummy1 = dummy1 - (2 ^ i)
-                If dummy1 > -1 Then
+                Wert = Wert - (2 ^ i)
+                If Wert > -1 Then
                     ModBits(0) = ModBits(0) & "1"
 
                 Else
                     ModBits(0) = ModBits(0) & "0"
-                    dummy1 = dummy1 + (2 ^ i)
+                    Wert = Wert + (2 ^ i)
                 End If
 
             Next
-            dummy1 = inp(9)
+            Wert = inp(9)
             For i = 7 To 0 Step -1
-                dummy1 = dummy1 - (2 ^ i)
-                If dummy1 > -1 Then
+                Wert = Wert - (2 ^ i)
+                If Wert > -1 Then
                     ModBits(0) = ModBits(0) & "1"
                 Else
                     ModBits(0) = ModBits(0) & "0"
-                    dummy1 = dummy1 + (2 ^ i)
+                    Wert = Wert + (2 ^ i)
                 End If
             Next
             ModBits(0) = ModBits(0).Substring(0, 11)
 
             For i = 0 To 10
                 If ModBits(0).Substring(i, 1) = "1" Then
-                    dummy = dummy + (2 ^ (10 - i))
+                    Messwert = Messwert + (2 ^ (10 - i))
                 End If
             Next
-            KRU1.Text = dummy
+            KRU1.Text = Messwert
             ' The raw value is mapped linearly, with 400 giving MBA1 and 2000 giving MBE1. With
             ' MBA1 = 0 and MBE1 = 100, a raw value of 1200 gives 100 / 1600 * 800 = 50. Val turns
             ' non-numeric text into 0.
             KMW1.Text = Math.Round(((Val(MBE1.Text) - Val(MBA1.Text)) / 1600) * (Val(KRU1.Text) - 400) + Val(MBA1.Text), 2)
-            dummy = 0
-            dummy1 = inp(10)
+            Messwert = 0
+            Wert = inp(10)
             ModBits(0) = ""
             For i = 7 To 0 Step -1
-                dummy1 = dummy1 - (2 ^ i)
-                If dummy1 > -1 Then
+                Wert = Wert - (2 ^ i)
+                If Wert > -1 Then
                     ModBits(0) = ModBits(0) & "1"
 
                 Else
                     ModBits(0) = ModBits(0) & "0"
-                    dummy1 = dummy1 + (2 ^ i)
+                    Wert = Wert + (2 ^ i)
                 End If
 
             Next
-            dummy1 = inp(11)
+            Wert = inp(11)
             For i = 7 To 0 Step -1
-                dummy1 = dummy1 - (2 ^ i)
-                If dummy1 > -1 Then
+                Wert = Wert - (2 ^ i)
+                If Wert > -1 Then
                     ModBits(0) = ModBits(0) & "1"
                 Else
                     ModBits(0) = ModBits(0) & "0"
-                    dummy1 = dummy1 + (2 ^ i)
+                    Wert = Wert + (2 ^ i)
                 End If
             Next
             ModBits(0) = ModBits(0).Substring(0, 11)
 
             For i = 0 To 10
                 If ModBits(0).Substring(i, 1) = "1" Then
-                    dummy = dummy + (2 ^ (10 - i))
+                    Messwert = Messwert + (2 ^ (10 - i))
                 End If
             Next
-            KRU2.Text = dummy
+            KRU2.Text = Messwert
             KMW2.Text = Math.Round(((Val(MBE2.Text) - Val(MBA2.Text)) / 1600) * (Val(KRU2.Text) - 400) + Val(MBA2.Text), 2)
-            dummy = 0
-            dummy1 = inp(12)
+            Messwert = 0
+            Wert = inp(12)
             ModBits(0) = ""
             For i = 7 To 0 Step -1
-                dummy1 = dummy1 - (2 ^ i)
-                If dummy1 > -1 Then
+                Wert = Wert - (2 ^ i)
+                If Wert > -1 Then
                     ModBits(0) = ModBits(0) & "1"
 
                 Else
                     ModBits(0) = ModBits(0) & "0"
-                    dummy1 = dummy1 + (2 ^ i)
+                    Wert = Wert + (2 ^ i)
                 End If
 
             Next
-            dummy1 = inp(13)
+            Wert = inp(13)
             For i = 7 To 0 Step -1
-                dummy1 = dummy1 - (2 ^ i)
-                If dummy1 > -1 Then
+                Wert = Wert - (2 ^ i)
+                If Wert > -1 Then
                     ModBits(0) = ModBits(0) & "1"
                 Else
                     ModBits(0) = ModBits(0) & "0"
-                    dummy1 = dummy1 + (2 ^ i)
+                    Wert = Wert + (2 ^ i)
                 End If
             Next
             ModBits(0) = ModBits(0).Substring(0, 11)
 
             For i = 0 To 10
                 If ModBits(0).Substring(i, 1) = "1" Then
-                    dummy = dummy + (2 ^ (10 - i))
+                    Messwert = Messwert + (2 ^ (10 - i))
                 End If
             Next
-            KRU3.Text = dummy
+            KRU3.Text = Messwert
             KMW3.Text = Math.Round(((Val(MBE3.Text) - Val(MBA3.Text)) / 1600) * (Val(KRU3.Text) - 400) + Val(MBA3.Text), 2)
-            dummy = 0
+            Messwert = 0
         End If
 
         TXTverbindungsstatus.Text = MDIRAMS.Bez(85)

@@ -1,4 +1,4 @@
-Imports System.io
+Imports System.IO
 Partial Public Class RAMSBASIC
     Inherits System.Windows.Forms.Form
 
@@ -153,7 +153,7 @@ Partial Public Class RAMSBASIC
             End If
 
             For i = 2 To 18 Step 2
-                Dim tdummy As String
+                Dim Zusatzcode As String
                 Dim Wert As Integer = Datum(i)
                 ' Both bytes are expanded into one 16-bit string, first byte first: 125 and 4 give
                 ' "0111110100000100".
@@ -179,7 +179,7 @@ Partial Public Class RAMSBASIC
 
                 ' The last 5 bits are the suffix code and the first 11 the value, so the example
                 ' splits into 1000 and "00100" ("<SP").
-                tdummy = Datenbytes((i - 2) / 2).Substring(11, 5)
+                Zusatzcode = Datenbytes((i - 2) / 2).Substring(11, 5)
                 Datenbytes((i - 2) / 2) = Datenbytes((i - 2) / 2).Substring(0, 11)
 
                 ' m is reset only at the end of each pair, so it must be zero before this loop.
@@ -198,7 +198,7 @@ Partial Public Class RAMSBASIC
                 End If
 
                 ' A code not listed here leaves the suffix cell with its previous contents.
-                Select Case tdummy
+                Select Case Zusatzcode
                     ' Empty and "ina" are both written as 00000, so the code reads back as "ina"
                     ' only when the value is non-zero.
                     Case "00000"
