@@ -43,8 +43,6 @@ Public Class FRMAufz
         Dim p As String
         Dim i As Integer
         Dim X As Integer
-        Dim treff As String = ""
-        Dim Wert As String = ""
 
         TAB.RowCount = 0
         If Anzeigen = True Then

@@ -5,7 +5,6 @@ Partial Public Class FRMKALI2
         Dim I As Integer
         Dim writebuffer(20) As Byte
         Dim b As Byte
-        Dim buf(5) As Byte
         ' The encoding below holds 0 to 2047, so the range is sent within those bounds.
         Dim Anfang As Double = Math.Min(Math.Max(Val(TXTAnfang.Text), 0), 2047)
         Dim Ende As Double = Math.Min(Math.Max(Val(TXTEnde.Text), 0), 2047)
@@ -46,6 +45,6 @@ Partial Public Class FRMKALI2
             b = b Xor writebuffer(I)
         Next
         writebuffer(20) = b
-        buf = RAMSBASIC.PLesenSchreiben(writebuffer, 2, 5, 5, 21)
+        RAMSBASIC.PLesenSchreiben(writebuffer, 2, 5, 5, 21)
     End Sub
 End Class

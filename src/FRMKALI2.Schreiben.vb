@@ -196,7 +196,6 @@ Partial Public Class FRMKALI2
     Public Sub CBschreiben_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBschreiben.Click
         Dim checksum As Byte
         Dim laenge(20) As Byte
-        Dim laenge1(5) As Byte
         '------------------byte1(Index 3)=Uebernahme parameter
         '-----------bereichstellen
         laenge(4) = Val(K1.Text)
@@ -280,7 +279,7 @@ Partial Public Class FRMKALI2
         Next
         laenge(20) = checksum
 
-        laenge1 = RAMSBASIC.PLesenSchreiben(laenge, 2, 5, 5, 21)
+        RAMSBASIC.PLesenSchreiben(laenge, 2, 5, 5, 21)
 
         ' With RBnachja the write button is hidden until the follow-up choices show it again.
         If RBnachja.Checked = True Then
@@ -523,7 +522,7 @@ Partial Public Class FRMKALI2
         Next
         laenge(20) = checksum
 
-        laenge1 = RAMSBASIC.PLesenSchreiben(laenge, 2, 5, 5, 21)
+        RAMSBASIC.PLesenSchreiben(laenge, 2, 5, 5, 21)
 
         ' Both messages have already gone out before S5 runs and the form hides.
         S5()

@@ -100,7 +100,6 @@ Partial Public Class FRMKALI3
     Sub S6() 'Bearbeitung Parameter 54, FS-Kalibrierung
         Dim Z As Integer, CheckSumme As Byte
         Dim KOPFDATEN(20) As Byte
-        Dim EMPFDAT(5) As Byte
         ' The encoding below holds 0 to 2047, so the range is sent within those bounds.
         Dim Anfang As Double = Math.Min(Math.Max(Val(TXTAnfang.Text), 0), 2047)
         Dim Ende As Double = Math.Min(Math.Max(Val(TXTEnde.Text), 0), 2047)
@@ -143,7 +142,7 @@ Partial Public Class FRMKALI3
             CheckSumme = CheckSumme Xor KOPFDATEN(Z)
         Next
         KOPFDATEN(20) = CheckSumme
-        EMPFDAT = RAMSBASIC.PLesenSchreiben(KOPFDATEN, 2, 5, 5, 21)
+        RAMSBASIC.PLesenSchreiben(KOPFDATEN, 2, 5, 5, 21)
     End Sub
 #End Region
 End Class

@@ -8,7 +8,6 @@ Partial Public Class FRMKALI3
         ' bytes 0 to 19. The same buffer is sent twice.
         Dim Bytes(AnzahlBytes - 1) As Byte
         Dim a As Byte
-        Dim RDS(5) As Byte
         Dim b As Decimal
         Dim i As Integer
         ' Val returns Double. Assigning it to a Byte rounds halves to even and throws
@@ -88,7 +87,7 @@ Partial Public Class FRMKALI3
         Next
         Bytes(20) = a
 
-        RDS = RAMSBASIC.PLesenSchreiben(Bytes, 2, 5, 5, AnzahlBytes)
+        RAMSBASIC.PLesenSchreiben(Bytes, 2, 5, 5, AnzahlBytes)
 
         ' Only with a rule enabled are Byte15 to Byte20 built. The write button is hidden here and
         ' shown again by the rule inputs.
@@ -317,7 +316,7 @@ Partial Public Class FRMKALI3
             a = a Xor Bytes(i)
         Next i
         Bytes(20) = a
-        RDS = RAMSBASIC.PLesenSchreiben(Bytes, 2, 5, 5, AnzahlBytes)
+        RAMSBASIC.PLesenSchreiben(Bytes, 2, 5, 5, AnzahlBytes)
         ' Runs only after both frames have been written, and the form is hidden afterwards.
         S6()
         Me.Hide()

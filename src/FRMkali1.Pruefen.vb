@@ -422,7 +422,6 @@ Partial Public Class FRMkali1
         Dim i As Integer
         Dim LRC As Byte
         Dim sendarray(20) As Byte
-        Dim empfang(5) As Byte
         ' The encoding below holds 0 to 2047, so the range is sent within those bounds.
         Dim Anfang As Double = Math.Min(Math.Max(Val(TXTAnfang.Text), 0), 2047)
         Dim Ende As Double = Math.Min(Math.Max(Val(TXTEnde.Text), 0), 2047)
@@ -469,7 +468,7 @@ Partial Public Class FRMkali1
         sendarray(20) = LRC
 
         ' All 21 bytes are passed, checksum included.
-        empfang = RAMSBASIC.PLesenSchreiben(sendarray, 2, 5, 5, 21)
+        RAMSBASIC.PLesenSchreiben(sendarray, 2, 5, 5, 21)
     End Sub
 #End Region
 

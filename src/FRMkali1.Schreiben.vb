@@ -287,7 +287,6 @@ Partial Public Class FRMkali1
         Dim CRCLow As Byte
         Dim ff As Decimal
         Dim strRueck(20) As Byte
-        Dim msgDaten(5) As Byte
         ' Val returns a Double, and assigning it to a Byte throws an OverflowException outside 0
         ' to 255. So each step between neighbouring points must stay within that range.
         strRueck(4) = Val(K1.Text)
@@ -370,7 +369,7 @@ Partial Public Class FRMkali1
         Next u
         strRueck(20) = CRCLow
 
-        msgDaten = RAMSBASIC.PLesenSchreiben(strRueck, 2, 5, 5, 21)
+        RAMSBASIC.PLesenSchreiben(strRueck, 2, 5, 5, 21)
 
         ' Without follow-up, bytes 2 to 7 of the second frame are all zero and the write button
         ' stays visible.
@@ -612,7 +611,7 @@ Partial Public Class FRMkali1
         Next i
         strRueck(20) = CRCLow
 
-        msgDaten = RAMSBASIC.PLesenSchreiben(strRueck, 2, 5, 5, 21)
+        RAMSBASIC.PLesenSchreiben(strRueck, 2, 5, 5, 21)
 
         S4()
 

@@ -44,7 +44,6 @@ Public Class MDIRAMS
     ''' </summary>
     Sub Mend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Mend.Click
         'Erstellt eine RMS-datei für die Aufzeichnung
-        Dim i As Integer = 0
         Dim zahl As Integer = 0
         P(0) = RAMSBASIC.TXTmessstelle.Text
         P(1) = RAMSBASIC.TXTseriennummer.Text
@@ -218,7 +217,6 @@ Public Class MDIRAMS
         Mend_Click(2, Nothing)
     End Sub
     Private Sub MDIRAMS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim rm As String = ""
         ' Both folders are created before anything is loaded or saved, because all .rms files are
         ' written there.
         If System.IO.Directory.Exists("c:\RAMS_Projekte") Then
@@ -269,13 +267,11 @@ Public Class MDIRAMS
         'laden einer RAMS-Datei
         Betriebsart = RAMSBASIC.TXTbetriebsart.Text
         KALI = RAMSBASIC.TXTkali.Text
-        Dim abbrechen As Boolean
         Dim dlgErg As System.Windows.Forms.DialogResult
         Dim zahl As Integer = 0
         Dim zahl2 As Integer = 0
         Dim loc0 As String = "C:\RAMS_Projekte\" & RAMSBASIC.TXTseriennummer.Text & ".rms"
         Dim loc1 As String = ""
-        abbrechen = False
 
         ' While the recording view is shown, this menu entry returns to the main view and does not
         ' load a file.
@@ -290,11 +286,9 @@ Public Class MDIRAMS
 Hier:
             dlgErg = OpenFileDialog.ShowDialog()
             loc1 = OpenFileDialog.FileName
-            Dim fi As New FileInfo(loc1)
 
             ' Cancel clears GELADEN again, since it was set before the dialog opened.
             If dlgErg = Windows.Forms.DialogResult.Cancel Then
-                abbrechen = True
                 GELADEN = False
                 Exit Sub
             End If

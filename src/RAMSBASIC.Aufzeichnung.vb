@@ -110,7 +110,6 @@ Partial Public Class RAMSBASIC
         Dim Jetzt As Date
         Dim Startuhr As Date
         Dim Delta As TimeSpan = New TimeSpan   'Timespan für die Stoppuhr
-        Dim Letzt As TimeSpan = New TimeSpan
 
         Me.Focus()
 
@@ -158,7 +157,6 @@ Partial Public Class RAMSBASIC
             Loop
             If Not Aufzeichnen Then Exit While
 
-            Letzt = Delta                                 'Speichern der letzten Laufzeit
             Dateiw = New IO.StreamWriter(Aufzpfad, True)  ' >>>> Hinzufügen
             ' The clock restarts before reading, so the time taken by the reads counts toward the
             ' next interval.
@@ -209,7 +207,6 @@ Partial Public Class RAMSBASIC
         End While              'Schleife oben !!!!
     End Sub
     Private Sub Datei_anlegen()
-        Dim Sstring As String
         Dim Z1string As String
         Dim Datein As IO.StreamReader
         Dim Dateiw As IO.StreamWriter
@@ -222,7 +219,7 @@ Partial Public Class RAMSBASIC
         Dateiw = New IO.StreamWriter(Aufzpfad, True)
         Dateiw.Close()
         Datein = New IO.StreamReader(Aufzpfad, True)
-        Sstring = Datein.ReadLine()
+        Datein.ReadLine()
         Z1string = Datein.ReadLine()
         Datein.Close()
         ' ReadLine returns Nothing at end of file, and Nothing equals "" here. So a new file, or
@@ -344,7 +341,6 @@ Partial Public Class RAMSBASIC
     Private Sub Seriennummer_eintragen()
         Dim Antwort As DialogResult
         Dim X(2) As Byte
-        Dim Akku(4) As Byte
         Dim AkuZ As Byte
         If SNnein Then
             Exit Sub
@@ -373,7 +369,7 @@ Partial Public Class RAMSBASIC
             X(0) = 103
             X(1) = Val(SNR)
             X(2) = AkuZ
-            Akku = PLesenSchreiben(X, 2, 5, 5, 3)
+            PLesenSchreiben(X, 2, 5, 5, 3)
             ' This runs after the write so that its update follows the new serial number.
             CBSystemdaten_Click(2, Nothing)
         End If

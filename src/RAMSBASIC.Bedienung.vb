@@ -7,7 +7,6 @@ Partial Public Class RAMSBASIC
     ''' </summary>
     Private Sub CBnull_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBnull.Click
         Dim CBnullA As Byte
-        Dim Daten(0 To 5) As Byte
         Dim Befehl(0 To 2) As Byte
 
         ' Substring(1, 1) needs a serial number at least two characters long; a shorter text
@@ -21,7 +20,7 @@ Partial Public Class RAMSBASIC
             ' Sends the same command and reads back until all eight channels are in range or five
             ' out-of-range rounds have passed. It does not check Zeit between rounds.
             Do
-                Daten = PLesenSchreiben(Befehl, 2, 5, 5, 3)
+                PLesenSchreiben(Befehl, 2, 5, 5, 3)
                 CBlesen_Click(2, Nothing)
                 ' The accepted windows are 600 ± 6 (594..606) for the first four channels and 400
                 ' ± 6 (394..406) for the k channels. Val of an empty or non-numeric text is 0, so
@@ -47,7 +46,7 @@ Partial Public Class RAMSBASIC
             Befehl(0) = Asc("w")
             Befehl(1) = Asc("7")
             Befehl(2) = CBnullA
-            Daten = PLesenSchreiben(Befehl, 2, 5, 5, 3)
+            PLesenSchreiben(Befehl, 2, 5, 5, 3)
 
             ' Zeit is cleared before leaving, so the next command starts with it False.
             If Zeit = True Then
@@ -59,7 +58,7 @@ Partial Public Class RAMSBASIC
             Befehl(0) = Asc("w")
             Befehl(1) = Asc("j")
             Befehl(2) = CBnullA
-            Daten = PLesenSchreiben(Befehl, 2, 5, 5, 3)
+            PLesenSchreiben(Befehl, 2, 5, 5, 3)
 
             If Zeit = True Then
                 Zeit = False
@@ -79,7 +78,6 @@ Partial Public Class RAMSBASIC
 
         Else
 
-            Dim MyString As String = MDIRAMS.Bez(255)
             MessageBox.Show(MDIRAMS.Bez(255), MDIRAMS.Bez(30), MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
@@ -94,7 +92,6 @@ Partial Public Class RAMSBASIC
         Dim MOD_A As Byte
         Dim result As DialogResult
         Dim ZeileP As Integer
-        Dim Daten(0 To 5) As Byte
         Dim Befehl(0 To 2) As Byte
 
         If TXTbetriebsart.Text = MDIRAMS.Bez(63) Then
@@ -121,7 +118,7 @@ Partial Public Class RAMSBASIC
                 Befehl(1) = Asc("d")
                 Befehl(2) = MOD_A
 
-                Daten = PLesenSchreiben(Befehl, 2, 5, 5, 3)
+                PLesenSchreiben(Befehl, 2, 5, 5, 3)
 
                 If Zeit = True Then
                     Zeit = False
@@ -179,7 +176,7 @@ Partial Public Class RAMSBASIC
                 Befehl(0) = Asc("m")
                 Befehl(1) = Asc("a")
                 Befehl(2) = MOD_A
-                Daten = PLesenSchreiben(Befehl, 2, 5, 5, 3)
+                PLesenSchreiben(Befehl, 2, 5, 5, 3)
 
                 If Zeit = True Then
                     Zeit = False
@@ -226,7 +223,6 @@ Partial Public Class RAMSBASIC
     ''' </summary>
     Private Sub CBfeuchtealarmaktivieren_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBfeuchtealarmaktivieren.Click
         Dim FA As Byte
-        Dim Daten(0 To 5) As Byte
         Dim Befehl(0 To 2) As Byte
 
         If TXTfeuchtealarm.Text = MDIRAMS.Bez(91) Then
@@ -236,7 +232,7 @@ Partial Public Class RAMSBASIC
             Befehl(0) = Asc("v")
             Befehl(1) = Asc("a")
             Befehl(2) = FA
-            Daten = PLesenSchreiben(Befehl, 2, 5, 5, 3)
+            PLesenSchreiben(Befehl, 2, 5, 5, 3)
 
             If Zeit = True Then
                 Zeit = False
@@ -249,7 +245,7 @@ Partial Public Class RAMSBASIC
             Befehl(0) = Asc("v")
             Befehl(1) = Asc("d")
             Befehl(2) = FA
-            Daten = PLesenSchreiben(Befehl, 2, 5, 5, 3)
+            PLesenSchreiben(Befehl, 2, 5, 5, 3)
 
             If Zeit = True Then
                 Zeit = False

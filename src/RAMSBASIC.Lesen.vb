@@ -12,11 +12,8 @@ Partial Public Class RAMSBASIC
         Dim MWin(8) As Integer
         Dim Mwstelle As Integer
         Dim Psw As Integer
-        Dim Mww(7, 18) As String
         Dim outp(2) As Byte
         Dim inp(20) As Byte
-        Dim outp1(20) As Byte
-        Dim Psws(8) As Integer
         CBkali1.Visible = False
         CBkali2.Visible = False
         CBkali3.Visible = False
@@ -211,7 +208,6 @@ Partial Public Class RAMSBASIC
         ' The array is sized to AnzahlBytes, and any byte that is not read stays 0.
         Dim inp(AnzahlBytes - 1) As Byte
 
-        Dim timeout As Boolean = False
 
         KOMMISTOP = False
         Try
@@ -219,10 +215,7 @@ Partial Public Class RAMSBASIC
             ' The port is opened for each exchange and closed when the Using block ends, at 1200
             ' baud, even parity, 8 data bits and two stop bits.
             Using COMP As IO.Ports.SerialPort = My.Computer.Ports.OpenSerialPort(Me.COMnr, 1200, Parity.Even, 8, StopBits.Two)
-                Dim msg As String = Nothing
                 Dim counter As Integer = 0
-                Dim received() As Char = New Char(AnzahlBytes - 1) {}
-                Dim daten As String = ""
                 Dim z As Integer
 
 
@@ -322,7 +315,6 @@ Partial Public Class RAMSBASIC
             ModBits(i) = ""
         Next i
 
-        Dim Ident(9) As String
         Dim Status As Byte
         ReDim inp(20)
         btyp = &HC

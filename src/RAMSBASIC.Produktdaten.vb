@@ -125,7 +125,7 @@ Partial Public Class RAMSBASIC
         Dim Kontrollbyte As Byte
         Dim Sendebyte(2) As Byte
         Dim Datum(20) As Byte
-        Dim Datenbytes(9), SDsp(8), SDs(8) As String
+        Dim Datenbytes(9) As String
 
         For j = 1 To 8
             TXTverbindungsstatus.Text = MDIRAMS.Bez(122) & Str(j)
